@@ -1,0 +1,126 @@
+''' <summary>
+''' Var1 does no parsing of its own. It moves 150 strings, by position, into one wbgtParser. Every
+''' parameter is a String, so a slot that moves or is swapped still compiles and is only found by
+''' checking the record that comes out.
+''' </summary>
+Public Class Var1
+
+    ''' <summary>
+    ''' Hands the 150 arguments to the wbgtParser constructor in the same order they arrive. The
+    ''' text passes through unchanged, with no trimming or null checks. Adding, removing or
+    ''' reordering a parameter here means changing the constructor and both callers below in the
+    ''' same way.
+    ''' </summary>
+    Public Function ParseLogEntry(ByVal line1 As String, ByVal line2 As String, ByVal line3 As String, ByVal line4 As String, ByVal line5 As String, ByVal line6 As String, ByVal line7 As String, ByVal line8 As String, ByVal line9 As String, ByVal line10 As String, ByVal line11 As String, ByVal line12 As String, ByVal line13 As String, ByVal line14 As String, ByVal line15 As String, _
+                                  ByVal line16 As String, ByVal line17 As String, ByVal line18 As String, ByVal line19 As String, ByVal line20 As String, ByVal line21 As String, ByVal line22 As String, ByVal line23 As String, ByVal line24 As String, ByVal line25 As String, ByVal line26 As String, ByVal line27 As String, ByVal line28 As String, ByVal line29 As String, ByVal line30 As String, _
+                                  ByVal line31 As String, ByVal line32 As String, ByVal line33 As String, ByVal line34 As String, ByVal line35 As String, ByVal line36 As String, ByVal line37 As String, ByVal line38 As String, ByVal line39 As String, ByVal line40 As String, ByVal line41 As String, ByVal line42 As String, ByVal line43 As String, ByVal line44 As String, ByVal line45 As String, _
+                                  ByVal line46 As String, ByVal line47 As String, ByVal line48 As String, ByVal line49 As String, ByVal line50 As String, ByVal line51 As String, ByVal line52 As String, ByVal line53 As String, ByVal line54 As String, ByVal line55 As String, ByVal line56 As String, ByVal line57 As String, ByVal line58 As String, ByVal line59 As String, ByVal line60 As String, _
+                                  ByVal line61 As String, ByVal line62 As String, ByVal line63 As String, ByVal line64 As String, ByVal line65 As String, ByVal line66 As String, ByVal line67 As String, ByVal line68 As String, ByVal line69 As String, ByVal line70 As String, ByVal line71 As String, ByVal line72 As String, ByVal line73 As String, ByVal line74 As String, ByVal line75 As String, _
+                                  ByVal line76 As String, ByVal line77 As String, ByVal line78 As String, ByVal line79 As String, ByVal line80 As String, ByVal line81 As String, ByVal line82 As String, ByVal line83 As String, ByVal line84 As String, ByVal line85 As String, ByVal line86 As String, ByVal line87 As String, ByVal line88 As String, ByVal line89 As String, ByVal line90 As String, _
+                                  ByVal line91 As String, ByVal line92 As String, ByVal line93 As String, ByVal line94 As String, ByVal line95 As String, ByVal line96 As String, ByVal line97 As String, ByVal line98 As String, ByVal line99 As String, ByVal line100 As String, ByVal line101 As String, ByVal line102 As String, ByVal line103 As String, ByVal line104 As String, ByVal line105 As String, _
+                                  ByVal line106 As String, ByVal line107 As String, ByVal line108 As String, ByVal line109 As String, ByVal line110 As String, ByVal line111 As String, ByVal line112 As String, ByVal line113 As String, ByVal line114 As String, ByVal line115 As String, ByVal line116 As String, ByVal line117 As String, ByVal line118 As String, ByVal line119 As String, ByVal line120 As String, _
+                                  ByVal line121 As String, ByVal line122 As String, ByVal line123 As String, ByVal line124 As String, ByVal line125 As String, ByVal line126 As String, ByVal line127 As String, ByVal line128 As String, ByVal line129 As String, ByVal line130 As String, ByVal line131 As String, ByVal line132 As String, ByVal line133 As String, ByVal line134 As String, ByVal line135 As String, _
+                                  ByVal line136 As String, ByVal line137 As String, ByVal line138 As String, ByVal line139 As String, ByVal line140 As String, ByVal line141 As String, ByVal line142 As String, ByVal line143 As String, ByVal line144 As String, ByVal line145 As String, ByVal line146 As String, ByVal line147 As String, ByVal line148 As String, ByVal line149 As String, ByVal line150 As String) As wbgtParser
+
+
+        ' The argument order must match the constructor exactly. All slots are String, so a
+        ' swapped pair shifts report fields without any compile error.
+        Return New wbgtParser(line1, line2, line3, line4, line5, line6, line7, line8, line9, line10, line11, line12, line13, line14, line15, line16, line17, line18, line19, line20, line21, line22, line23, line24, line25, line26, line27, line28, line29, line30, line31, line32, line33, line34, line35, line36, line37, line38, line39, line40, line41, line42, line43, line44, line45, line46, line47, line48, line49, line50, line51, line52, line53, line54, line55, line56, line57, line58, line59, line60, line61, line62, line63, line64, line65, line66, line67, line68, line69, line70, line71, line72, line73, line74, line75, line76, line77, line78, line79, line80, line81, line82, line83, line84, line85, line86, line87, line88, line89, line90, line91, line92, line93, line94, line95, line96, line97, line98, line99, line100, line101, line102, line103, line104, line105, line106, line107, line108, line109, line110, line111, line112, line113, line114, line115, line116, line117, line118, line119, line120, line121, line122, line123, line124, line125, line126, line127, line128, line129, line130, line131, line132, line133, line134, line135, line136, line137, line138, line139, line140, line141, line142, line143, line144, line145, line146, line147, line148, line149, line150)
+
+
+    End Function
+    ''' <summary>
+    ''' Despite the name, this opens no files. The logfilenameN parameters are the same 150
+    ''' positional strings that ParseLogEntry takes, and they are forwarded unchanged.
+    ''' </summary>
+    Public Function Parse(ByVal logfilename1 As String, ByVal logfilename2 As String, ByVal logfilename3 As String, ByVal logfilename4 As String, ByVal logfilename5 As String, ByVal logfilename6 As String, ByVal logfilename7 As String, ByVal logfilename8 As String, ByVal logfilename9 As String, ByVal logfilename10 As String, ByVal logfilename11 As String, ByVal logfilename12 As String, ByVal logfilename13 As String, ByVal logfilename14 As String, ByVal logfilename15 As String, _
+                          ByVal logfilename16 As String, ByVal logfilename17 As String, ByVal logfilename18 As String, ByVal logfilename19 As String, ByVal logfilename20 As String, ByVal logfilename21 As String, ByVal logfilename22 As String, ByVal logfilename23 As String, ByVal logfilename24 As String, ByVal logfilename25 As String, ByVal logfilename26 As String, ByVal logfilename27 As String, ByVal logfilename28 As String, ByVal logfilename29 As String, ByVal logfilename30 As String, _
+                          ByVal logfilename31 As String, ByVal logfilename32 As String, ByVal logfilename33 As String, ByVal logfilename34 As String, ByVal logfilename35 As String, ByVal logfilename36 As String, ByVal logfilename37 As String, ByVal logfilename38 As String, ByVal logfilename39 As String, ByVal logfilename40 As String, ByVal logfilename41 As String, ByVal logfilename42 As String, ByVal logfilename43 As String, ByVal logfilename44 As String, ByVal logfilename45 As String, _
+                          ByVal logfilename46 As String, ByVal logfilename47 As String, ByVal logfilename48 As String, ByVal logfilename49 As String, ByVal logfilename50 As String, ByVal logfilename51 As String, ByVal logfilename52 As String, ByVal logfilename53 As String, ByVal logfilename54 As String, ByVal logfilename55 As String, ByVal logfilename56 As String, ByVal logfilename57 As String, ByVal logfilename58 As String, ByVal logfilename59 As String, ByVal logfilename60 As String, _
+                          ByVal logfilename61 As String, ByVal logfilename62 As String, ByVal logfilename63 As String, ByVal logfilename64 As String, ByVal logfilename65 As String, ByVal logfilename66 As String, ByVal logfilename67 As String, ByVal logfilename68 As String, ByVal logfilename69 As String, ByVal logfilename70 As String, ByVal logfilename71 As String, ByVal logfilename72 As String, ByVal logfilename73 As String, ByVal logfilename74 As String, ByVal logfilename75 As String, _
+                          ByVal logfilename76 As String, ByVal logfilename77 As String, ByVal logfilename78 As String, ByVal logfilename79 As String, ByVal logfilename80 As String, ByVal logfilename81 As String, ByVal logfilename82 As String, ByVal logfilename83 As String, ByVal logfilename84 As String, ByVal logfilename85 As String, ByVal logfilename86 As String, ByVal logfilename87 As String, ByVal logfilename88 As String, ByVal logfilename89 As String, ByVal logfilename90 As String, _
+                          ByVal logfilename91 As String, ByVal logfilename92 As String, ByVal logfilename93 As String, ByVal logfilename94 As String, ByVal logfilename95 As String, ByVal logfilename96 As String, ByVal logfilename97 As String, ByVal logfilename98 As String, ByVal logfilename99 As String, ByVal logfilename100 As String, ByVal logfilename101 As String, ByVal logfilename102 As String, ByVal logfilename103 As String, ByVal logfilename104 As String, ByVal logfilename105 As String, _
+                          ByVal logfilename106 As String, ByVal logfilename107 As String, ByVal logfilename108 As String, ByVal logfilename109 As String, ByVal logfilename110 As String, ByVal logfilename111 As String, ByVal logfilename112 As String, ByVal logfilename113 As String, ByVal logfilename114 As String, ByVal logfilename115 As String, ByVal logfilename116 As String, ByVal logfilename117 As String, ByVal logfilename118 As String, ByVal logfilename119 As String, ByVal logfilename120 As String, _
+                          ByVal logfilename121 As String, ByVal logfilename122 As String, ByVal logfilename123 As String, ByVal logfilename124 As String, ByVal logfilename125 As String, ByVal logfilename126 As String, ByVal logfilename127 As String, ByVal logfilename128 As String, ByVal logfilename129 As String, ByVal logfilename130 As String, ByVal logfilename131 As String, ByVal logfilename132 As String, ByVal logfilename133 As String, ByVal logfilename134 As String, ByVal logfilename135 As String, _
+                          ByVal logfilename136 As String, ByVal logfilename137 As String, ByVal logfilename138 As String, ByVal logfilename139 As String, ByVal logfilename140 As String, ByVal logfilename141 As String, ByVal logfilename142 As String, ByVal logfilename143 As String, ByVal logfilename144 As String, ByVal logfilename145 As String, ByVal logfilename146 As String, ByVal logfilename147 As String, ByVal logfilename148 As String, ByVal logfilename149 As String, ByVal logfilename150 As String) As List(Of wbgtParser)
+
+
+        ' A new list is built on every call, so callers never share state through it.
+        Dim myList As New List(Of wbgtParser)
+
+        ' Slot N of this method maps straight to slot N of ParseLogEntry. For example,
+        ' logfilename138 lands in line138.
+        Dim aka As wbgtParser = ParseLogEntry(logfilename1, logfilename2, logfilename3, logfilename4, logfilename5, logfilename6, logfilename7, logfilename8, logfilename9, logfilename10, logfilename11, logfilename12, logfilename13, logfilename14, logfilename15, logfilename16, logfilename17, logfilename18, logfilename19, logfilename20, logfilename21, logfilename22, logfilename23, logfilename24, logfilename25, logfilename26, logfilename27, logfilename28, logfilename29, logfilename30, logfilename31, logfilename32, logfilename33, logfilename34, logfilename35, logfilename36, logfilename37, logfilename38, logfilename39, logfilename40, logfilename41, logfilename42, logfilename43, logfilename44, logfilename45, logfilename46, logfilename47, logfilename48, logfilename49, logfilename50, logfilename51, logfilename52, logfilename53, logfilename54, logfilename55, logfilename56, logfilename57, logfilename58, logfilename59, logfilename60, logfilename61, logfilename62, logfilename63, logfilename64, logfilename65, logfilename66, logfilename67, logfilename68, logfilename69, logfilename70, logfilename71, logfilename72, logfilename73, logfilename74, logfilename75, logfilename76, logfilename77, logfilename78, logfilename79, logfilename80, logfilename81, logfilename82, logfilename83, logfilename84, logfilename85, logfilename86, logfilename87, logfilename88, logfilename89, logfilename90, logfilename91, logfilename92, logfilename93, logfilename94, logfilename95, logfilename96, logfilename97, logfilename98, logfilename99, logfilename100, logfilename101, logfilename102, logfilename103, logfilename104, logfilename105, logfilename106, logfilename107, logfilename108, logfilename109, logfilename110, logfilename111, logfilename112, logfilename113, logfilename114, logfilename115, logfilename116, logfilename117, logfilename118, logfilename119, logfilename120, logfilename121, logfilename122, logfilename123, logfilename124, logfilename125, logfilename126, logfilename127, logfilename128, logfilename129, logfilename130, logfilename131, logfilename132, logfilename133, logfilename134, logfilename135, logfilename136, logfilename137, logfilename138, logfilename139, logfilename140, logfilename141, logfilename142, logfilename143, logfilename144, logfilename145, logfilename146, logfilename147, logfilename148, logfilename149, logfilename150)
+        ' Exactly one record is added. The list always has Count = 1, so a caller that loops over
+        ' it sees a single entry per call.
+        myList.Add(aka)
+
+
+        ' The method always returns a list and never Nothing. Any failure in building the record
+        ' comes from the wbgtParser constructor, before this line is reached.
+        Return myList
+
+    End Function
+
+
+    ''' <summary>
+    ''' Shared entry point that puts named report fields into the 150 positional slots. The counts
+    ''' add up as follows. The first four lines cover 8 channel serials, 8 channel labels, 8 probe
+    ''' descriptions and 8 calibration dates, which fill slots 1 to 32. The next line of headings
+    ''' fills slots 33 to 36. The remaining groups then fill the rest: dates and times take 37 to
+    ''' 45, site 46, client 47 to 62, author 63 to 79, sign-off 80 to 85, instrument 86 to 96,
+    ''' probes heading 97, place 98 and 99, clothing 100 to 104, activity 105 to 112, chart 113 to
+    ''' 123, measurements 124 to 132, and results 133 to 137. logFile138 to logFile150 fill slots
+    ''' 138 to 150, and their names match their positions. A new field must take an existing slot,
+    ''' or the slot count must change in all three methods.
+    ''' </summary>
+    Public Shared Function Scrivi(ByVal ValoreSNSondaCh1 As String, ByVal ValoreSNSondaCh2 As String, ByVal ValoreSNSondaCh3 As String, ByVal ValoreSNSondaCh4 As String, ByVal ValoreSNSondaCh5 As String, ByVal ValoreSNSondaCh6 As String, ByVal ValoreSNSondaCh7 As String, ByVal ValoreSNSondaCh8 As String,
+                                  ByVal testoCh1 As String, ByVal testoCh2 As String, ByVal testoCh3 As String, ByVal testoCh4 As String, ByVal testoCh5 As String, ByVal testoCh6 As String, ByVal testoCh7 As String, ByVal testoCh8 As String,
+                                  ByVal ValoreDescrizioneSondaCh1 As String, ByVal ValoreDescrizioneSondaCh2 As String, ByVal ValoreDescrizioneSondaCh3 As String, ByVal ValoreDescrizioneSondaCh4 As String, ByVal ValoreDescrizioneSondaCh5 As String, ByVal ValoreDescrizioneSondaCh6 As String, ByVal ValoreDescrizioneSondaCh7 As String, ByVal ValoreDescrizioneSondaCh8 As String,
+                                  ByVal ValoreDataCalSondaCh1 As String, ByVal ValoreDataCalSondaCh2 As String, ByVal ValoreDataCalSondaCh3 As String, ByVal ValoreDataCalSondaCh4 As String, ByVal ValoreDataCalSondaCh5 As String, ByVal ValoreDataCalSondaCh6 As String, ByVal ValoreDataCalSondaCh7 As String, ByVal ValoreDataCalSondaCh8 As String,
+                                  ByVal testoCanaleIngresso As String, ByVal testoDescrizioneSonde As String, ByVal testoDataCalSonda As String, ByVal testoSNSonda As String,
+                                  ByVal testoDataRilievo As String, ByVal testoDataInizio As String, ByVal ValoreDataInizio As String, ByVal testoOraInizio As String, ByVal ValoreOraInizio As String, ByVal testoDataFine As String, ByVal ValoreDataFine As String, ByVal TestoOraFine As String, ByVal ValoreOraFine As String,
+                                  ByVal testoSedeIndagine As String,
+                                  ByVal testoDittaCliente As String, ByVal ValoreDittaCliente As String, ByVal testoIndirizzoCliente As String, ByVal ValoreIndirizzoCliente As String, ByVal testoCittaCliente As String, ByVal ValoreCittaCliente As String, ByVal testoProvCliente As String, ByVal ValoreProvCliente As String, ByVal testoStatoCliente As String, ByVal ValoreStatoCliente As String, ByVal testoReferenteCliente As String, ByVal ValoreReferenteCliente As String, ByVal testoTelFaxCliente As String, ByVal ValoreTelFaxCliente As String, ByVal testoEmailCliente As String, ByVal ValoreEmailCliente As String,
+                                  ByVal testoAutoreRapporto As String, ByVal testoDittaAutore As String, ByVal ValoreDittaAutore As String, ByVal testoIndirizzoAutore As String, ByVal ValoreIndirizzoAutore As String, ByVal testoCittaAutore As String, ByVal ValoreCittaAutore As String, ByVal testoProvAutore As String, ByVal ValoreProvAutore As String, ByVal testoStatoAutore As String, ByVal ValoreStatoAutore As String, ByVal testoReferenteAutore As String, ByVal ValoreReferenteAutore As String, ByVal testoTelFaxAutore As String, ByVal ValoreTelFaxAutore As String, ByVal testoEmailAutore As String, ByVal ValoreEmailAutore As String,
+                                  ByVal Redatto As String, ByVal DataRedatto As String, ByVal FirmaRedatto As String, ByVal VerificatoApprovato As String, ByVal DataVerificatoApprovato As String, ByVal FirmaVerificatoApprovato As String,
+                                  ByVal testoStrumentazioneUtilizzata As String, ByVal testoCodiceStrumento As String, ByVal ValoreCodiceStrumento As String, ByVal testoVersFirm As String, ByVal ValoreVersFirm As String, ByVal testoDataFirm As String, ByVal ValoreDataFirm As String, ByVal testoSN As String, ByVal ValoreSN As String, ByVal testoCodUtente As String, ByVal ValoreCodUtente As String,
+                                  ByVal testoSondeUtilizzate As String,
+                                  ByVal testoDescrizioneLuogo As String, ByVal ValoreDescrizioneLuogo As String,
+                                  ByVal testoAbbigliamento As String, ByVal testoDescrizioneAbbigliamento As String, ByVal testoIsolamentoAbbilgliamento As String, ByVal ValoreDescrizioneAbbigliamento As String, ByVal ValoreIsolamentoAbbigliamento As String,
+                                  ByVal testoAttivita As String, ByVal testoDescrizioneAttivita As String, ByVal testoEnTermMet As String, ByVal testoMetabolismoEnergetico As String, ByVal ValoreDescrizioneAttivita As String, ByVal ValoreEnTermMetabolicaMet As String, ByVal ValoreEnTermMetabolicaWm2 As String, ByVal ValoreMetabolismoEnergetico As String,
+                                  ByVal testoAndamentoGrafico As String, ByVal testoDataInizioGrafico As String, ByVal ValoreDataInizioGrafico As String, ByVal testoOraInizioGrafico As String, ByVal ValoreOraInizioGrafico As String, ByVal testoDataFineGrafico As String, ByVal ValoreDataFineGrafico As String, ByVal testoOraFineGrafico As String, ByVal ValoreOraFineGrafico As String, ByVal testoFrequenzaAcquisizione As String, ByVal ValoreFrequenzaAcquisizione As String,
+                                  ByVal testoIndicazioniMisure As String, ByVal testoDescrizioneIndicazioniMisure As String, ByVal testoValMedioIndicazioniMisure As String, ByVal testoMisura1 As String, ByVal ValoreMisura1 As String, ByVal testoMisura2 As String, ByVal ValoreMisura2 As String, ByVal testoMisura3 As String, ByVal ValoreMisura3 As String,
+                                  ByVal testoRisultatoGlobale As String, ByVal testoRisultato1 As String, ByVal ValoreRisultato1 As String, ByVal testoRisultato2 As String, ByVal ValoreRisultato2 As String,
+                                   ByVal logFile138 As String, ByVal logFile139 As String, ByVal logFile140 As String, ByVal logFile141 As String, ByVal logFile142 As String, ByVal logFile143 As String, ByVal logFile144 As String, ByVal logFile145 As String, ByVal logFile146 As String, ByVal logFile147 As String, ByVal logFile148 As String, ByVal logFile149 As String, ByVal logFile150 As String) As List(Of wbgtParser)
+
+        ' Parse is an instance method, so a throwaway Var1 is created just to reach it. Var1 holds
+        ' no fields, so nothing carries over between calls.
+        Dim Myvar1 As New Var1
+
+        ' The arguments are listed in the same order as the parameters above, and that order is
+        ' the slot mapping. Keep this list and the parameter list in step line by line. A mismatch
+        ' still compiles, because every value is a String.
+        Return Myvar1.Parse(ValoreSNSondaCh1, ValoreSNSondaCh2, ValoreSNSondaCh3, ValoreSNSondaCh4, ValoreSNSondaCh5, ValoreSNSondaCh6, ValoreSNSondaCh7, ValoreSNSondaCh8,
+                                  testoCh1, testoCh2, testoCh3, testoCh4, testoCh5, testoCh6, testoCh7, testoCh8,
+                                  ValoreDescrizioneSondaCh1, ValoreDescrizioneSondaCh2, ValoreDescrizioneSondaCh3, ValoreDescrizioneSondaCh4, ValoreDescrizioneSondaCh5, ValoreDescrizioneSondaCh6, ValoreDescrizioneSondaCh7, ValoreDescrizioneSondaCh8,
+                                  ValoreDataCalSondaCh1, ValoreDataCalSondaCh2, ValoreDataCalSondaCh3, ValoreDataCalSondaCh4, ValoreDataCalSondaCh5, ValoreDataCalSondaCh6, ValoreDataCalSondaCh7, ValoreDataCalSondaCh8,
+                                  testoCanaleIngresso, testoDescrizioneSonde, testoDataCalSonda, testoSNSonda,
+                                  testoDataRilievo, testoDataInizio, ValoreDataInizio, testoOraInizio, ValoreOraInizio, testoDataFine, ValoreDataFine, TestoOraFine, ValoreOraFine,
+                                  testoSedeIndagine,
+                                  testoDittaCliente, ValoreDittaCliente, testoIndirizzoCliente, ValoreIndirizzoCliente, testoCittaCliente, ValoreCittaCliente, testoProvCliente, ValoreProvCliente, testoStatoCliente, ValoreStatoCliente, testoReferenteCliente, ValoreReferenteCliente, testoTelFaxCliente, ValoreTelFaxCliente, testoEmailCliente, ValoreEmailCliente,
+                                  testoAutoreRapporto, testoDittaAutore, ValoreDittaAutore, testoIndirizzoAutore, ValoreIndirizzoAutore, testoCittaAutore, ValoreCittaAutore, testoProvAutore, ValoreProvAutore, testoStatoAutore, ValoreStatoAutore, testoReferenteAutore, ValoreReferenteAutore, testoTelFaxAutore, ValoreTelFaxAutore, testoEmailAutore, ValoreEmailAutore,
+                                  Redatto, DataRedatto, FirmaRedatto, VerificatoApprovato, DataVerificatoApprovato, FirmaVerificatoApprovato,
+                                  testoStrumentazioneUtilizzata, testoCodiceStrumento, ValoreCodiceStrumento, testoVersFirm, ValoreVersFirm, testoDataFirm, ValoreDataFirm, testoSN, ValoreSN, testoCodUtente, ValoreCodUtente,
+                                  testoSondeUtilizzate,
+                                  testoDescrizioneLuogo, ValoreDescrizioneLuogo,
+                                  testoAbbigliamento, testoDescrizioneAbbigliamento, testoIsolamentoAbbilgliamento, ValoreDescrizioneAbbigliamento, ValoreIsolamentoAbbigliamento,
+                                  testoAttivita, testoDescrizioneAttivita, testoEnTermMet, testoMetabolismoEnergetico, ValoreDescrizioneAttivita, ValoreEnTermMetabolicaMet, ValoreEnTermMetabolicaWm2, ValoreMetabolismoEnergetico,
+                                  testoAndamentoGrafico, testoDataInizioGrafico, ValoreDataInizioGrafico, testoOraInizioGrafico, ValoreOraInizioGrafico, testoDataFineGrafico, ValoreDataFineGrafico, testoOraFineGrafico, ValoreOraFineGrafico, testoFrequenzaAcquisizione, ValoreFrequenzaAcquisizione,
+                                  testoIndicazioniMisure, testoDescrizioneIndicazioniMisure, testoValMedioIndicazioniMisure, testoMisura1, ValoreMisura1, testoMisura2, ValoreMisura2, testoMisura3, ValoreMisura3,
+                                  testoRisultatoGlobale, testoRisultato1, ValoreRisultato1, testoRisultato2, ValoreRisultato2,
+                                 logFile138, logFile139, logFile140, logFile141, logFile142, logFile143, logFile144, logFile145, logFile146, logFile147, logFile148, logFile149, logFile150)
+
+    End Function
+
+End Class
