@@ -195,7 +195,7 @@ Module Module1
                 TXT_LB(14) = "Verbinden..."
                 TXT_LB(15) = "Browse..."
                 TXT_LB(16) = "Zur Anforderung des uploading, Taste drücken"
-                TXT_LB(17) = "Upload gescheitert"
+                TXT_LB(17) = "Upload anfordern"
                 TXT_LB(18) = "Start"
                 TXT_LB(19) = "Weiter drücken"
                 TXT_LB(20) = "Zum Starten des uploading, Taste drücken"

@@ -168,8 +168,8 @@ avanti1:
         If (src > len) Then
             src = len
         Else
-            For i As Integer = 0 To len
-                xbuff(i) = 0
+            For i As Integer = 3 To len + 2
+                xbuff(i) = CTRLZ
             Next
         End If
 
@@ -177,7 +177,7 @@ avanti1:
         ' through to the EOT step.
         If (src >= 0) Then
             If (src = 0) Then
-                Return (0)
+                GoTo Fine
             Else
                 For i As Integer = 0 To src - 1
                     ' Asc turns each character into one byte, so fileReader must hold one
