@@ -1,12 +1,13 @@
 Imports System.IO
 Imports System.Diagnostics
-Imports PdfSharp
-Imports PdfSharp.Drawing
-Imports PdfSharp.Pdf
-Imports MigraDoc
-Imports MigraDoc.DocumentObjectModel
-Imports MigraDoc.DocumentObjectModel.Tables
-Imports MigraDoc.Rendering
+Imports PdfSharpCore
+Imports PdfSharpCore.Drawing
+Imports PdfSharpCore.Pdf
+Imports MigraDocCore
+Imports MigraDocCore.DocumentObjectModel
+Imports MigraDocCore.DocumentObjectModel.Tables
+Imports MigraDocCore.Rendering
+Imports MigraDocCore.DocumentObjectModel.MigraDoc.DocumentObjectModel.Shapes
 
 Public Class DocumentPreview
     ''' <summary>
@@ -79,6 +80,7 @@ Public Class DocumentPreview
 
         ' FileNameLogo is whatever CaricaLogo or the logo button last set.
         Variabili.path_logo_report = Variabili.directoryuser & "\" & Variabili.FileNameLogo
+        ImageSource.ImageSourceImpl = New PdfSharpCore.Utils.ImageSharpImageSource(Of SixLabors.ImageSharp.PixelFormats.Rgba32)()
 
         Dim myDocument As Document = New Document
         Dim myParagraph As Paragraph
@@ -147,7 +149,7 @@ Public Class DocumentPreview
         cellx.Borders.Visible = True
         cellx.Borders.Width = 0.2
 
-        Dim imagex As Shapes.Image = cellx.AddImage(Variabili.path_logo_report)
+        Dim imagex As Shapes.Image = cellx.AddImage(ImageSource.FromFile(Variabili.path_logo_report))
         ' The logo is stretched to 58 mm by 23 mm, ignoring its own proportions. This matches the
         ' StretchImage preview box, whose 140 by 56 pixels is the same 2.5 ratio as the 60 mm by
         ' 24 mm cell.
@@ -371,7 +373,7 @@ Public Class DocumentPreview
         ' The three charts are read from bitmap files in directoryuser, so they must already be
         ' saved there before printing.
         Dim image_wtb = New Shapes.Image
-        image_wtb = mySection.AddImage(Variabili.directoryuser & "\tre.bmp")
+        image_wtb = mySection.AddImage(ImageSource.FromFile(Variabili.directoryuser & "\tre.bmp"))
         ' At 177 mm wide, each chart fits inside the 180 mm text width. The locked aspect ratio
         ' makes the height follow the width.
         image_wtb.Width = "177mm"
@@ -380,14 +382,14 @@ Public Class DocumentPreview
         mySection.AddPageBreak()
 
         Dim image_swp = New Shapes.Image
-        image_swp = mySection.AddImage(Variabili.directoryuser & "\swp.bmp")
+        image_swp = mySection.AddImage(ImageSource.FromFile(Variabili.directoryuser & "\swp.bmp"))
         image_swp.Width = "177mm"
         image_swp.LockAspectRatio = True
 
         mySection.AddPageBreak()
 
         Dim image_wloss = New Shapes.Image
-        image_wloss = mySection.AddImage(Variabili.directoryuser & "\waterloss.bmp")
+        image_wloss = mySection.AddImage(ImageSource.FromFile(Variabili.directoryuser & "\waterloss.bmp"))
         image_wloss.Width = "177mm"
         image_wloss.LockAspectRatio = True
 
@@ -471,7 +473,7 @@ Public Class DocumentPreview
                 ' argument unchanged, so NomePdf is the chosen file.
                 NomePdf = System.IO.Path.Combine(Variabili.directoryuser, nome_salvataggio)
 
-                Dim renderer As PdfDocumentRenderer = New PdfDocumentRenderer(False, PdfFontEmbedding.Default)
+                Dim renderer As PdfDocumentRenderer = New PdfDocumentRenderer(False)
                 renderer.Document = myDocument
                 renderer.RenderDocument()
                 renderer.PdfDocument.Save(NomePdf)
@@ -528,13 +530,13 @@ Public Class DocumentPreview
             Try
                 Variabili.FileNameLogo = OpenFileDialog1.SafeFileName
 
-                Dim fs As New System.IO.FileStream(Variabili.directoryuser & "\" & OpenFileDialog1.SafeFileName, IO.FileMode.Open, IO.FileAccess.Read)
+                Dim fs As New System.IO.FileStream(Variabili.directoryuser & "\" & OpenFileDialog1.SafeFileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
                 PictureBox1B_0.Image = System.Drawing.Image.FromStream(fs)
                 fs.Close()
             Catch ex As Exception
                 ' If the chosen image cannot be opened, white.png is used instead.
                 Variabili.FileNameLogo = "white.png"
-                Dim fs As New System.IO.FileStream(Variabili.directoryuser & "\white.png", IO.FileMode.Open, IO.FileAccess.Read)
+                Dim fs As New System.IO.FileStream(Variabili.directoryuser & "\white.png", System.IO.FileMode.Open, System.IO.FileAccess.Read)
                 PictureBox1B_0.Image = System.Drawing.Image.FromStream(fs)
                 fs.Close()
             End Try
@@ -567,7 +569,7 @@ Public Class DocumentPreview
             Variabili.FileNameLogo = "white.png"
         End Try
 
-        Dim fs As New System.IO.FileStream(Variabili.directoryuser & "\" & Variabili.FileNameLogo, IO.FileMode.Open, IO.FileAccess.Read)
+        Dim fs As New System.IO.FileStream(Variabili.directoryuser & "\" & Variabili.FileNameLogo, System.IO.FileMode.Open, System.IO.FileAccess.Read)
         picLogo.Image = System.Drawing.Image.FromStream(fs)
         fs.Close()
     End Sub

@@ -134,7 +134,7 @@ Partial Public Class Form1
             System.IO.Directory.CreateDirectory(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\" & "phs_model")
         End If
         ' Must be set before the Copiafile calls below, which build every target path from it.
-        directoryuser = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\" & "phs_model"
+        directoryuser = System.IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, "phs_model")
 
         'copia file all'interno della directory utente
         Copiafile("white.png")

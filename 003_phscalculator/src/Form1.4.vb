@@ -75,7 +75,7 @@ Partial Public Class Form1
         ' runs 1, 2, 3 and so on, row by row.
         myPane.XAxis.Scale.Max = cont_end
 
-        myCurve = myPane.AddCurve("", list, Color.Red, SymbolType.Empty)
+        myCurve = myPane.AddCurve("", list, Color.Red, SymbolType.None)
 
         myPane.XAxis.Type = AxisType.Linear
 
