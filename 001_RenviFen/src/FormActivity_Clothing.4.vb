@@ -361,7 +361,7 @@ Partial Public Class FormActivity_Clothing
             ' nodes carry fabric details.
             If NodoAttivo.Text = Tabella_Conf_VestB2(i).Descrizione Then
                 '' SKIP
-                PictureBox1.Image = System.Drawing.Image.FromFile((My.Application.Info.DirectoryPath) & "\RenviFen\Microclima\" & "B0_0" & ".bmp")
+                PictureBox1.Image = System.Drawing.Image.FromFile(((My.Application.Info.DirectoryPath) & "\RenviFen\Microclima\" & "B0_0" & ".bmp").Replace("\"c, IO.Path.DirectorySeparatorChar))
 
                 Exit Sub
             End If
@@ -391,7 +391,7 @@ Partial Public Class FormActivity_Clothing
 
         Label3.Text += ": " + Tabella_Conf_VestB2Val(ct2).Val4 + " %"
 
-        PictureBox1.Image = System.Drawing.Image.FromFile((My.Application.Info.DirectoryPath) & "\RenviFen\Microclima\" & Tabella_Conf_VestB2Val(ct2).Val2 & ".bmp")
+        PictureBox1.Image = System.Drawing.Image.FromFile(((My.Application.Info.DirectoryPath) & "\RenviFen\Microclima\" & Tabella_Conf_VestB2Val(ct2).Val2 & ".bmp").Replace("\"c, IO.Path.DirectorySeparatorChar))
         Label7.Text += ": " + Tabella_Conf_VestB2Val(ct2).Val1 + " CLO"
 
         For i = 0 To DIM_VESTB3 - 1
@@ -761,7 +761,7 @@ Fine:
         Next
         ' The placeholder bitmap must exist under the application folder. Image.FromFile throws
         ' otherwise, and nothing here catches it.
-        PictureBox1.Image = System.Drawing.Image.FromFile((My.Application.Info.DirectoryPath) & "\RenviFen\Microclima\" & "B0_0" & ".bmp")
+        PictureBox1.Image = System.Drawing.Image.FromFile(((My.Application.Info.DirectoryPath) & "\RenviFen\Microclima\" & "B0_0" & ".bmp").Replace("\"c, IO.Path.DirectorySeparatorChar))
 
         ParametroCorrettivoAbbigliamento = 0
         DescrizioneParametroCorrettivoAbbigliamento = ""

@@ -1,7 +1,6 @@
 Imports System.ComponentModel
 Imports System.Data.OleDb
 Imports System.Runtime.InteropServices
-Imports ZedGraph
 
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _

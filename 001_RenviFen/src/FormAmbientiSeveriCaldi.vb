@@ -61,9 +61,9 @@ Public Class FormAmbientiSeveriCaldi
         'Ambiente
         Label_12.Text = Dizionario.StringaTesto(3375) 'Vestiti:
         Label_6.Text = Dizionario.StringaTesto(3376) 'Attività:
-        Label_4.Text = Dizionario_1.TXT_LABEL(1008)
+        Label_4.Text = Dizionario.TXT_LABEL(1008)
         L_12.Text = Dizionario.StringaTesto(123).Trim() & " (" & Dizionario.StringaTesto(85).Trim() & ")"
-        Label_13.Text = Dizionario_1.TXT_LABEL(1062)
+        Label_13.Text = Dizionario.TXT_LABEL(1062)
         L_14.Text = Dizionario.StringaTesto(124) & " (" & Dizionario.StringaTesto(81) & ")"
 
         caricaDatiSoggetto()
@@ -989,7 +989,7 @@ Public Class FormAmbientiSeveriCaldi
     ''' <summary>
     ''' Two uppercase hex digits per byte, so a 20-byte SHA-1 gives 40 characters.
     ''' </summary>
-    Private Function ByteArrayToString(arrInput() As Byte) As String
+    Private Shared Function ByteArrayToString(arrInput() As Byte) As String
         Dim sb As New System.Text.StringBuilder(arrInput.Length)
         For i As Integer = 0 To arrInput.Length - 1
             sb.Append(arrInput(i).ToString("X2"))
@@ -997,7 +997,7 @@ Public Class FormAmbientiSeveriCaldi
         Return sb.ToString()
     End Function
 
-    Public Function ComputeSHA1(ByVal str As String) As String
+    Public Shared Function ComputeSHA1(ByVal str As String) As String
         ' The ASCII bytes are hashed, so a reader must encode the line the same way.
         Dim buffer() As Byte = System.Text.Encoding.ASCII.GetBytes(str)
         Dim hash() As Byte = New System.Security.Cryptography.SHA1CryptoServiceProvider().ComputeHash(buffer)

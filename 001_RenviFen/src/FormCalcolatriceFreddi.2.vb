@@ -6,7 +6,7 @@ Partial Public Class FormCalcolatriceFreddi
     ''' This sets the defaults, bounds, translated texts and unit lists for the three calculators.
     ''' It then runs a first calculation and, if requested, opens the work file.
     ''' </summary>
-    Private Sub FormCalcolatriceFreddi_Load(sender As Object, e As EventArgs)
+    Private Sub FormCalcolatriceFreddi_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
         ' The title is made of two translated strings joined by ": ".

@@ -11,7 +11,6 @@ Partial Public Class FormCalcolatriceFreddi
     Inherits System.Windows.Forms.Form
 
 #Region "Variebili FromCalcolatriceFreddi"
-    Private Const rhmax As Double = 100.0
 
 #End Region 'Variabili
 
@@ -39,7 +38,7 @@ Partial Public Class FormCalcolatriceFreddi
                         ta_IREQ.ValDisplay = Arrotonda(ta_IREQ.ValMeas, 1)
                         ta_IREQ.Unit = 0
                     Case CbUm_Ta_IREQ.Items(1)
-                        ta_IREQ.ValDisplay = Arrotonda(Fahrenheit_to_Celsius(ta_IREQ.ValMeas), 1)
+                        ta_IREQ.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(ta_IREQ.ValMeas), 1)
                         ta_IREQ.Unit = 1
                 End Select
                 tr_IREQ.ValMeas = values(3)
@@ -49,7 +48,7 @@ Partial Public Class FormCalcolatriceFreddi
                         tr_IREQ.ValDisplay = Arrotonda(tr_IREQ.ValMeas, 1)
                         tr_IREQ.Unit = 0
                     Case CbUm_Tmr_IREQ.Items(1)
-                        tr_IREQ.ValDisplay = Arrotonda(Fahrenheit_to_Celsius(tr_IREQ.ValMeas), 1)
+                        tr_IREQ.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(tr_IREQ.ValMeas), 1)
                         tr_IREQ.Unit = 1
                 End Select
                 rh_IREQ.ValMeas = values(5)
@@ -87,15 +86,13 @@ Partial Public Class FormCalcolatriceFreddi
                     Case CbUm_Va_IREQ.Items(8)
                         va_IREQ.ValDisplay = va_IREQ.ValMeas * 2.2369363
                         va_IREQ.Unit = 8
-                    ' From Items(10) on, Unit is one less than the item index, so code that reads
-                    ' Unit must not use it as the combo index.
-                    Case CbUm_Va_IREQ.Items(10)
+                    Case CbUm_Va_IREQ.Items(9)
                         va_IREQ.ValDisplay = va_IREQ.ValMeas * 3600.0
                         va_IREQ.Unit = 9
-                    Case CbUm_Va_IREQ.Items(11)
+                    Case CbUm_Va_IREQ.Items(10)
                         va_IREQ.ValDisplay = va_IREQ.ValMeas * 60.0
                         va_IREQ.Unit = 10
-                    Case CbUm_Va_IREQ.Items(12)
+                    Case CbUm_Va_IREQ.Items(11)
                         va_IREQ.ValDisplay = va_IREQ.ValMeas * 1.0936133
                         va_IREQ.Unit = 11
                 End Select
@@ -134,7 +131,7 @@ Partial Public Class FormCalcolatriceFreddi
                         ta_RT.ValDisplay = Arrotonda(ta_RT.ValMeas, 1)
                         ta_RT.Unit = 0
                     Case CbUm_Ta_RT.Items(1)
-                        ta_RT.ValDisplay = Arrotonda(Fahrenheit_to_Celsius(ta_RT.ValMeas), 1)
+                        ta_RT.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(ta_RT.ValMeas), 1)
                         ta_RT.Unit = 1
                 End Select
                 tr_RT.ValMeas = values(14)
@@ -144,7 +141,7 @@ Partial Public Class FormCalcolatriceFreddi
                         tr_RT.ValDisplay = Arrotonda(tr_RT.ValMeas, 1)
                         tr_RT.Unit = 0
                     Case CbUm_Tmr_RT.Items(1)
-                        tr_RT.ValDisplay = Arrotonda(Fahrenheit_to_Celsius(tr_RT.ValMeas), 1)
+                        tr_RT.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(tr_RT.ValMeas), 1)
                         tr_RT.Unit = 1
                 End Select
                 rh_RT.ValMeas = values(16)
@@ -178,13 +175,13 @@ Partial Public Class FormCalcolatriceFreddi
                     Case CbUm_Va_RT.Items(8)
                         va_RT.ValDisplay = va_RT.ValMeas * 2.2369363
                         va_RT.Unit = 8
-                    Case CbUm_Va_RT.Items(10)
+                    Case CbUm_Va_RT.Items(9)
                         va_RT.ValDisplay = va_RT.ValMeas * 3600.0
                         va_RT.Unit = 9
-                    Case CbUm_Va_RT.Items(11)
+                    Case CbUm_Va_RT.Items(10)
                         va_RT.ValDisplay = va_RT.ValMeas * 60.0
                         va_RT.Unit = 10
-                    Case CbUm_Va_RT.Items(12)
+                    Case CbUm_Va_RT.Items(11)
                         va_RT.ValDisplay = va_RT.ValMeas * 1.0936133
                         va_RT.Unit = 11
                 End Select
@@ -218,7 +215,7 @@ Partial Public Class FormCalcolatriceFreddi
                         ta_twc.ValDisplay = Arrotonda(ta_twc.ValMeas, 1)
                         ta_twc.Unit = 0
                     Case CbUm_Ta_twc.Items(1)
-                        ta_twc.ValDisplay = Arrotonda(Fahrenheit_to_Celsius(ta_twc.ValMeas), 1)
+                        ta_twc.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(ta_twc.ValMeas), 1)
                         ta_twc.Unit = 1
                 End Select
                 va_twc.ValMeas = values(25)
@@ -251,13 +248,13 @@ Partial Public Class FormCalcolatriceFreddi
                     Case CbUm_Va_twc.Items(8)
                         va_twc.ValDisplay = va_twc.ValMeas * 2.2369363
                         va_twc.Unit = 8
-                    Case CbUm_Va_twc.Items(10)
+                    Case CbUm_Va_twc.Items(9)
                         va_twc.ValDisplay = va_twc.ValMeas * 3600.0
                         va_twc.Unit = 9
-                    Case CbUm_Va_twc.Items(11)
+                    Case CbUm_Va_twc.Items(10)
                         va_twc.ValDisplay = va_twc.ValMeas * 60.0
                         va_twc.Unit = 10
-                    Case CbUm_Va_twc.Items(12)
+                    Case CbUm_Va_twc.Items(11)
                         va_twc.ValDisplay = va_twc.ValMeas * 1.0936133
                         va_twc.Unit = 11
                 End Select
@@ -296,7 +293,7 @@ Partial Public Class FormCalcolatriceFreddi
 
     End Sub
 
-    Private Sub ToolStripButton5_Click_1(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton5_Click_1(sender As Object, e As EventArgs) Handles ToolStripButton5.Click
         Me.Close()
     End Sub
 
@@ -338,7 +335,7 @@ Partial Public Class FormCalcolatriceFreddi
     ''' <summary>
     ''' Both buttons run Ricalcola first, then rebuild var_app and rerun the three calculations.
     ''' </summary>
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button1.Click, Button2.Click
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button1.Click, Button2.Click, Button3.Click
         Ricalcola()
         AggiornaValori()
     End Sub

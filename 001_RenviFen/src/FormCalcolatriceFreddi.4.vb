@@ -535,42 +535,7 @@ Partial Public Class FormCalcolatriceFreddi
         End Try
     End Function
 
-    ''' <summary>
-    ''' The index order must match what CalcIREQ, CalcRT, CalcRT_1 and CalcWCI read: 0 Ta, 1 Tr, 2
-    ''' rh, 3 va, 4 clothing, 5 activity.
-    ''' </summary>
-    Private Sub Button5_Click(sender As Object, e As EventArgs)
-        Variabili.var_app(0) = ta_IREQ.ValMeas
-        Variabili.var_app(1) = tr_IREQ.ValMeas
-        Variabili.var_app(2) = rh_IREQ.ValMeas
-        Variabili.var_app(3) = va_IREQ.ValMeas
-        Variabili.var_app(4) = vest_IREQ.ValMeas
-        Variabili.var_app(5) = activ_IREQ.ValMeas
-        FormDLEcalc.Show()
-    End Sub
-    Private Sub Button4_Click(sender As Object, e As EventArgs)
-
-        Variabili.var_app(0) = ta_IREQ.ValMeas
-        Variabili.var_app(1) = tr_IREQ.ValMeas
-        Variabili.var_app(2) = rh_IREQ.ValMeas
-        Variabili.var_app(3) = va_IREQ.ValMeas
-        Variabili.var_app(4) = vest_IREQ.ValMeas
-        Variabili.var_app(5) = activ_IREQ.ValMeas
-        FormRTcalc.Show()
-
-    End Sub
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
-
-        Variabili.var_app(0) = ta_IREQ.ValMeas
-        Variabili.var_app(1) = tr_IREQ.ValMeas
-        Variabili.var_app(2) = rh_IREQ.ValMeas
-        Variabili.var_app(3) = va_IREQ.ValMeas
-        Variabili.var_app(4) = vest_IREQ.ValMeas
-        Variabili.var_app(5) = activ_IREQ.ValMeas
-        FormWCIcalc.Show()
-
-    End Sub
-    Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
 
 
         Dim mystr As String
@@ -643,10 +608,10 @@ Partial Public Class FormCalcolatriceFreddi
 
 
     End Sub
-    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles ToolStripButton2.Click
         ApriFile()
     End Sub
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
 
         ' While fg_AggiornaValori is set, the three buttons alternate between red and gray on
         ' every tick. Otherwise they are held gray.

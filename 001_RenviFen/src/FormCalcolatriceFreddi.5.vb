@@ -194,10 +194,10 @@ Partial Public Class FormCalcolatriceFreddi
     End Sub
 
     ''' <summary>
-    ''' All eight boxes share this handler. A key flagged in KeyDown is dropped. Otherwise both '.'
+    ''' All the boxes share this handler. A key flagged in KeyDown is dropped. Otherwise both '.'
     ''' and ',' are turned into SeparatoreDecimale, so either key inserts the same separator.
     ''' </summary>
-    Private Sub TextBox8_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tb_Ta_RT.KeyPress, Tb_Tmr_RT.KeyPress, Tb_Va_RT.KeyPress, Tb_Rh_RT.KeyPress, Tb_Met_RT.KeyPress, Tb_Clo_RT.KeyPress, Tb_Ta_twc.KeyPress, Tb_Va_twc.KeyPress
+    Private Sub TextBox8_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Tb_Ta_RT.KeyPress, Tb_Tmr_RT.KeyPress, Tb_Va_RT.KeyPress, Tb_Rh_RT.KeyPress, Tb_Met_RT.KeyPress, Tb_Clo_RT.KeyPress, Tb_Ta_twc.KeyPress, Tb_Va_twc.KeyPress, Tb_Ta_IREQ.KeyPress, Tb_Tmr_IREQ.KeyPress, Cb_Rh_IREQ.KeyPress, Tb_Va_IREQ.KeyPress, Tb_Clo_IREQ.KeyPress, Tb_Met_IREQ.KeyPress
         If nonNumberEntered = True Then
             e.Handled = True
         Else
@@ -376,7 +376,7 @@ Partial Public Class FormCalcolatriceFreddi
             Case 0
                 ta_twc.ValMeas = ta_twc.ValDisplay
             Case 1
-                ta_twc.ValMeas = Celsius_to_Fahrenheit(ta_twc.ValDisplay)
+                ta_twc.ValMeas = Fahrenheit_to_Celsius(ta_twc.ValDisplay)
         End Select
         ta_twc.ValDisplay = Arrotonda(ta_twc.ValDisplay, 1)
         ' Setting Text raises TextChanged when the text differs. That handler recomputes ValMeas
@@ -391,7 +391,7 @@ Partial Public Class FormCalcolatriceFreddi
             Case 0
                 ta_RT.ValMeas = ta_RT.ValDisplay
             Case 1
-                ta_RT.ValMeas = Celsius_to_Fahrenheit(ta_RT.ValDisplay)
+                ta_RT.ValMeas = Fahrenheit_to_Celsius(ta_RT.ValDisplay)
         End Select
         ta_RT.ValDisplay = Arrotonda(ta_RT.ValDisplay, 1)
         Tb_Ta_RT.Text = ta_RT.ValDisplay
@@ -404,7 +404,7 @@ Partial Public Class FormCalcolatriceFreddi
             Case 0
                 tr_RT.ValMeas = tr_RT.ValDisplay
             Case 1
-                tr_RT.ValMeas = Celsius_to_Fahrenheit(tr_RT.ValDisplay)
+                tr_RT.ValMeas = Fahrenheit_to_Celsius(tr_RT.ValDisplay)
         End Select
         tr_RT.ValDisplay = Arrotonda(tr_RT.ValDisplay, 1)
         Tb_Tmr_RT.Text = tr_RT.ValDisplay
@@ -649,15 +649,6 @@ Partial Public Class FormCalcolatriceFreddi
     ' Variables
 
     'Constants
-    ''' <summary>
-    ''' Top air speed in unit 0. The per-unit Max literals in ComboBox11_SelectedIndexChanged are
-    ''' this value times each factor, so changing it means changing those literals too.
-    ''' </summary>
-    Private Const vamax As Double = 50.0
-    ''' <summary>
-    ''' Divisor from TrackBar Value to displayed value for every trackbar, not a limit on activity.
-    ''' </summary>
-    Private Const activmax As Double = 10.0
 
 #End Region
 

@@ -3,9 +3,6 @@ Partial Public Class FormCalcolatriceFreddi
 
 
 #Region "Public Declarations N.B.Private Declarations"
-	Private Const rhmax As Double = 100
-	Private Const vamax As Double = 50
-	Private Const activmax As Double = 10
 
 #End Region
 

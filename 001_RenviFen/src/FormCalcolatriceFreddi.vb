@@ -2,7 +2,6 @@ Imports MySql.Data.MySqlClient
 Imports System.IO
 Imports System.Threading
 Imports System.Drawing.Printing
-Imports Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FormCalcolatriceFreddi
@@ -201,7 +200,7 @@ Partial Public Class FormCalcolatriceFreddi
     Private fg_blink As Boolean
     Private flag_Calcolo_severo As Boolean
 
-    Private StrigaRiconoscimento As String
+    Private StrigaRiconoscimento As String = "Calc_FREDDI"
     Private testo As String
     Private strFileName As String
 

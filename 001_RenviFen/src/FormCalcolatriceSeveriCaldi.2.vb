@@ -28,16 +28,6 @@ Partial Public Class FormCalcolatriceSeveriCaldi
     Private nonNumberEntered As Boolean
 
     ''' <summary>
-    ''' Upper limits in °C and met, and the lower clothing limit in clo. activmax also divides every
-    ''' slider value except TrackBar3, and trmax is the factor 100 of air speed unit 1, so changing
-    ''' either one also rescales those.
-    ''' </summary>
-    Const tamax As Double = 70
-    Const trmax As Double = 100
-    Const activmax As Double = 10
-    Const vestmin As Double = 0.3
-
-    ''' <summary>
     ''' ValMeas holds the value in unit 0 of its combo box. ValDisplay, Min and Max are in the unit
     ''' currently selected, so all three must be recomputed together whenever Unit changes.
     ''' </summary>

@@ -8,7 +8,7 @@ Partial Public Class FormCalcolatriceSeveriCaldi
     ''' The first line of a saved file must equal this text exactly, or ApriFileAuto rejects the
     ''' file with message 480 and changes nothing.
     ''' </summary>
-    Private StrigaRiconoscimento As String
+    Private StrigaRiconoscimento As String = "Calc_SEVERICALDI"
 
     ''' <summary>
     ''' Upper input limits, copied into the Max of each measure during Load; vestmin is the lower
@@ -186,7 +186,7 @@ Partial Public Class FormCalcolatriceSeveriCaldi
 
         ' scrivi_tabella writes rows 0 to 13, so the grid must hold at least 14 rows by this
         ' point.
-        DataGridView1.Rows.Add(13)
+        DataGridView1.Rows.Add(14)
         scrivi_tabella()
         AggiornaDatiInput()
 

@@ -7,6 +7,7 @@ Partial Public Class FormCalcolatriceSeveriCaldi
     Private strFileName As String
     Dim objStreamToPrint As StreamReader
     Dim objPrintFont As Font
+    Dim testo As String
 
     'Salvataggio della configurazione' presente all'apertura
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click

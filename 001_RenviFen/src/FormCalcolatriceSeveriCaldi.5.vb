@@ -9,7 +9,6 @@ Imports System.Runtime
 Imports System.Runtime.InteropServices
 Imports System.Globalization 'X CULTURE 
 Imports System.Threading.Thread
-Imports DundasWinGauge
 Imports System.Security.Cryptography
 Imports System.Windows.Forms.VisualStyles.VisualStyleElement
 Imports System.ServiceProcess

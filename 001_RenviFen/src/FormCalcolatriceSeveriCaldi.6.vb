@@ -1,4 +1,3 @@
-Imports DundasWinGauge
 Partial Public Class FormCalcolatriceSeveriCaldi
     Inherits System.Windows.Forms.Form
 

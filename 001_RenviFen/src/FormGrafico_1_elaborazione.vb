@@ -509,7 +509,7 @@ Public Class FormGrafico_1_elaborazione
     ''' and replaced with the matching entry of the string table. A caption not listed here keeps
     ''' its English text.
     ''' </summary>
-    Private Sub ZedGraphControl1_ContextMenuBuilder(ByVal sender As ZedGraph.ZedGraphControl, ByVal menuStrip As System.Windows.Forms.ContextMenuStrip, ByVal mousePt As System.Drawing.Point) Handles ZedGraphControl1.ContextMenuBuilder
+    Private Sub ZedGraphControl1_ContextMenuBuilder(ByVal sender As ZedGraph.ZedGraphControl, ByVal menuStrip As System.Windows.Forms.ContextMenuStrip, ByVal mousePt As System.Drawing.Point, ByVal objState As ZedGraph.ZedGraphControl.ContextMenuObjectState) Handles ZedGraphControl1.ContextMenuBuilder
         Dim item As ToolStripMenuItem
         For Each item In menuStrip.Items
             Dim str As String = item.Text

@@ -537,7 +537,7 @@ Public Class FormGrafico_2_elaborazione
     ''' English text and renamed through StringaTesto, so any item whose text does not match here
     ''' stays in English.
     ''' </summary>
-    Private Sub ZedGraphControl1_ContextMenuBuilder(ByVal sender As ZedGraph.ZedGraphControl, ByVal menuStrip As System.Windows.Forms.ContextMenuStrip, ByVal mousePt As System.Drawing.Point) Handles ZedGraphControl1.ContextMenuBuilder
+    Private Sub ZedGraphControl1_ContextMenuBuilder(ByVal sender As ZedGraph.ZedGraphControl, ByVal menuStrip As System.Windows.Forms.ContextMenuStrip, ByVal mousePt As System.Drawing.Point, ByVal objState As ZedGraph.ZedGraphControl.ContextMenuObjectState) Handles ZedGraphControl1.ContextMenuBuilder
         Dim myMenuItem As ToolStripMenuItem
         Dim MyMenu As String
 

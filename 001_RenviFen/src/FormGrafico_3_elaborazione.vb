@@ -517,7 +517,7 @@ Public Class FormGrafico_3_elaborazione
     ''' item whose caption does not match is left as it is. The comparisons use the caption saved
     ''' before renaming, so each item is renamed at most once.
     ''' </summary>
-    Private Sub ZedGraphControl1_ContextMenuBuilder(ByVal sender As ZedGraph.ZedGraphControl, ByVal menuStrip As System.Windows.Forms.ContextMenuStrip, ByVal mousePt As System.Drawing.Point) Handles ZedGraphControl1.ContextMenuBuilder
+    Private Sub ZedGraphControl1_ContextMenuBuilder(ByVal sender As ZedGraph.ZedGraphControl, ByVal menuStrip As System.Windows.Forms.ContextMenuStrip, ByVal mousePt As System.Drawing.Point, ByVal objState As ZedGraph.ZedGraphControl.ContextMenuObjectState) Handles ZedGraphControl1.ContextMenuBuilder
         Dim menuItem As ToolStripMenuItem
         For Each menuItem In menuStrip.Items
             Dim stringa As String

@@ -1,4 +1,3 @@
-Imports Microsoft.VisualBasic.PowerPacks.Vs
 Imports MySql.Data.MySqlClient
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _

@@ -118,7 +118,7 @@ Public Class FormSplit
                     monostring = fileContent.Replace(StrCrc32, "")
                     Dim Monostring2 As String = monostring
                     Monostring2 = Monostring2.Replace(strEnd, "")
-                    Result_crc = ComputeSHA1(monostring)
+                    Result_crc = FormAmbientiSeveriCaldi.ComputeSHA1(monostring)
 
                     result = String.Equals(StrCrc32, Result_crc)
                     If result = False Then

@@ -27,9 +27,7 @@ Imports System.Xml.XPath
 Imports System.Xml.Serialization
 
 Imports CrystalDecisions
-Imports CrystalDecisions.ReportSource
 Imports CrystalDecisions.CrystalReports.Engine
-Imports CrystalDecisions.ReportSource.ReportDocument
 Imports CrystalDecisions.Shared
 
 Imports RenviFen.Variabili

@@ -7,7 +7,7 @@ Partial Public Class MDIParent1
     ''' Signalled by DoLoadLv once every item in Lv1 has its icon. LoadLV1Images resets it before
     ''' each load starts, so a wait on it covers only the latest load.
     ''' </summary>
-    Private Shared Event1 As Threading.ManualResetEvent
+    Private Shared Event1 As New Threading.ManualResetEvent(True)
     Private Sub LoadLV1Images()
         Dim i As ThreadStart = New ThreadStart(AddressOf DoLoadLv)
         Dim t As Thread = New Thread(i)

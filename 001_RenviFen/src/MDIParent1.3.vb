@@ -33,7 +33,6 @@ Imports System.Collections.Generic
 Imports System.Math
 Imports System.ServiceProcess
 Imports CrystalDecisions.CrystalReports.Engine
-Imports CrystalDecisions.ReportSource
 Imports CrystalDecisions.Shared
 Imports Microsoft.Deployment.Compression
 Imports Microsoft.Deployment.Compression.Cab
@@ -331,6 +330,7 @@ Partial Public Class MDIParent1
     ''' destinationDir "C:\mysql_delta" and ini "C:\my_delta.ini".
     ''' </summary>
     Private Sub CopiaFileMySQL()
+        If Environment.OSVersion.Platform <> PlatformID.Win32NT Then Exit Sub ' Windows service only; elsewhere the server is started apart (README)
 
         ' utilizzare Form_wait
 

@@ -1,7 +1,6 @@
 Imports System.IO.Ports
 Imports System.Net.NetworkInformation
 Imports System.Threading
-Imports DundasWinGauge.CircularPointer
 Imports MySql.Data.MySqlClient
 Imports System.IO
 Imports System.Text

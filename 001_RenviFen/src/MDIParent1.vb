@@ -3,7 +3,6 @@ Imports System.IO.Ports
 Imports System.Drawing.Printing
 Imports CrystalDecisions.CrystalReports
 Imports CrystalDecisions.Shared
-Imports CrystalDecisions.ReportSource
 Imports System.ComponentModel
 Imports System.Threading
 Imports System.Resources
