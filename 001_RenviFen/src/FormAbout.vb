@@ -6,8 +6,8 @@ Public Class FormAbout
     Private Sub FormAbout_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = StringaTesto(19)                      'Informazioni su
         Label1.Text = StringaTesto(20)                  'RenviFen
-        Label2.Text = String.Format("{0} {1}", StringaTesto(3293), My.Application.Info.Version.ToString) & vbCrLf & My.Application.Info.Copyright
-        Label3.Text = StringaTesto(3294)                'Strumenti gestiti
+        Label2.Text = String.Format("{0} {1}", StringaTesto(3434), My.Application.Info.Version.ToString) & vbCrLf & My.Application.Info.Copyright
+        Label3.Text = StringaTesto(3435)                'Strumenti gestiti
         Button1.Text = StringaTesto(3381)               'OK
 
         ' The names are the ones MDIParent1 sets at start.

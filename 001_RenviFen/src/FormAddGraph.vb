@@ -330,6 +330,15 @@ Public Class FormAddGraph
             .Visible = False
         End With
 
+        'tipo e unita' di misura della curva (nascoste)
+        For Each nome As String In {"Col_TypeMeas", "Col_UnitMeas"}
+            Col_Data = New DataGridViewTextBoxColumn
+            Col_Data.Name = nome
+            Col_Data.ReadOnly = True
+            Col_Data.Visible = False
+            DG_AddGraphs.Columns.Add(Col_Data)
+        Next
+
         Col_index = 22
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_Dummy"
@@ -864,7 +873,7 @@ Public Class FormAddGraph
     End Sub
 
     Private Sub ApplyToolStripButton_Click(sender As Object, e As EventArgs) Handles ApplyToolStripButton.Click
-        Call SaveNewGraph("hd32", tb_name)
+        Call SaveNewGraph("db_renvifen", tb_name)
     End Sub
 
     Private Sub SaveNewGraph(db_name As String, tb_name As String)
@@ -1012,8 +1021,12 @@ Public Class FormAddGraph
                     sql_insert_cmd = sql_insert_cmd & "b'0'"
                 End If
 
-                sql_insert_cmd = sql_insert_cmd & ")"
+                'tipo e unita' di misura della curva sorgente, nessun allarme (28 colonne del chart)
+                sql_insert_cmd = sql_insert_cmd & ",@type_meas,@unit_meas,0,0,0,0,0,0)"
                 Dim cmd_insert As New MySql.Data.MySqlClient.MySqlCommand(sql_insert_cmd, connection)
+                Dim sorgente As DataGridViewRow = DG_AddGraphs.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToString(r.Cells("Col_CurveName").Value) = Convert.ToString(DG_AddedGraphs.Rows(id).Cells("Col_CurveName").Value))
+                cmd_insert.Parameters.AddWithValue("@type_meas", sorgente.Cells("Col_TypeMeas").Value)
+                cmd_insert.Parameters.AddWithValue("@unit_meas", sorgente.Cells("Col_UnitMeas").Value)
                 With DG_AddedGraphs.Rows(id)
                     cmd_insert.Parameters.AddWithValue("@curve_id", String.Format("{0};{1}", .Cells("Col_CurveName").Value, .Cells("Col_Collection").Value))
                     cmd_insert.Parameters.AddWithValue("@curve_text", Convert.ToString(.Cells("Col_CurveText").Value))

@@ -61,7 +61,7 @@ Public Class FormCalcolatrice1
         FormCalcolatriceSeveriCaldi.Show()
         ' The external calculator path is built from the application folder, not the current
         ' working directory.
-        Dim percorso = My.Application.Info.DirectoryPath & "\phs_calculator\phs_calculator.exe"
+        Dim percorso = (My.Application.Info.DirectoryPath & "\phs_calculator\phs_calculator.exe").Replace("\"c, IO.Path.DirectorySeparatorChar)
 
         System.Diagnostics.Process.Start(percorso)
         Me.Close()

@@ -483,7 +483,7 @@ Public Class FormCalcolatriceCaldi
                         tnw.ValDisplay = Arrotonda(tnw.ValMeas, 1)
                         tnw.Unit = 0
                     Case ComboBox7.Items(1)
-                        tnw.ValDisplay = Arrotonda(Fahrenheit_to_Celsius(tnw.ValMeas), 1)
+                        tnw.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(tnw.ValMeas), 1)
                         tnw.Unit = 1
                 End Select
 
@@ -494,7 +494,7 @@ Public Class FormCalcolatriceCaldi
                         tg.ValDisplay = Arrotonda(tg.ValMeas, 1)
                         tg.Unit = 0
                     Case ComboBox1.Items(1)
-                        tg.ValDisplay = Arrotonda(Fahrenheit_to_Celsius(tg.ValMeas), 1)
+                        tg.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(tg.ValMeas), 1)
                         tg.Unit = 1
                 End Select
 
@@ -505,7 +505,7 @@ Public Class FormCalcolatriceCaldi
                         ta.ValDisplay = Arrotonda(ta.ValMeas, 1)
                         ta.Unit = 0
                     Case ComboBox2.Items(1)
-                        ta.ValDisplay = Arrotonda(Fahrenheit_to_Celsius(ta.ValMeas), 1)
+                        ta.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(ta.ValMeas), 1)
                         ta.Unit = 1
                 End Select
 

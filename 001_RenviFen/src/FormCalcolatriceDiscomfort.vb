@@ -203,7 +203,7 @@ Public Class FormCalcolatriceDiscomfort
                         tab.ValDisplay = Arrotonda(tab.ValMeas, 1)
                         tab.Unit = 0
                     Case ComboBox_tab.Items(1)
-                        tab.ValDisplay = Arrotonda(Fahrenheit_to_Celsius(tab.ValMeas), 1)
+                        tab.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(tab.ValMeas), 1)
                         tab.Unit = 1
                 End Select
 
@@ -265,7 +265,7 @@ Public Class FormCalcolatriceDiscomfort
                         tpr.ValDisplay = Arrotonda(tpr.ValMeas, 1)
                         tpr.Unit = 0
                     Case ComboBox_tpr.Items(1)
-                        tpr.ValDisplay = Arrotonda(Fahrenheit_to_Celsius(tpr.ValMeas), 1)
+                        tpr.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(tpr.ValMeas), 1)
                         tpr.Unit = 1
                 End Select
 
@@ -276,7 +276,7 @@ Public Class FormCalcolatriceDiscomfort
                         tah.ValDisplay = Arrotonda(tah.ValMeas, 1)
                         tah.Unit = 0
                     Case ComboBox_tah.Items(1)
-                        tah.ValDisplay = Arrotonda(Fahrenheit_to_Celsius(tah.ValMeas), 1)
+                        tah.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(tah.ValMeas), 1)
                         tah.Unit = 1
                 End Select
 
@@ -287,7 +287,7 @@ Public Class FormCalcolatriceDiscomfort
                         tak.ValDisplay = Arrotonda(tak.ValMeas, 1)
                         tak.Unit = 0
                     Case ComboBox_tak.Items(1)
-                        tak.ValDisplay = Arrotonda(Fahrenheit_to_Celsius(tak.ValMeas), 1)
+                        tak.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(tak.ValMeas), 1)
                         tak.Unit = 1
                 End Select
 
@@ -298,7 +298,7 @@ Public Class FormCalcolatriceDiscomfort
                         taf.ValDisplay = Arrotonda(taf.ValMeas, 1)
                         taf.Unit = 0
                     Case ComboBox_taf.Items(1)
-                        taf.ValDisplay = Arrotonda(Fahrenheit_to_Celsius(taf.ValMeas), 1)
+                        taf.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(taf.ValMeas), 1)
                         taf.Unit = 1
                 End Select
 

@@ -333,7 +333,7 @@ Partial Public Class FormCalcolatriceFreddi
         fg_AggiornaValori = False
     End Sub
     ''' <summary>
-    ''' Both buttons run Ricalcola first, then rebuild var_app and rerun the three calculations.
+    ''' The tabs' buttons run Ricalcola first, then rebuild var_app and rerun the three calculations.
     ''' </summary>
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button1.Click, Button2.Click, Button3.Click
         Ricalcola()

@@ -226,7 +226,7 @@ Partial Public Class FormCalcolatriceModerati
                         ta.ValDisplay = Arrotonda(ta.ValMeas, 1)
                         ta.Unit = 0
                     Case ComboBox1.Items(1)
-                        ta.ValDisplay = Arrotonda(Fahrenheit_to_Celsius(ta.ValMeas), 1)
+                        ta.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(ta.ValMeas), 1)
                         ta.Unit = 1
                 End Select
 
@@ -237,7 +237,7 @@ Partial Public Class FormCalcolatriceModerati
                         tr.ValDisplay = Arrotonda(tr.ValMeas, 1)
                         tr.Unit = 0
                     Case ComboBox6.Items(1)
-                        tr.ValDisplay = Arrotonda(Fahrenheit_to_Celsius(tr.ValMeas), 1)
+                        tr.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(tr.ValMeas), 1)
                         tr.Unit = 1
                 End Select
 
@@ -302,7 +302,7 @@ Partial Public Class FormCalcolatriceModerati
                         t0.ValDisplay = Arrotonda(t0.ValMeas, 1)
                         t0.Unit = 0
                     Case ComboBox5.Items(1)
-                        t0.ValDisplay = Arrotonda(Fahrenheit_to_Celsius(t0.ValMeas), 1)
+                        t0.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(t0.ValMeas), 1)
                         t0.Unit = 1
                 End Select
 

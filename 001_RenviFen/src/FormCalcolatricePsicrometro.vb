@@ -927,7 +927,7 @@ Public Class FormCalcolatricePsicrometro
             Case 0
                 ta.ValMeas = ta.ValDisplay
             Case 1
-                ta.ValMeas = Celsius_to_Fahrenheit(ta.ValDisplay)
+                ta.ValMeas = Fahrenheit_to_Celsius(ta.ValDisplay)
         End Select
         ta.ValDisplay = Arrotonda(ta.ValDisplay, 1)
         ' Setting the text reruns TextBox1_TextChanged, which sets ta.ValMeas from the displayed
@@ -945,7 +945,7 @@ Public Class FormCalcolatricePsicrometro
             Case 0
                 tw.ValMeas = tw.ValDisplay
             Case 1
-                tw.ValMeas = Celsius_to_Fahrenheit(tw.ValDisplay)
+                tw.ValMeas = Fahrenheit_to_Celsius(tw.ValDisplay)
         End Select
         tw.ValDisplay = Arrotonda(tw.ValDisplay, 1)
         ' Setting the text reruns TextBox2_TextChanged, which sets tw.ValMeas from the displayed

@@ -586,7 +586,7 @@ Partial Public Class FormCalcolatriceSeveriCaldi
             Case 0
                 ta.ValMeas = ta.ValDisplay
             Case 1
-                ta.ValMeas = Celsius_to_Fahrenheit(ta.ValDisplay)
+                ta.ValMeas = Fahrenheit_to_Celsius(ta.ValDisplay)
         End Select
         ta.ValDisplay = Arrotonda(ta.ValDisplay, 1)
         TextBox9.Text = ta.ValDisplay
@@ -600,7 +600,7 @@ Partial Public Class FormCalcolatriceSeveriCaldi
             Case 0
                 tr.ValMeas = tr.ValDisplay
             Case 1
-                tr.ValMeas = Celsius_to_Fahrenheit(tr.ValDisplay)
+                tr.ValMeas = Fahrenheit_to_Celsius(tr.ValDisplay)
         End Select
         tr.ValDisplay = Arrotonda(tr.ValDisplay, 1)
         TextBox1.Text = tr.ValDisplay

@@ -228,7 +228,7 @@ Partial Public Class FormCalcolatriceSeveriCaldi
                         ta.ValDisplay = Arrotonda(ta.ValMeas, 1)
                         ta.Unit = 0
                     Case ComboBox7.Items(1)  '°F
-                        ta.ValDisplay = Arrotonda(Fahrenheit_to_Celsius(ta.ValMeas), 1)
+                        ta.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(ta.ValMeas), 1)
                         ta.Unit = 1
                 End Select
 
@@ -239,7 +239,7 @@ Partial Public Class FormCalcolatriceSeveriCaldi
                         tr.ValDisplay = Arrotonda(tr.ValMeas, 1)
                         tr.Unit = 0
                     Case ComboBox1.Items(1)  '°F
-                        tr.ValDisplay = Arrotonda(Fahrenheit_to_Celsius(tr.ValMeas), 1)
+                        tr.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(tr.ValMeas), 1)
                         tr.Unit = 1
                 End Select
 

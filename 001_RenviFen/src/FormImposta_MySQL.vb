@@ -9,10 +9,10 @@ Public Class FormImposta_MySQL
 
     Private Sub FormImposta_MySQL_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = Dizionario.StringaTesto(3388)         'MySQL
-        Lb_server.Text = Dizionario.StringaTesto(3289)  'Server
-        Lb_port.Text = Dizionario.StringaTesto(3290)    'Porta
-        Lb_user.Text = Dizionario.StringaTesto(3291)    'Utente
-        Lb_password.Text = Dizionario.StringaTesto(3292) 'Password
+        Lb_server.Text = Dizionario.StringaTesto(3430)  'Server
+        Lb_port.Text = Dizionario.StringaTesto(3431)    'Porta
+        Lb_user.Text = Dizionario.StringaTesto(3432)    'Utente
+        Lb_password.Text = Dizionario.StringaTesto(3433) 'Password
         Bt_apply.Text = Dizionario.StringaTesto(3308)   'Applica
         Bt_exit.Text = Dizionario.StringaTesto(3374)    'Esci
 

@@ -29,7 +29,7 @@ Public Class FormRichiestaLicenza
         CB_progB.Text = StringaTesto(617)
         CB_progC.Text = StringaTesto(618)
         Bt_print.Text = StringaTesto(621)
-        Bt_moduli.Text = StringaTesto(622)
+        Bt_moduli.Text = StringaTesto(623)
         Bt_exit.Text = StringaTesto(6)
 
         ' A module is active when its licence passed the check at start.

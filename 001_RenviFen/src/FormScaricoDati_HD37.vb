@@ -167,7 +167,7 @@ Public Class FormScaricoDati_HD37
     ' empty buffer.
     SerialPort1.DiscardInBuffer()
 
-    myStr = SerialPort1.ReadExisting
+    If SerialPort1.BytesToRead > 0 Then myStr = SerialPort1.ReadExisting
 
   End Sub
   '#########################################################################

@@ -2,7 +2,7 @@ Imports System.Globalization
 Imports System.IO
 Imports System.Text
 
-Public Class FormSplit
+Public Class FormSplitFile
 
     Dim iniFile As Integer = 0
     Dim endFile As Integer = 0
@@ -66,8 +66,12 @@ Public Class FormSplit
             Dim iPos As Long = 0
             For L1 = iniFile To endFile
                 DataGridView1.Rows(CInt(iPos)).Cells(0).Value = sRows(L1)
+                ComboBox1.Items.Add(sRows(L1))
+                ComboBox2.Items.Add(sRows(L1))
                 iPos += 1
             Next
+            'di partenza tutta la registrazione: dal primo all'ultimo campione
+            If ComboBox1.Items.Count > 0 Then ComboBox1.SelectedIndex = 0 : ComboBox2.SelectedIndex = ComboBox2.Items.Count - 1
         Else
             MessageBox.Show(StringaTesto(902), Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Me.Close()

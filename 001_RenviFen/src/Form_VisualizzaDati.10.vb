@@ -183,8 +183,8 @@ Partial Public Class Form_VisualizzaDati
             ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
 
-            Dim font_titolo As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 16, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
-            Dim font_sottotitolo As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 12, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
+            Dim font_titolo As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 16, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
+            Dim font_sottotitolo As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 12, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
 
             Dim pdfNameFile As String
             Dim pdfName As String
@@ -308,6 +308,7 @@ Partial Public Class Form_VisualizzaDati
                 datagrid_old(c) = New DataGridView
                 With datagrid_old(c)
                     .Name = DataGridViewDati.Name
+                    .AllowUserToAddRows = False
                 End With
 
                 ' Only visible columns are copied, with header text, name and tag, so the PDF data

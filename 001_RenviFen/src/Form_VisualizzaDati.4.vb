@@ -273,7 +273,7 @@ Partial Public Class Form_VisualizzaDati
         '   Verifica che la tabella esista e che contenga almeno un campione
         '   Legge e decodifica l'informazione
         Try
-            sqlCmd = String.Format("Select count(col_curvename) as numberofrows from `{0}`.`chart_data_{1}`;", db_name.Replace("`", "``"), tb_name.Replace("`", "``"))
+            sqlCmd = String.Format("Select count(col_curvename) as numberofrows from `{0}`.`chart_{1}`;", db_name.Replace("`", "``"), tb_name.Replace("`", "``"))
 
             Dim da As MySqlDataAdapter
             Dim cb As MySqlCommandBuilder
@@ -296,7 +296,7 @@ Partial Public Class Form_VisualizzaDati
         End Try
 
         Try
-            sqlCmd = String.Format("select * from `{0}`.`chart_data_{1}`;", db_name.Replace("`", "``"), tb_name.Replace("`", "``"))
+            sqlCmd = String.Format("select * from `{0}`.`chart_{1}`;", db_name.Replace("`", "``"), tb_name.Replace("`", "``"))
 
             Dim da As MySqlDataAdapter
             Dim cb As MySqlCommandBuilder

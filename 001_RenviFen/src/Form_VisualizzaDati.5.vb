@@ -40,8 +40,8 @@ Partial Public Class Form_VisualizzaDati
         FFN1 = New iTextSharp.text.Font(NF2, 10)
         FFN2 = New iTextSharp.text.Font(NF2, 12)
         FFNB = New iTextSharp.text.Font(NF2, 12)
-        FFB = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.COURIER, 12, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
-        FGN = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.COURIER, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        FFB = New iTextSharp.text.Font(iTextSharp.text.Font.COURIER, 12, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        FGN = New iTextSharp.text.Font(iTextSharp.text.Font.COURIER, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
         ' FontGRAFICO10 is built at 16 points and is used for the label cells of the index table.
         FontGRAFICO10 = New iTextSharp.text.Font(NF2, 16)
         Load_configuration(String.Format("{0}{1}conf.txt", DirectFiles, System.IO.Path.DirectorySeparatorChar))
@@ -68,10 +68,10 @@ Partial Public Class Form_VisualizzaDati
         Dim FFHelvetica16 As iTextSharp.text.Font
         Dim FFHelvetica12 As iTextSharp.text.Font
         Dim FFHelveticaBold12 As iTextSharp.text.Font
-        FontEIL16 = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 16, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
-        FFHelvetica16 = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
-        FFHelvetica12 = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 12, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
-        FFHelveticaBold12 = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 12, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        FontEIL16 = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 16, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
+        FFHelvetica16 = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        FFHelvetica12 = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 12, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
+        FFHelveticaBold12 = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 12, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
         Dim NF4 As iTextSharp.text.pdf.BaseFont
         Dim FFH8 As iTextSharp.text.Font

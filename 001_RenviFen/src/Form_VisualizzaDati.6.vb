@@ -50,11 +50,11 @@ Partial Public Class Form_VisualizzaDati
         Dim Approved As String = Variabili.TextBox_approvato
         If Variabili.fg_CheckBox_approvato = False Then Approved = ""
 
-        Dim sTitolo_18_n As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 16, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
+        Dim sTitolo_18_n As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 16, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
 
-        Dim sTitolo_18_b As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
-        Dim sTitolo_12_n As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 12, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
-        Dim sTitolo_12_b As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 12, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim sTitolo_18_b As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+        Dim sTitolo_12_n As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 12, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
+        Dim sTitolo_12_b As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 12, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
         ' With CP1252 encoding, characters outside Windows-1252 are not rendered in the data and
         ' statistics tables.
         Dim sTitolo_font_dati As iTextSharp.text.pdf.BaseFont = iTextSharp.text.pdf.BaseFont.CreateFont(iTextSharp.text.pdf.BaseFont.TIMES_ROMAN, iTextSharp.text.pdf.BaseFont.CP1252, iTextSharp.text.pdf.BaseFont.EMBEDDED)
@@ -909,8 +909,8 @@ Partial Public Class Form_VisualizzaDati
                     FontFactory.RegisterDirectories()
                     Dim sTesto As iTextSharp.text.Font = New iTextSharp.text.Font(baseFont_DATI, 12)
                     Dim sTesto1 As iTextSharp.text.Font = New iTextSharp.text.Font(baseFont_DATI, 10)
-                    Dim sTesto2 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.COURIER, 12, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
-                    Dim sTitle1 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.COURIER, 16, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+                    Dim sTesto2 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.COURIER, 12, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+                    Dim sTitle1 As iTextSharp.text.Font = New iTextSharp.text.Font(iTextSharp.text.Font.COURIER, 16, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
                     Dim sTitolo2 As iTextSharp.text.Font = New iTextSharp.text.Font(baseFont_DATI, 16)
 
                     'prima pagina dei liquidi

@@ -53,10 +53,10 @@ Partial Public Class Form_VisualizzaDati
         '--------------------------------------------------------------------------------------------------------------------------------------------------
         'stile carattere X Title grafici
         '--------------------------------------------------------------------------------------------------------------------------------------------------
-        Dim fp_title As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 16, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
-        Dim fp_title_gras As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 16, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
-        Dim fp_text As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
-        Dim fp_text_gras As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 12, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+        Dim fp_title As New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 16, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
+        Dim fp_title_gras As New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 16, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+        Dim fp_text As New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
+        Dim fp_text_gras As New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 12, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
         ' Times Roman with CP1252 encoding, so glyphs are limited to the Windows-1252 set.
         ' labelFont8 is 6 pt and is used for every header and cell of the data and statistics
         ' tables.
@@ -759,7 +759,7 @@ Partial Public Class Form_VisualizzaDati
                     Dim font_mono_val As New iTextSharp.text.Font(cbf, 12)
                     ' This is the standard Courier in bold rather than the embedded cbf, and it
                     ' marks the values in the WBGT tables.
-                    Dim font_propri As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.COURIER, 12, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+                    Dim font_propri As New iTextSharp.text.Font(iTextSharp.text.Font.COURIER, 12, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
                     Dim fp_val_wbgt As New iTextSharp.text.Font(cbf, 16)
 
                     Dim p_titolo_wbgt As New Paragraph(Dizionario.StringaTesto(120)) 'WBGT data

@@ -24,20 +24,20 @@ Partial Public Class Form_VisualizzaDati
         Dim bf_consolas As BaseFont = BaseFont.CreateFont("arialuni.ttf", BaseFont.IDENTITY_H, Nothing)
         Dim bf_courier_new As BaseFont = BaseFont.CreateFont("cour.ttf", BaseFont.IDENTITY_H, Nothing)
 
-        Dim font_normal_16 As New Font(bf_consolas, 16, Font.NORMAL, BaseColor.BLACK)
-        Dim font_bold_16 As New Font(bf_consolas, 16, Font.BOLD, BaseColor.BLACK)
+        Dim font_normal_16 As New Font(bf_consolas, 16, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
+        Dim font_bold_16 As New Font(bf_consolas, 16, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
 
-        Dim font_normal_12 As New Font(bf_consolas, 12, Font.NORMAL, BaseColor.BLACK)
-        Dim font_bold_12 As New Font(bf_consolas, 12, Font.BOLD, BaseColor.BLACK)
-        Dim font_bold_7 As New Font(bf_consolas, 6, Font.NORMAL, BaseColor.BLACK)
+        Dim font_normal_12 As New Font(bf_consolas, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
+        Dim font_bold_12 As New Font(bf_consolas, 12, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+        Dim font_bold_7 As New Font(bf_consolas, 6, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
 
-        Dim font_Times_No_16 As New Font(bf_consolas, 16, Font.NORMAL, BaseColor.BLACK)
+        Dim font_Times_No_16 As New Font(bf_consolas, 16, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
 
-        Dim font_Courier_10 As New Font(bf_courier_new, 10, Font.NORMAL, BaseColor.BLACK)
-        Dim font_Courier_12 As New Font(bf_courier_new, 12, Font.NORMAL, BaseColor.BLACK)
-        Dim font_Courier_12_Bold As New Font(bf_courier_new, 12, Font.NORMAL, BaseColor.BLACK)
-        Dim font_Courier_12_Norm As New Font(bf_courier_new, 12, Font.BOLD, BaseColor.BLACK)
-        Dim font_Courier_16 As New Font(bf_courier_new, 16, Font.NORMAL, BaseColor.BLACK)
+        Dim font_Courier_10 As New Font(bf_courier_new, 10, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
+        Dim font_Courier_12 As New Font(bf_courier_new, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
+        Dim font_Courier_12_Bold As New Font(bf_courier_new, 12, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
+        Dim font_Courier_12_Norm As New Font(bf_courier_new, 12, iTextSharp.text.Font.BOLD, BaseColor.BLACK)
+        Dim font_Courier_16 As New Font(bf_courier_new, 16, iTextSharp.text.Font.NORMAL, BaseColor.BLACK)
 
 
         '############################################################################################

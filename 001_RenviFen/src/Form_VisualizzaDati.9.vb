@@ -51,11 +51,11 @@ Partial Public Class Form_VisualizzaDati
 
 		Dim diz As Integer
 
-		Dim fontTitolo1 As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 16, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
-		Dim fontTitolo1_B As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+		Dim fontTitolo1 As New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 16, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
+		Dim fontTitolo1_B As New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 16, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
-		Dim fontTitolo2 As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 12, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
-		Dim fontTitolo2_B As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.HELVETICA, 12, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+		Dim fontTitolo2 As New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 12, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)
+		Dim fontTitolo2_B As New iTextSharp.text.Font(iTextSharp.text.Font.HELVETICA, 12, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
 		' Text in these fonts can show only characters in code page 1252.
 		Dim bf As BaseFont = BaseFont.CreateFont("Times-Roman", BaseFont.CP1252, True)
@@ -66,7 +66,7 @@ Partial Public Class Form_VisualizzaDati
 		Dim fontTitolo As New iTextSharp.text.Font(bf1, 16)
 		Dim FontTesto As New iTextSharp.text.Font(bf2, 10)
 		Dim font12 As New iTextSharp.text.Font(bf2, 12)
-		Dim font12B As New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.COURIER, 12, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
+		Dim font12B As New iTextSharp.text.Font(iTextSharp.text.Font.COURIER, 12, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLACK)
 
 		Dim fonttextboxzg As New iTextSharp.text.Font(bf2, 16)
 		Dim fonttextboxzgDesctiption As New iTextSharp.text.Font(bf2, 12)

@@ -112,7 +112,7 @@ Partial Public Class MDIParent1
         End If
         ' Same Boolean rule as AutoConn.txt. Details and Icons are always set opposite to each
         ' other.
-        Dim serSTR As String = File.ReadAllText(String.Format("{0}{1}View.txt", Variabili.DirectFiles, Path.DirectorySeparatorChar)).Replace(vbCrLf, "")
+        Dim serSTR As String = File.ReadAllText(String.Format("{0}{1}View.txt", Variabili.DirectFiles, Path.DirectorySeparatorChar)).Replace(vbCrLf, "").Trim()
         DettagliToolStripMenuItem.Checked = CType(serSTR, Boolean)
         IconeToolStripMenuItem.Checked = Not DettagliToolStripMenuItem.Checked
 
@@ -166,7 +166,7 @@ Partial Public Class MDIParent1
 
 
         ' salva directory
-        File.WriteAllText(String.Format("{0}{1}DirIni.txt", Variabili.DirectFiles, Path.DirectorySeparatorChar), Variabili.CartellaDiLavoro & Environment.NewLine)
+        File.WriteAllText(String.Format("{0}{1}DirIni.txt", Variabili.DirectFiles, Path.DirectorySeparatorChar), Variabili.CartellaDiLavoro & vbCrLf)
 
         'salva configurazione visualizzazione
         File.WriteAllText(String.Format("{0}{1}View.txt", Variabili.DirectFiles, Path.DirectorySeparatorChar), CType(DettagliToolStripMenuItem.Checked, String) & Environment.NewLine)

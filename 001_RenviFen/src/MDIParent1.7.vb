@@ -777,7 +777,7 @@ Partial Public Class MDIParent1
                 Try
                     'svuotiamo il buffer del ricevitore ed il trasmettitore
                     SerialPort1.DiscardInBuffer()
-                    SerialPort1.ReadExisting()
+                    If SerialPort1.BytesToRead > 0 Then SerialPort1.ReadExisting()
                     ' These timeouts are replaced by the ones InviaComando sets: 3000 ms read and
                     ' 5000 ms write.
                     SerialPort1.ReadTimeout = 15000
@@ -830,7 +830,7 @@ Partial Public Class MDIParent1
         While (True)
 
             Try
-                SerialPort1.ReadExisting()
+                If SerialPort1.BytesToRead > 0 Then SerialPort1.ReadExisting()
                 SerialPort1.DiscardInBuffer()
 
                 SerialPort1.ReadTimeout = 3000

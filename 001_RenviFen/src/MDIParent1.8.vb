@@ -679,7 +679,7 @@ Partial Public Class MDIParent1
             If SerialPort1.IsOpen = True Then
                 Try
                     SerialPort1.DiscardInBuffer() ' Svuota il buffer di ricezione sulla porta seriale
-                    SerialPort1.ReadExisting()
+                    If SerialPort1.BytesToRead > 0 Then SerialPort1.ReadExisting()
                     ' A long read timeout gives the instrument up to 15 s to answer FS.
                     SerialPort1.ReadTimeout = 15000
                     SerialPort1.WriteTimeout = 1000

@@ -237,7 +237,7 @@ Partial Public Class MDIParent1
         SerialPort1.Write(vbCr)
         SerialPort1.ReadTo(vbCr)
         SerialPort1.DiscardInBuffer()
-        SerialPort1.ReadExisting()
+        If SerialPort1.BytesToRead > 0 Then SerialPort1.ReadExisting()
     End Sub
 
     Private Function AvvioConnessioneSeriale() As Integer
@@ -492,7 +492,7 @@ Partial Public Class MDIParent1
 
         FormCalcolatriceSeveriCaldi.Show()
 
-        Dim pth As String = My.Application.Info.DirectoryPath & "\phs_calculator\phs_calculator.exe"
+        Dim pth As String = (My.Application.Info.DirectoryPath & "\phs_calculator\phs_calculator.exe").Replace("\"c, IO.Path.DirectorySeparatorChar)
         System.Diagnostics.Process.Start(pth)
     End Sub
     Private Sub TSB_biomet_Click(sender As Object, e As EventArgs) Handles TSB_biomet.Click, TSM_biomet.Click

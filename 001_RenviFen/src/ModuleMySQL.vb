@@ -2325,7 +2325,7 @@ Module ModuleMySQL
 
         Try
 
-            Dim cmd = $"select * from {db_name}.chart_data_{tb_name};"
+            Dim cmd = $"select * from {db_name}.chart_{tb_name};"
             Dim MySqlDA As New MySqlDataAdapter(cmd, MySQL_Connection)
             Dim MySqlB As New MySqlCommandBuilder(MySqlDA)
 

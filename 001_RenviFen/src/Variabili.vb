@@ -348,7 +348,7 @@ Module Variabili
     ' Seriale
     '-------------------------------------------
     Public PortCom As String = "COM1"
-    Public BaudRate As Integer = 38400
+    Public BaudRate As String = "38400"
     Public SP_Parity As String = "N"
     Public SP_Handshake As String = ""
     Public SerialON As Integer
