@@ -640,7 +640,7 @@ Partial Public Class Form_VisualizzaDati
                                                                                           DirectFiles, Path.DirectorySeparatorChar, _
                                                                                           Path.DirectorySeparatorChar, Path.DirectorySeparatorChar))
 
-                            Dim FileImage As FileInfo() = myTemp.GetFiles()
+                            Dim FileImage As FileInfo() = myTemp.GetFiles().OrderBy(Function(f) f.Name).ToArray()
 
                             If FileImage.Length > 0 Then
                                 ' le immagini sono ordinate in ordine alfabetico - file_ con prefisso 0 : file_01, file_02
