@@ -238,7 +238,7 @@ Public Module Dizionario
         StringaTesto(198) = "Dlim"
         StringaTesto(200) = "clo"
         StringaTesto(202) = "clo"
-        StringaTesto(231) = "min"
+        StringaTesto(231) = "h"
         StringaTesto(267) = "Description"
         StringaTesto(268) = "Symbol"
         StringaTesto(269) = "Neutral"
@@ -256,7 +256,7 @@ Public Module Dizionario
         StringaTesto(438) = "met"
         StringaTesto(439) = "W/m²"
         StringaTesto(415) = "W/m²"
-        StringaTesto(417) = "Pa"
+        StringaTesto(417) = "kPa"
         StringaTesto(367) = "kJ/kg"
         StringaTesto(556) = "g/kg"
         StringaTesto(557) = "g/kg"
@@ -352,7 +352,7 @@ Public Module Dizionario
 
         'FormCalcolatriceCaldi (ISO 7243 WBGT)
         StringaTesto(129) = "ISO 7243:1989 - Hot environments - Estimation of the heat stress on working man, based on the WBGT index"
-        StringaTesto(488) = "WBGT reference values"
+        StringaTesto(488) = "WBGT index and reference values"
         StringaTesto(489) = "WBGT index"
         StringaTesto(490) = "WBGT reference value"
         StringaTesto(491) = "Natural wet bulb temperature"
@@ -997,7 +997,7 @@ Public Module Dizionario
                 StringaTesto(198) = "Dlim"
                 StringaTesto(200) = "clo"
                 StringaTesto(202) = "clo"
-                StringaTesto(231) = "min"
+                StringaTesto(231) = "h"
                 StringaTesto(267) = "Descrizione"
                 StringaTesto(268) = "Simbolo"
                 StringaTesto(269) = "Neutro"
@@ -1015,7 +1015,7 @@ Public Module Dizionario
                 StringaTesto(438) = "met"
                 StringaTesto(439) = "W/m²"
                 StringaTesto(415) = "W/m²"
-                StringaTesto(417) = "Pa"
+                StringaTesto(417) = "kPa"
                 StringaTesto(367) = "kJ/kg"
                 StringaTesto(556) = "g/kg"
                 StringaTesto(557) = "g/kg"
@@ -1111,7 +1111,7 @@ Public Module Dizionario
 
                 'FormCalcolatriceCaldi (ISO 7243 WBGT)
                 StringaTesto(129) = "ISO 7243:1989 - Ambienti caldi - Valutazione dello stress termico per l'uomo negli ambienti di lavoro, basata sull'indice WBGT"
-                StringaTesto(488) = "Valori di riferimento del WBGT"
+                StringaTesto(488) = "Indice WBGT e valori di riferimento"
                 StringaTesto(489) = "Indice WBGT"
                 StringaTesto(490) = "Valore di riferimento del WBGT"
                 StringaTesto(491) = "Temperatura di bulbo umido a ventilazione naturale"

@@ -33,7 +33,7 @@ Public Module Dizionario_1
         TXT_LABEL(1026) = "Activity"
         TXT_LABEL(1060) = "Activities by class"
         TXT_LABEL(1061) = "Activities by occupation"
-        TXT_LABEL(1062) = "Metabolic rate"
+        TXT_LABEL(1062) = "Activity level"
         TXT_LABEL(1063) = "Mechanical efficiency"
         TXT_LABEL(1094) = "Activity"
 
@@ -145,7 +145,7 @@ Public Module Dizionario_1
                 TXT_LABEL(1026) = "Attività"
                 TXT_LABEL(1060) = "Attività per classe"
                 TXT_LABEL(1061) = "Attività per professione"
-                TXT_LABEL(1062) = "Metabolismo"
+                TXT_LABEL(1062) = "Livello di attività"
                 TXT_LABEL(1063) = "Rendimento meccanico"
                 TXT_LABEL(1094) = "Attività"
 

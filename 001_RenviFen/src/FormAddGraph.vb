@@ -1024,7 +1024,8 @@ Public Class FormAddGraph
                 'tipo e unita' di misura della curva sorgente, nessun allarme (28 colonne del chart)
                 sql_insert_cmd = sql_insert_cmd & ",@type_meas,@unit_meas,0,0,0,0,0,0)"
                 Dim cmd_insert As New MySql.Data.MySqlClient.MySqlCommand(sql_insert_cmd, connection)
-                Dim sorgente As DataGridViewRow = DG_AddGraphs.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToString(r.Cells("Col_CurveName").Value) = Convert.ToString(DG_AddedGraphs.Rows(id).Cells("Col_CurveName").Value))
+                Dim nomeCurva As String = Convert.ToString(DG_AddedGraphs.Rows(id).Cells("Col_CurveName").Value)
+                Dim sorgente As DataGridViewRow = DG_AddGraphs.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToString(r.Cells("Col_CurveName").Value) = nomeCurva)
                 cmd_insert.Parameters.AddWithValue("@type_meas", sorgente.Cells("Col_TypeMeas").Value)
                 cmd_insert.Parameters.AddWithValue("@unit_meas", sorgente.Cells("Col_UnitMeas").Value)
                 With DG_AddedGraphs.Rows(id)

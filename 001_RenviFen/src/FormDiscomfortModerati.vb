@@ -9,8 +9,8 @@ Public Class FormDiscomfortModerati
     Private fg_stampa_report As Boolean = True
 
     Private Sub FormDiscomfortModerati_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Text = StringaTesto(427)
-        Label_1.Text = "ISO 7730 - " & StringaTesto(427)
+        Text = StringaTesto(3337)
+        Label_1.Text = "ISO 7730 - " & StringaTesto(3337)
         Bt_report.Text = StringaTesto(272)
         Bt_exit.Text = StringaTesto(6)
         Lb_data.Text = StringaTesto(120)

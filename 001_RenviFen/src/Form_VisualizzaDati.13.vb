@@ -22,17 +22,18 @@ Partial Public Class Form_VisualizzaDati
 
     ''' <summary>
     ''' Legge dalla tabella dati le misure del chart (righe meas_N che non sono di una raccolta) e riempie dtDati e la
-    ''' griglia: colonna 0 data e ora, poi una colonna per misura (Name meas_N, testo della curva, Tag = grandezza).
-    ''' Un campione in errore (stat_N diverso da 0) mostra il suo testo. Con fg_FromTo = False legge tutti i campioni
-    ''' e la descrizione del file (infonet), altrimenti solo quelli tra From_DateMySQL_double e To_DateMySQL_double.
-    ''' False se non c'è connessione o la tabella è vuota.
+    ''' griglia: colonna 0 data e ora, poi una colonna per misura (Name text_N, testo della curva, Tag = codice del tipo
+    ''' di misura); un campione in errore (stat_N diverso da 0) mostra il suo testo. Prepara la statistica dei campioni
+    ''' validi (dtStatMax, dtStatMin, dtStatAvg, dtStatStd: colonne max_N...) per la griglia statistica e le analisi
+    ''' ambientali. Con fg_FromTo = False legge tutti i campioni e la descrizione del file (infonet), altrimenti solo
+    ''' quelli tra From_DateMySQL_double e To_DateMySQL_double. False se non c'è connessione o la tabella è vuota.
     ''' </summary>
     Private Function VisualizzaTuttiDatiFromChart(ByVal fg_FromTo As Boolean) As Boolean
         If fg_VisualizzaDati_MySQL_Connect = False Then Return False
 
         Try
             Dim dtChart As New DataTable()
-            Dim da As New MySqlDataAdapter(String.Format("SELECT col_curvename, col_curvetext FROM db_renvifen.chart_{0};", NomeFileMySQL), MySQL_VisualizzaDati_Connection)
+            Dim da As New MySqlDataAdapter(String.Format("SELECT col_curvename, col_curvetext, col_typemeas FROM db_renvifen.chart_{0};", NomeFileMySQL), MySQL_VisualizzaDati_Connection)
             da.Fill(dtChart)
 
             Dim misure As New List(Of DataRow)
@@ -59,20 +60,20 @@ Partial Public Class Form_VisualizzaDati
             Dim griglia As New DataTable()
             griglia.Columns.Add("date_time", GetType(String))
             For Each r As DataRow In misure
-                griglia.Columns.Add(r("col_curvename").ToString, GetType(String))
+                griglia.Columns.Add(r("col_curvename").ToString.Replace("meas_", "text_"), GetType(String))
             Next
             For Each riga As DataRow In dtDati.Rows
-                Dim valori(misure.Count) As Object
-                valori(0) = Convert.ToDateTime(riga("date_time")).ToString("yyyy/MM/dd HH:mm:ss")
+                Dim campi(misure.Count) As Object
+                campi(0) = Convert.ToDateTime(riga("date_time")).ToString("yyyy/MM/dd HH:mm:ss")
                 For m As Integer = 0 To misure.Count - 1
                     Dim n As String = misure(m)("col_curvename").ToString.Replace("meas_", "")
                     If Convert.ToInt32(riga("stat_" & n)) = 0 Then
-                        valori(m + 1) = Convert.ToDouble(riga("meas_" & n)).ToString("F" & riga("res_" & n).ToString)
+                        campi(m + 1) = Convert.ToDouble(riga("meas_" & n)).ToString("F" & riga("res_" & n).ToString)
                     Else
-                        valori(m + 1) = riga("text_" & n).ToString
+                        campi(m + 1) = riga("text_" & n).ToString
                     End If
                 Next
-                griglia.Rows.Add(valori)
+                griglia.Rows.Add(campi)
             Next
             DataGridViewDati.DataSource = griglia
             DataGridViewDati.Columns(0).HeaderText = StringaTesto(42)
@@ -80,11 +81,26 @@ Partial Public Class Form_VisualizzaDati
             For m As Integer = 0 To misure.Count - 1
                 With DataGridViewDati.Columns(m + 1)
                     .HeaderText = misure(m)("col_curvetext").ToString
-                    .Tag = .HeaderText.Split(" "c)(0)
+                    .Tag = misure(m)("col_typemeas").ToString
                 End With
             Next
             For Each c As DataGridViewColumn In DataGridViewDati.Columns
                 c.SortMode = DataGridViewColumnSortMode.NotSortable
+            Next
+
+            dtStatMax = New DataTable : dtStatMin = New DataTable : dtStatAvg = New DataTable : dtStatStd = New DataTable
+            For Each t As DataTable In {dtStatMax, dtStatMin, dtStatAvg, dtStatStd}
+                t.Rows.Add()
+            Next
+            For Each r As DataRow In misure
+                Dim n As String = r("col_curvename").ToString.Replace("meas_", "")
+                Dim stat() As Double = Statistica(Valori(n, dtDati.Rows.Cast(Of DataRow)))
+                If stat Is Nothing Then Continue For
+                For k As Integer = 0 To 3
+                    Dim t As DataTable = {dtStatMax, dtStatMin, dtStatAvg, dtStatStd}(k)
+                    t.Columns.Add(String.Format("{0}_{1}", {"max", "min", "avg", "std"}(k), n), GetType(Double))
+                    t.Rows(0)(t.Columns.Count - 1) = stat(k)
+                Next
             Next
 
             If fg_FromTo = False Then
@@ -135,13 +151,13 @@ Partial Public Class Form_VisualizzaDati
         Load_Graphs()
     End Sub
 
-    ' punti di una misura della finestra; un campione in errore lascia un buco nella curva
+    ' punti della misura N (colonna text_N o meas_N) della finestra; un campione in errore lascia un buco nella curva
     Private Function ListaPunti(ByVal colonna As String) As PointPairList
-        Dim n As String = colonna.Replace("meas_", "")
+        Dim n As String = colonna.Replace("text_", "").Replace("meas_", "")
         Dim lista As New PointPairList()
         For Each riga As DataRow In dtDati.Rows
             If Convert.ToInt32(riga("stat_" & n)) = 0 Then
-                lista.Add(Convert.ToDouble(riga("date_double")), Convert.ToDouble(riga(colonna)))
+                lista.Add(Convert.ToDouble(riga("date_double")), Convert.ToDouble(riga("meas_" & n)))
             Else
                 lista.Add(Convert.ToDouble(riga("date_double")), PointPair.Missing)
             End If
@@ -354,19 +370,29 @@ Partial Public Class Form_VisualizzaDati
         End If
     End Sub
 
-    ' massimo e minimo (alla risoluzione della misura), media (2 decimali) e deviazione standard della popolazione
-    ' (4 decimali) dei campioni validi; "ERR." se non ce n'è nessuno
-    Private Function Statistica(ByVal valori As List(Of Double), ByVal decimali As String) As Object()
-        If valori.Count = 0 Then Return New Object() {"ERR.", "ERR.", "ERR.", "ERR."}
+    ' valori dei campioni validi (stat_N = 0) della misura N nelle righe date
+    Private Function Valori(ByVal n As String, ByVal righe As IEnumerable(Of DataRow)) As List(Of Double)
+        Return righe.Where(Function(riga) Convert.ToInt32(riga("stat_" & n)) = 0).Select(Function(riga) Convert.ToDouble(riga("meas_" & n))).ToList()
+    End Function
+
+    ' massimo, minimo, media e deviazione standard della popolazione; Nothing senza valori
+    Private Function Statistica(ByVal valori As List(Of Double)) As Double()
+        If valori.Count = 0 Then Return Nothing
         Dim media As Double = valori.Average()
-        Dim dev As Double = Math.Sqrt(valori.Sum(Function(v) (v - media) ^ 2) / valori.Count)
-        Return New Object() {valori.Max().ToString("F" & decimali), valori.Min().ToString("F" & decimali), media.ToString("F2"), dev.ToString("F4")}
+        Return New Double() {valori.Max(), valori.Min(), media, Math.Sqrt(valori.Sum(Function(v) (v - media) ^ 2) / valori.Count)}
+    End Function
+
+    ' la statistica come testo: massimo e minimo con i decimali della misura, media con 2, deviazione con 4; "ERR." senza valori
+    Private Function TestoStatistica(ByVal stat() As Double, ByVal decimali As String) As Object()
+        If stat Is Nothing Then Return New Object() {"ERR.", "ERR.", "ERR.", "ERR."}
+        Return New Object() {stat(0).ToString("F" & decimali), stat(1).ToString("F" & decimali), stat(2).ToString("F2"), stat(3).ToString("F4")}
     End Function
 
     ''' <summary>
-    ''' Statistica dei campioni validi della finestra: una colonna per misura (stessi Name, testo e Tag della griglia
-    ''' dati), righe massimo, minimo, media, deviazione standard. Per il report prepara anche la statistica di ogni
-    ''' giorno (datatableStatistica) e la descrizione di ogni misura (listStatistics_Measure: n;colonna;decimali;testo;grandezza).
+    ''' Statistica dei campioni validi della finestra nella griglia: una colonna per misura (stessi Name, testo e Tag
+    ''' della griglia dati), righe massimo, minimo, media, deviazione standard. Per il report prepara anche la
+    ''' statistica di ogni giorno (datatableStatistica) e la descrizione di ogni misura (listStatistics_Measure:
+    ''' n;colonna;decimali;testo;codice del tipo).
     ''' </summary>
     Private Sub CalcolaStatistica()
         Dim tabella As New DataTable()
@@ -379,24 +405,12 @@ Partial Public Class Form_VisualizzaDati
 
         For c As Integer = 1 To DataGridViewDati.Columns.Count - 1
             Dim colonna As DataGridViewColumn = DataGridViewDati.Columns(c)
-            Dim n As String = colonna.Name.Replace("meas_", "")
+            Dim n As String = colonna.Name.Replace("text_", "")
             Dim decimali As String = "1"
             If dtDati.Rows.Count > 0 Then decimali = dtDati.Rows(0)("res_" & n).ToString
 
-            Dim valori As New List(Of Double)
-            Dim giorni As New SortedDictionary(Of DateTime, List(Of Double))
-            For Each riga As DataRow In dtDati.Rows
-                If Convert.ToInt32(riga("stat_" & n)) = 0 Then
-                    Dim v As Double = Convert.ToDouble(riga(colonna.Name))
-                    Dim giorno As DateTime = Convert.ToDateTime(riga("date_time")).Date
-                    valori.Add(v)
-                    If giorni.ContainsKey(giorno) = False Then giorni.Add(giorno, New List(Of Double))
-                    giorni(giorno).Add(v)
-                End If
-            Next
-
             tabella.Columns.Add(colonna.Name, GetType(String))
-            Dim stat() As Object = Statistica(valori, decimali)
+            Dim stat() As Object = TestoStatistica(Statistica(Valori(n, dtDati.Rows.Cast(Of DataRow))), decimali)
             For r As Integer = 0 To 3
                 tabella.Rows(r)(c) = stat(r)
             Next
@@ -406,9 +420,9 @@ Partial Public Class Form_VisualizzaDati
             For r As Integer = 0 To 3
                 tabellaGiorni.Columns.Add(String.Format("s{0}", r)).Caption = StringaTesto(103 + r)
             Next
-            For Each g As KeyValuePair(Of DateTime, List(Of Double)) In giorni
+            For Each g In dtDati.Rows.Cast(Of DataRow).GroupBy(Function(riga) Convert.ToDateTime(riga("date_time")).Date)
                 Dim riga As New List(Of Object) From {g.Key.ToString("yyyy/MM/dd")}
-                riga.AddRange(Statistica(g.Value, decimali))
+                riga.AddRange(TestoStatistica(Statistica(Valori(n, g)), decimali))
                 tabellaGiorni.Rows.Add(riga.ToArray())
             Next
             giornaliere.Add(tabellaGiorni)
@@ -494,17 +508,20 @@ Partial Public Class Form_VisualizzaDati
     End Sub
 
     ''' <summary>
-    ''' True se la grandezza del grafico o della colonna (Tag) serve al report del tipo dato; le colonne senza grandezza
-    ''' (data, etichette) e il report della tabella dati mostrano tutto.
+    ''' True se la misura del grafico o della colonna (Tag = codice del tipo di misura, la grandezza in StringaMisura)
+    ''' serve al report del tipo dato; le colonne senza codice (data, etichette), le grandezze senza nome e il report
+    ''' della tabella dati mostrano tutto.
     ''' </summary>
     Private Function VerificoTipoMisura(ByVal tipo As Integer, ByVal tag As Object) As Boolean
-        Dim grandezza As String = Convert.ToString(tag).Trim.ToUpperInvariant()
+        Dim codice As Integer
+        If Integer.TryParse(Convert.ToString(tag), codice) = False OrElse codice < 0 OrElse codice >= StringaMisura.Length Then Return True
+        Dim grandezza As String = Convert.ToString(StringaMisura(codice)).ToUpperInvariant()
         If grandezza = "" Then Return True
         Select Case tipo
             Case TipoReport.PMV
                 Return {"TA", "RH", "VA", "TG", "TR", "PMV", "PPD"}.Contains(grandezza)
             Case TipoReport.Discomfort
-                Return {"TA", "RH", "VA", "TG", "TR", "TH", "TB", "TN", "TK", "TF", "TP", "DT"}.Contains(grandezza)
+                Return {"TA", "RH", "VA", "TG", "TR"}.Contains(grandezza)
             Case TipoReport.WBGT
                 Return {"TA", "RH", "TW", "TNW", "TG", "WBGT(I)", "WBGT(O)"}.Contains(grandezza)
             Case TipoReport.PHS

@@ -1,0 +1,135 @@
+Imports System.Data
+Imports System.Drawing
+Imports System.Globalization
+Imports MySql.Data.MySqlClient
+Imports RenviFen
+
+' The main window (issue 7), made as the program makes it (My.Forms.MDIParent1, the MainForm) and
+' shown, so New, Load and Shown run. Its files folder is $HOME/RenviFenini: test.runsettings gives the
+' tests a HOME of their own. MySQL is the MariaDB server of the README (127.0.0.1:23306, root/root).
+Public Class MainWindowTests
+    Implements IDisposable
+
+    Private Shared ReadOnly Cartella As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "RenviFenini")
+    Private Shared ReadOnly Prova As String = Path.Combine(Cartella, "eb7857ddde7c9ffddac14f0d")
+
+    ' Closes every message box the code opens, as a user pressing OK.
+    Private ReadOnly chiudi As New Timer With {.Interval = 100}
+
+    Public Sub New()
+        AddHandler chiudi.Tick, Sub()
+                                    For Each d In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                        d.Close()
+                                    Next
+                                End Sub
+        chiudi.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        chiudi.Dispose()
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+        For Each fi In {".dl1", "_1.dl1", "_2.dl1"} ' the next start is a first one for the trial period
+            File.Delete(Prova & fi)
+        Next
+    End Sub
+
+    ' Each start is the program's first in its process: the session table New fills is made anew.
+    Private Shared Function Avvia() As MDIParent1
+        Variabili.dataCurr_MySQL = New DataTable("MySQL_CurrentSession")
+        Dim f = Global.RenviFen.My.MyProject.Forms.MDIParent1
+        f.Show()
+        Attendi(300)
+        Return f
+    End Function
+
+    Private Shared Sub Attendi(ByVal ms As Integer)
+        Dim fine = Date.Now.AddMilliseconds(ms)
+        While Date.Now < fine
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
+    <Fact>
+    Public Sub First_start_sets_up_the_files_folder_connects_MySQL_and_lists_the_working_folder()
+        If Directory.Exists(Cartella) Then Directory.Delete(Cartella, True)
+        Dim lavoro = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "DL10_Data")
+        Directory.CreateDirectory(lavoro)
+        File.WriteAllText(Path.Combine(lavoro, "start.txt"), "x")
+        Dim f = Avvia()
+
+        Assert.Equal(Cartella, Variabili.DirectFiles)
+        For Each nome In {"SerialConn.txt", "ConfigSog.txt", "Stringhe_PMV_ENG.txt", "Graph_Ta.bmp", "VisForm.txt", "MySQL_CurrentSession.xml", "ConnectionType.txt"}
+            Assert.True(File.Exists(Path.Combine(Cartella, nome)), nome)
+        Next
+        Assert.True(fg_MySQL_Connect)
+        Assert.Equal(Color.Green, f.MySQL_status.BackColor)
+        Using c As New MySqlConnection("server=127.0.0.1;port=23306;user id=root;password=root")
+            c.Open()
+            Assert.Equal(1L, CLng(New MySqlCommand("select count(*) from information_schema.tables where table_schema='db_renvifen' and table_name='infonet'", c).ExecuteScalar()))
+        End Using
+        Assert.Equal(lavoro, f.ExpTree1.RootItem.Path)
+        Assert.Contains(f.Lv1.Items.Cast(Of ListViewItem), Function(i) i.Text = "start.txt")
+    End Sub
+
+    ' Days since the first start, the count seen at the last start (_1) and the licensed days (_2):
+    ' a count below the stored one is a clock set back, beyond the period an expired licence; an
+    ' unlimited (the default) or running period starts normally.
+    <Theory>
+    <InlineData(0, "40", "Illimitata", False, "40")>
+    <InlineData(100, "0", "90", False, "0")>
+    <InlineData(30, "0", "90", True, "30")>
+    <InlineData(5, Nothing, Nothing, True, "0")>
+    Public Sub Trial_period_rules(ByVal giorni As Integer, ByVal contati As String, ByVal periodo As String, ByVal valida As Boolean, ByVal contatiDopo As String)
+        Directory.CreateDirectory(Cartella)
+        File.Delete(Prova & "_1.dl1") : File.Delete(Prova & "_2.dl1")
+        File.WriteAllText(Prova & ".dl1", Date.Today.AddDays(-giorni).ToString("yyyy/MM/dd", CultureInfo.InvariantCulture))
+        If contati IsNot Nothing Then File.WriteAllText(Prova & "_1.dl1", contati) : File.WriteAllText(Prova & "_2.dl1", periodo)
+
+        Dim f = Avvia()
+        Attendi(2500) ' one tick of Timer1, which locks the window of an invalid licence
+
+        Assert.Equal(valida, LicenzaValida)
+        Assert.Equal(contatiDopo, File.ReadAllText(Prova & "_1.dl1"))
+        Assert.Equal(If(periodo, "Illimitata"), File.ReadAllText(Prova & "_2.dl1"))
+        Assert.Equal(valida, f.ToolStrip1.Enabled)
+        Assert.Equal(Not valida, Application.OpenForms.OfType(Of FormRichiestaLicenza).Any())
+    End Sub
+
+    <Fact>
+    Public Sub Selecting_a_folder_lists_its_folders_then_its_files_with_their_columns()
+        Dim f = Avvia()
+        Dim dir = Path.Combine(Path.GetTempPath(), "rf_list_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(dir, "Site B"))
+        File.WriteAllText(Path.Combine(dir, "b.txt"), New String("x"c, 1536))
+        File.WriteAllText(Path.Combine(dir, "a.csv"), "1;2")
+
+        CartellaDiLavoro = dir
+        f.CaricaDirectory()
+        Attendi(300)
+
+        Dim righe = f.Lv1.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Take(3).Select(Function(s) s.Text))).ToArray()
+        Assert.Equal({"Site B||File Folder", "a.csv|3 Bytes|CSV File", "b.txt|2 KB|TXT File"}, righe)
+        Directory.Delete(dir, True)
+    End Sub
+
+    <Fact>
+    Public Sub Language_menu_rewrites_SerialConn_and_relabels_the_window()
+        Dim f = Avvia()
+        f.EnglishToolStripMenuItem.PerformClick()
+        Dim inglese = f.TSB_Dump.Text
+        Dim bandiera = f.LanguageToolStripMenuItem.Image
+
+        f.ItalianToolStripMenuItem.PerformClick()
+
+        Assert.Equal("ITA", Language)
+        Assert.EndsWith(";ITA;1", File.ReadAllText(Path.Combine(Cartella, "SerialConn.txt")).Trim())
+        Assert.Equal(Dizionario.StringaTesto(4), f.TSB_Dump.Text)
+        Assert.NotEqual(inglese, f.TSB_Dump.Text)
+        Assert.NotSame(bandiera, f.LanguageToolStripMenuItem.Image)
+        f.EnglishToolStripMenuItem.PerformClick()
+    End Sub
+
+End Class
