@@ -8,6 +8,7 @@ Partial Public Class FormIREQ
     ''' </summary>
     Private Sub FormIREQ_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Text = StringaTesto(108)
+        Label112.Text = "ISO 11079 - " & StringaTesto(108)
         Bt_report.Text = StringaTesto(272)
         Bt_exit.Text = StringaTesto(6)
         Lb_data.Text = StringaTesto(120)
@@ -22,6 +23,11 @@ Partial Public Class FormIREQ
         Label_13.Text = TXT_LABEL(1062)
         L_14.Text = StringaTesto(124) & " (" & StringaTesto(81) & ")"
 
+        ' The two result panels share the place under the choice between them.
+        Panel_IREQ.Location = New Point(0, 115)
+        Panel_IREQ.Size = New Size(Panel3.Width, Panel3.Height - 115)
+        Panel_RT.Location = Panel_IREQ.Location
+        Panel_RT.Size = Panel_IREQ.Size
         Rb_IREQ.Text = "IREQ, Dlim"
         Rb_RT.Text = "RT"
         LbTitle_IREQ.Text = StringaTesto1(4091) 'Required clothing insulation

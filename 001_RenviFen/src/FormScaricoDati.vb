@@ -67,6 +67,7 @@ Public Class FormScaricoDati
     End Sub
 
     Private Sub DumpToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DumpToolStripButton.Click
+        dataGridView1.EndEdit()     ' a tick just clicked counts
         Dim righe = dataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) CBool(r.Cells(0).Value)).ToList
         If righe.Count = 0 Then
             MessageBox.Show(StringaTesto(1117), StringaTesto(1116), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

@@ -170,17 +170,18 @@ Public Class InstrumentTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        ' the pair and the stand-in go first, whatever the windows do when they are disposed
+        If strumento IsNot Nothing Then strumento.Kill() : strumento.WaitForExit()
+        socat.Kill()
+        socat.WaitForExit()
+        File.Delete("/dev/ttyS96")
+        File.Delete("/dev/ttyS97")
         chiudi.Dispose()
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
         fg_connesso = -1
         SerialON = 0
-        If strumento IsNot Nothing Then strumento.Kill() : strumento.WaitForExit()
-        socat.Kill()
-        socat.WaitForExit()
-        File.Delete("/dev/ttyS96")
-        File.Delete("/dev/ttyS97")
         Directory.Delete(lavoro, True)
     End Sub
 End Class
