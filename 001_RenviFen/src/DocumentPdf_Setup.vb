@@ -190,7 +190,7 @@ Public Class DocumentPdf_Setup
 
     ' The address book writes the chosen entry straight into the boxes of this form.
     Private Sub Bt_rubrica_Click(sender As Object, e As EventArgs) Handles Bt_rubrica.Click
-        FormRubrica.Show()
+        FormRubrica.ShowDialog()
     End Sub
 
     ''' <summary>

@@ -164,14 +164,14 @@ Public Class AnalysisTests
     End Sub
 
     <Fact>
-    Public Sub Cold_gives_the_ISO_11079_IREQ_and_wind_chill()
+    Public Sub Cold_gives_the_ISO_11079_table_F1_IREQ_and_the_wind_chill()
         Imposta("strVestVal", "1.0")
-        Imposta("strActivVal", Convert.ToString(90 / 58.15, CultureInfo.InvariantCulture))
-        Medie({"303", "Ta", -10}, {"308", "Tr", -10}, {"26", "Va", 5}, {"24", "RH", 85})
+        Imposta("strActivVal", Convert.ToString(175 / 58.15, CultureInfo.InvariantCulture))
+        Medie({"303", "Ta", -30}, {"308", "Tr", -30}, {"26", "Va", 5}, {"24", "RH", 85})
         Dim f = Mostra("FormIREQ")
-        Assert.Equal(-17.45, Valore(f, "Lb_val_WCI"))             ' 13.12+0.6215·ta-11.37·18^0.16+0.3965·ta·18^0.16
-        Assert.Equal("3.5", C(Of Label)(f, "LbNeutralVal_IREQ").Text)
+        Assert.Equal("2.6", C(Of Label)(f, "LbNeutralVal_IREQ").Text)   ' table F.1: -30 °C, 5 m/s, 175 W/m²
         Assert.Equal(C(Of Label)(f, "LbNeutralVal_IREQ").Text, C(Of Label)(f, "Label43").Text)
+        Assert.Equal(-42.47, Valore(f, "Lb_val_WCI"))             ' 13.12+0.6215·ta-11.37·18^0.16+0.3965·ta·18^0.16
     End Sub
 
     <Fact>
