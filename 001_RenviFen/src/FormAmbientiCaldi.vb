@@ -88,7 +88,8 @@ Public Class FormAmbientiCaldi
         Lb_sy_wbgto.Text = "WBGT(o)"
         Lb_val_wbgto.Text = "ERR"
 
-        For i As Integer = 0 To ValoreMedioAmbiente.Length - 1
+        ' Only the slots of this analysis start flagged; the other analyses' stay as they left them.
+        For Each i As Integer In {0, 1, 2, 7, 8}
             ValoreMedioAmbiente(i).Tipo = "ERR"
         Next
 

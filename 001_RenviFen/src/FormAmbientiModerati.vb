@@ -80,7 +80,8 @@ Public Class FormAmbientiModerati
         Lb_sy_Va.Text = "Va"
         Lb_val_Va.Text = "ERR"
 
-        For i As Integer = 0 To ValoreMedioAmbiente.Length - 1
+        ' Only the slots of this analysis start flagged; the other analyses' stay as they left them.
+        For Each i As Integer In {3, 4, 5, 9}
             ValoreMedioAmbiente(i).Tipo = "ERR"
         Next
 

@@ -893,11 +893,11 @@ Public Class FormAmbientiSeveriCaldi
         With phase_parameters
             .metabolismo = EnMet_Wm2
             .isolamento_vestiario = Icl_clo_tot
-            .temperatura_aria = ValoreMedioAmbiente(2).Value
-            .temperatura_radiante = ValoreMedioAmbiente(6).Value
+            .temperatura_aria = ValoreMedioAmbiente(3).Value
+            .temperatura_radiante = ValoreMedioAmbiente(9).Value
             .velocita_aria = ValoreMedioAmbiente(5).Value
             .umidita_relativa = ValoreMedioAmbiente(4).Value
-            .press_vap = Math.Round(ValoreMedioAmbiente(4).Value * 10.0# * Math.Exp(16.6536 - 4030.183 / (ValoreMedioAmbiente(2).Value + 235.0#)) / 1000.0#, 3) 'kPa
+            .press_vap = Math.Round(ValoreMedioAmbiente(4).Value * 10.0# * Math.Exp(16.6536 - 4030.183 / (ValoreMedioAmbiente(3).Value + 235.0#)) / 1000.0#, 3) 'kPa
 
             .peso = Convert.ToDouble(DataGridView_1.Item(1, 0).Value)
             .altezza = Convert.ToDouble(DataGridView_1.Item(1, 1).Value)

@@ -54,8 +54,8 @@ Public Class FormDiscomfortModerati
 
         CaricaStatistica(DataGridViewStatistica)
 
-        ' Symbol, text and the ERR shown until the measure is found; slots as FormAnalisiDati
-        ' uses them for program B: 0 Th, 1 Tb, 2 Tn, 3 Tk, 4 Tf, 5 Tp, 6 Dt.
+        ' Symbol, text and the ERR shown until the measure is found; slots 10 Th, 11 Tb, 12 Tn,
+        ' 13 Tk, 14 Tf, 15 Tp, 16 Dt, apart from those of the other analyses.
         Dim sy() As Label = {Lb_sy_Th, Lb_sy_Tb, Lb_sy_Tn, Lb_sy_Tk, Lb_sy_Tf, Lb_sy_P, Lb_sy_Dt}
         Dim txt() As Label = {Lb_text_Th, Lb_text_Tb, Lb_text_Tn, Lb_text_Tk, Lb_text_Tf, Lb_text_P, Lb_text_Dt}
         Dim val() As Label = {Lb_val_Th, Lb_val_Tb, Lb_val_Tn, Lb_val_Tk, Lb_val_Tf, Lb_val_P, Lb_val_Dt}
@@ -67,17 +67,16 @@ Public Class FormDiscomfortModerati
         Dim tags()() As String = {New String() {"256"}, New String() {"257"}, New String() {"258"}, New String() {"259"},
                                   New String() {"260"}, New String() {"261", "263"}, New String() {"262"}}
 
-        For i As Integer = 0 To ValoreMedioAmbiente.Length - 1
-            ValoreMedioAmbiente(i).Tipo = "ERR"
-        Next
+        Dim medie() As tipomis = ValoreMedioAmbiente
         For k As Integer = 0 To sy.Length - 1
+            medie(10 + k).Tipo = "ERR"
             sy(k).Text = simboli(k)
             txt(k).Text = testi(k)
             val(k).Text = "ERR"
             For i As Integer = 0 To DataGridViewStatistica.Columns.Count - 1
                 If tags(k).Contains(Convert.ToString(DataGridViewStatistica.Columns(i).Tag)) Then
-                    ValoreMedioAmbiente(k).Value = DataGridViewStatistica.Rows(2).Cells(i).Value
-                    ValoreMedioAmbiente(k).Tipo = Nothing
+                    medie(10 + k).Value = DataGridViewStatistica.Rows(2).Cells(i).Value
+                    medie(10 + k).Tipo = Nothing
                     sy(k).Text = DataGridViewStatistica.Columns(i).HeaderText
                     val(k).Text = DataGridViewStatistica.Rows(2).Cells(i).Value
                 End If
@@ -86,22 +85,22 @@ Public Class FormDiscomfortModerati
 
         ' Th and Tk give the vertical difference, Tf the floor, Dt the asymmetry; without any of
         ' them the report is refused.
-        fg_stampa_report = (ValoreMedioAmbiente(0).Tipo = Nothing And ValoreMedioAmbiente(3).Tipo = Nothing And
-                            ValoreMedioAmbiente(4).Tipo = Nothing And ValoreMedioAmbiente(6).Tipo = Nothing)
+        fg_stampa_report = (medie(10).Tipo = Nothing And medie(13).Tipo = Nothing And
+                            medie(14).Tipo = Nothing And medie(16).Tipo = Nothing)
 
         Lb_val_PD_deltaTtemp.Text = "ERR"
         Lb_val_PD_tempPavimento.Text = "ERR"
         For Each lb As Label In New Label() {Lb_val_PD_soffitto_caldo, Lb_val_PD_soffitto_freddo, Lb_val_PD_parete_calda, Lb_val_PD_parete_fredda}
             lb.Text = "ERR"
         Next
-        If ValoreMedioAmbiente(0).Tipo = Nothing And ValoreMedioAmbiente(3).Tipo = Nothing Then
-            Lb_val_PD_deltaTtemp.Text = Math.Round(CalcolaPD_testa_caviglie(ValoreMedioAmbiente(0).Value - ValoreMedioAmbiente(3).Value), 1)
+        If medie(10).Tipo = Nothing And medie(13).Tipo = Nothing Then
+            Lb_val_PD_deltaTtemp.Text = Math.Round(CalcolaPD_testa_caviglie(medie(10).Value - medie(13).Value), 1)
         End If
-        If ValoreMedioAmbiente(4).Tipo = Nothing Then
-            Lb_val_PD_tempPavimento.Text = Math.Round(CalcolaPD_pavimento(ValoreMedioAmbiente(4).Value), 1)
+        If medie(14).Tipo = Nothing Then
+            Lb_val_PD_tempPavimento.Text = Math.Round(CalcolaPD_pavimento(medie(14).Value), 1)
         End If
-        If ValoreMedioAmbiente(6).Tipo = Nothing Then
-            Dim tpr As Double = Math.Abs(ValoreMedioAmbiente(6).Value)
+        If medie(16).Tipo = Nothing Then
+            Dim tpr As Double = Math.Abs(medie(16).Value)
             Lb_val_PD_soffitto_caldo.Text = Math.Round(CalcolaAsimmetria(1, tpr), 1)
             Lb_val_PD_parete_fredda.Text = Math.Round(CalcolaAsimmetria(2, tpr), 1)
             Lb_val_PD_soffitto_freddo.Text = Math.Round(CalcolaAsimmetria(3, tpr), 1)

@@ -81,7 +81,8 @@ Partial Public Class FormIREQ
         Lb_sy_WCI.Text = StringaTesto1(4094)
         Lb_val_WCI.Text = "ERR"
 
-        For i As Integer = 0 To ValoreMedioAmbiente.Length - 1
+        ' Only the slots of this analysis start flagged; the other analyses' stay as they left them.
+        For Each i As Integer In {3, 4, 5, 9}
             ValoreMedioAmbiente(i).Tipo = "ERR"
         Next
 

@@ -30,7 +30,12 @@ Partial Public Class Form_VisualizzaDati
     End Sub
 
     Private Sub VisualizzaReport(ByVal filePath As String)
-        Process.Start(filePath)
+        ' senza un programma associato ai PDF (Mono su Linux) il report resta nella cartella di lavoro
+        Try
+            Process.Start(filePath)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "RenviFen", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
     End Sub
 
     ''' <summary>

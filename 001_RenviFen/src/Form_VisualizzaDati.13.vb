@@ -176,7 +176,7 @@ Partial Public Class Form_VisualizzaDati
     End Sub
 
     ''' <summary>
-    ''' Disegna le curve della finestra. Multigrafico: un grafico per misura (Tag = grandezza) con le soglie di allarme
+    ''' Disegna le curve della finestra. Multigrafico: un grafico per misura (Tag = codice del tipo) con le soglie di allarme
     ''' A e B. Grafico singolo: tutte le curve da mostrare, anche quelle delle raccolte, ognuna con il suo asse Y,
     ''' senza etichette se CB_Yaxis è selezionato. L'asse X va da From_DateMySQL_double a To_DateMySQL_double.
     ''' </summary>
@@ -392,7 +392,7 @@ Partial Public Class Form_VisualizzaDati
     ''' Statistica dei campioni validi della finestra nella griglia: una colonna per misura (stessi Name, testo e Tag
     ''' della griglia dati), righe massimo, minimo, media, deviazione standard. Per il report prepara anche la
     ''' statistica di ogni giorno (datatableStatistica) e la descrizione di ogni misura (listStatistics_Measure:
-    ''' n;colonna;decimali;testo;codice del tipo).
+    ''' n;colonna;decimali;testo;grandezza).
     ''' </summary>
     Private Sub CalcolaStatistica()
         Dim tabella As New DataTable()
@@ -426,7 +426,7 @@ Partial Public Class Form_VisualizzaDati
                 tabellaGiorni.Rows.Add(riga.ToArray())
             Next
             giornaliere.Add(tabellaGiorni)
-            listStatistics_Measure.Add(String.Format("{0};{1};{2};{3};{4}", c, colonna.Name, decimali, colonna.HeaderText, colonna.Tag))
+            listStatistics_Measure.Add(String.Format("{0};{1};{2};{3};{4}", c, colonna.Name, decimali, colonna.HeaderText, colonna.HeaderText.Split(" "c)(0)))
         Next
         datatableStatistica = giornaliere.ToArray()
 
@@ -490,10 +490,7 @@ Partial Public Class Form_VisualizzaDati
         For Each f As ChartSettingsDialog In Application.OpenForms.OfType(Of ChartSettingsDialog)().ToList()
             f.Close()
         Next
-        Try
-            MySQL_VisualizzaDati_Connection.Close()
-        Catch ex As Exception
-        End Try
+        MySQL_VisualizzaDati_Connection.Close()
         fg_VisualizzaDati_MySQL_Connect = False
     End Sub
 

@@ -15,9 +15,10 @@ Public Class AnalysisTests
     Private Shared ReadOnly Variabili As Type = Programma.GetType("RenviFen.Variabili")
     Private ReadOnly cartella As String = Path.Combine(Path.GetTempPath(), "rf_analysis_" & Guid.NewGuid().ToString("N"))
     Private ReadOnly aperti As New List(Of Form)
-    ' Answers the dialogs the code opens: the report set-up as the test says, message boxes with OK.
+    ' Answers the dialogs the code opens: the one named as the test says, message boxes with OK.
     Private ReadOnly dialoghi As New Timer With {.Interval = 100}
-    Private impostaReport As Action(Of Form)
+    Private dialogo As String
+    Private risposta As Action(Of Form)
 
     Public Sub New()
         Dizionario.CaricaLabel()
@@ -34,9 +35,9 @@ Public Class AnalysisTests
         AddHandler dialoghi.Tick, Sub()
                                       For Each d In Application.OpenForms.Cast(Of Form).ToList()
                                           If d.GetType().Name = "MessageBoxForm" Then d.Close()
-                                          If d.Name = "DocumentPdf_Setup" AndAlso d.Visible AndAlso impostaReport IsNot Nothing Then
-                                              Dim azione = impostaReport
-                                              impostaReport = Nothing
+                                          If d.Name = dialogo AndAlso d.Visible AndAlso risposta IsNot Nothing Then
+                                              Dim azione = risposta
+                                              risposta = Nothing
                                               azione(d)
                                           End If
                                       Next
@@ -52,6 +53,7 @@ Public Class AnalysisTests
         For Each tabella As String In {"dtStatMax", "dtStatMin", "dtStatAvg", "dtStatStd"}
             Imposta(tabella, New DataTable)
         Next
+        Directory.Delete(cartella, True)
     End Sub
 
     Private Shared Sub Imposta(ByVal nome As String, ByVal valore As Object)
@@ -126,9 +128,10 @@ Public Class AnalysisTests
         Dim f = Mostra("FormAmbientiModerati")
         Assert.Equal("ERR", C(Of Label)(f, "Lb_val_Tr").Text)
         Assert.Equal("ERR", C(Of Label)(f, "Lb_result_PMV").Text)
-        impostaReport = Sub(d) Throw New InvalidOperationException("no set-up expected")
+        dialogo = "DocumentPdf_Setup"
+        risposta = Sub(d) Throw New InvalidOperationException("no set-up expected")
         C(Of Button)(f, "Bt_report").PerformClick()
-        Assert.NotNull(impostaReport)
+        Assert.NotNull(risposta)
     End Sub
 
     <Fact>
@@ -164,6 +167,28 @@ Public Class AnalysisTests
     End Sub
 
     <Fact>
+    Public Sub PHS_through_the_posture_and_walking_dialogs_gives_the_ISO_7933_annex_case_1()
+        Imposta("strActivVal", Convert.ToString(150 / 58.15, CultureInfo.InvariantCulture))
+        ' 33.89 % at 40 °C is a vapour pressure of 2.5 kPa
+        Medie({"303", "Ta", 40}, {"308", "Tr", 40}, {"26", "Va", 0.3}, {"24", "RH", 33.89})
+        Dim f = Mostra("FormAmbientiSeveriCaldi")
+        Dim grid = C(Of DataGridView)(f, "DataGridView_1")
+        ' posture standing (row 8), walking speed not given (row 11): the second choice of each
+        For Each riga In {8, 11}
+            dialogo = If(riga = 8, "FormImpostaDatiSeveriCaldi_3", "FormImpostaDatiSeveriCaldi_4")
+            risposta = Sub(d)
+                           C(Of ComboBox)(d, "ComboBox1").SelectedIndex = 1
+                           C(Of Button)(d, "Button1").PerformClick()
+                       End Sub
+            grid.GetType().GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(1, riga)})
+            Assert.Null(risposta)
+        Next
+        Assert.True(f.Enabled)
+        ' rectal temperature, water loss, exposure limit for the rectal temperature
+        Assert.Equal({"37.5", "6168", "480"}, {"Label10", "Label9", "Label8"}.Select(Function(n) C(Of Label)(f, n).Text))
+    End Sub
+
+    <Fact>
     Public Sub Cold_gives_the_ISO_11079_table_F1_IREQ_and_the_wind_chill()
         Imposta("strVestVal", "1.0")
         Imposta("strActivVal", Convert.ToString(175 / 58.15, CultureInfo.InvariantCulture))
@@ -184,13 +209,14 @@ Public Class AnalysisTests
         ' The chart images folder a report with charts leaves in the files folder; the PMV chart is
         ' saved next to it.
         Directory.CreateDirectory(Path.Combine(cartella, "resources", "img"))
-        impostaReport = Sub(d)
-                            C(Of CheckBox)(d, "CheckBox_stampa_copertina").Checked = True
-                            C(Of CheckBox)(d, "CheckBox_titolo").Checked = True
-                            C(Of TextBox)(d, "TextBox_titolo").Text = "Office 3 survey"
-                            C(Of CheckBox)(d, "CheckBox_stampa_grafici").Checked = False
-                            C(Of Button)(d, "Bt_apply").PerformClick()
-                        End Sub
+        dialogo = "DocumentPdf_Setup"
+        risposta = Sub(d)
+                       C(Of CheckBox)(d, "CheckBox_stampa_copertina").Checked = True
+                       C(Of CheckBox)(d, "CheckBox_titolo").Checked = True
+                       C(Of TextBox)(d, "TextBox_titolo").Text = "Office 3 survey"
+                       C(Of CheckBox)(d, "CheckBox_stampa_grafici").Checked = False
+                       C(Of Button)(d, "Bt_apply").PerformClick()
+                   End Sub
         ' The report is written, then handed to the desktop's opener, which Mono 6.8 cannot start
         ' for a document (Win32Exception "Access denied").
         Try
