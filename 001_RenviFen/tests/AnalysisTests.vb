@@ -217,12 +217,7 @@ Public Class AnalysisTests
                        C(Of CheckBox)(d, "CheckBox_stampa_grafici").Checked = False
                        C(Of Button)(d, "Bt_apply").PerformClick()
                    End Sub
-        ' The report is written, then handed to the desktop's opener, which Mono 6.8 cannot start
-        ' for a document (Win32Exception "Access denied").
-        Try
-            C(Of Button)(f, "Bt_report").PerformClick()
-        Catch ex As ComponentModel.Win32Exception
-        End Try
+        C(Of Button)(f, "Bt_report").PerformClick()
 
         Dim pdf = Directory.GetFiles(cartella, "Doc_*.pdf").Single()
         Dim testo As New Text.StringBuilder

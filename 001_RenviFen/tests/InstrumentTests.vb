@@ -15,6 +15,7 @@ Public Class InstrumentTests
     Private ReadOnly lavoro As String = Path.Combine(Path.GetTempPath(), "rf_instrument_" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
+        MainWindowTests.UnaEsecuzioneAllaVolta()   ' its main window uses the files of HOME too
         ' Message boxes are answered with OK; the instrument's description closes once it allows it (2 s).
         AddHandler chiudi.Tick, Sub()
                                     For Each d In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "MessageBoxForm" OrElse TypeOf x Is FormDescrizioneStrumentoConnesso).ToList()

@@ -16,23 +16,33 @@ Public Class MainWindowTests
     ' Closes every message box the code opens, as a user pressing OK.
     Private ReadOnly chiudi As New Timer With {.Interval = 100}
 
+    ' Every run of these tests on the machine has the same HOME (test.runsettings), so the same files:
+    ' a run waits for this lock before it starts the program there and keeps it until its process ends.
+    Private Shared blocco As FileStream
+
+    Friend Shared Sub UnaEsecuzioneAllaVolta()
+        If blocco IsNot Nothing Then Return
+        blocco = New FileStream(Path.Combine(Path.GetDirectoryName(Cartella), ".renvifen_tests.lock"), FileMode.OpenOrCreate, FileAccess.ReadWrite, FileShare.ReadWrite)
+        Do
+            Try
+                blocco.Lock(0, 1) : Return
+            Catch ex As IOException
+                Threading.Thread.Sleep(500)
+            End Try
+        Loop
+    End Sub
+
     Public Sub New()
+        UnaEsecuzioneAllaVolta()
         AddHandler chiudi.Tick, Sub()
                                     For Each d In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
-                                        Dg("closing msgbox")
                                         d.Close()
                                     Next
                                 End Sub
         chiudi.Start()
-        Dg("ctor")
-    End Sub
-    Friend Shared Sub Dg(ByVal m As String)
-        Dim fs = String.Join(",", {".dl1", "_1.dl1", "_2.dl1"}.Select(Function(x) If(File.Exists(Prova & x), File.ReadAllText(Prova & x), "-")))
-        File.AppendAllText("/tmp/h15/diag.log", String.Format("{0:HH:mm:ss.fff} T{1} {2} files[{3}] Lic={4} vis={5} open[{6}]{7}", Date.Now, Threading.Thread.CurrentThread.ManagedThreadId, m, fs, LicenzaValida, visualizzaLic, String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(x) x.GetType().Name & "#" & x.GetHashCode() & If(x.Visible, "v", "h"))), vbLf))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Dg("dispose")
         chiudi.Dispose()
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
@@ -45,12 +55,8 @@ Public Class MainWindowTests
     ' Each start is the program's first in its process: the session table New fills is made anew.
     Private Shared Function Avvia() As MDIParent1
         Variabili.dataCurr_MySQL = New DataTable("MySQL_CurrentSession")
-        Dg("avvia")
         Dim f = Global.RenviFen.My.MyProject.Forms.MDIParent1
-        Dg("got f#" & f.GetHashCode() & " handle=" & f.IsHandleCreated & " vis=" & f.Visible)
-        AddHandler f.Load, Sub() Dg("LOAD f#" & f.GetHashCode())
         f.Show()
-        Dg("shown")
         Attendi(300)
         Return f
     End Function
@@ -101,7 +107,6 @@ Public Class MainWindowTests
 
         Dim f = Avvia()
         Attendi(2500) ' one tick of Timer1, which locks the window of an invalid licence
-        Dg("after wait f#" & f.GetHashCode() & " tool=" & f.ToolStrip1.Enabled)
 
         Assert.Equal(valida, LicenzaValida)
         Assert.Equal(contatiDopo, File.ReadAllText(Prova & "_1.dl1"))
