@@ -174,7 +174,7 @@ Partial Public Class Form_VisualizzaDati
             i = 0
             ' The copy grid takes the source grid's Name, which is printed as the heading above
             ' the data table.
-            dgv(i) = New DataGridView With {.Name = DataGridViewDati.Name}
+            dgv(i) = New DataGridView With {.Name = DataGridViewDati.Name, .AllowUserToAddRows = False}
             For Each column As DataGridViewColumn In DataGridViewDati.Columns
                 If column.Visible Then
                     ' Only visible source columns are copied. Tag is carried over because

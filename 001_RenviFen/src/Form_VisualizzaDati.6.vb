@@ -194,7 +194,7 @@ Partial Public Class Form_VisualizzaDati
             ' The PDF table is built from an off-screen copy of the grid, so filtering columns by
             ' report type does not change DataGridViewDati on the form.
             DataGridViewStorymore(idx) = New DataGridView With {
-                .Name = DataGridViewDati.Name
+                .Name = DataGridViewDati.Name, .AllowUserToAddRows = False
             }
 
             For Each c As DataGridViewColumn In DataGridViewDati.Columns

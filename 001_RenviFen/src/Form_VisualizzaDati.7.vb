@@ -157,7 +157,7 @@ Partial Public Class Form_VisualizzaDati
             End If
 
             Dim indice_riga As Integer = 0
-            dgv_dati(indice_riga) = New DataGridView
+            dgv_dati(indice_riga) = New DataGridView With {.AllowUserToAddRows = False}
             ' The copied grid keeps the source grid's Name, which later becomes the title of the
             ' data section.
             dgv_dati(indice_riga).Name = DataGridViewDati.Name

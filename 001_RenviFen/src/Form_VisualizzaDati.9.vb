@@ -1335,6 +1335,7 @@ Partial Public Class Form_VisualizzaDati
 					' cleared at the start and never taken up by the saved-graphs section; each
 					' run overwrites it.
 					Dim pathImgPMV As String = String.Format("{0}{1}resources{2}file_pmv.png", Variabili.DirectFiles, System.IO.Path.DirectorySeparatorChar, System.IO.Path.DirectorySeparatorChar)
+					Directory.CreateDirectory(Path.GetDirectoryName(pathImgPMV))
 
 
 					With FormAmbientiModerati
