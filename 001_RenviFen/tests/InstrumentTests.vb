@@ -172,7 +172,7 @@ Public Class InstrumentTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         ' the pair and the stand-in go first, whatever the windows do when they are disposed
-        If strumento IsNot Nothing Then strumento.Kill() : strumento.WaitForExit()
+        If strumento IsNot Nothing AndAlso Not strumento.HasExited Then strumento.Kill() : strumento.WaitForExit()
         socat.Kill()
         socat.WaitForExit()
         File.Delete("/dev/ttyS96")

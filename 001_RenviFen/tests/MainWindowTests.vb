@@ -17,19 +17,20 @@ Public Class MainWindowTests
     Private ReadOnly chiudi As New Timer With {.Interval = 100}
 
     ' Every run of these tests on the machine has the same HOME (test.runsettings), so the same files:
-    ' a run waits for this lock before it starts the program there and keeps it until its process ends.
+    ' a run waits (10 min at most) for this lock before it starts the program there and keeps it until
+    ' its process ends.
     Private Shared blocco As FileStream
 
     Friend Shared Sub UnaEsecuzioneAllaVolta()
         If blocco IsNot Nothing Then Return
         blocco = New FileStream(Path.Combine(Path.GetDirectoryName(Cartella), ".renvifen_tests.lock"), FileMode.OpenOrCreate, FileAccess.ReadWrite, FileShare.ReadWrite)
-        Do
+        For i = 1 To 1200
             Try
                 blocco.Lock(0, 1) : Return
             Catch ex As IOException
                 Threading.Thread.Sleep(500)
             End Try
-        Loop
+        Next
     End Sub
 
     Public Sub New()
