@@ -77,49 +77,7 @@ Public Class FormAmbientiSeveriCaldi
         Scrivi_tabella()
         AggiornaDatiInput()
 
-        DataGridViewStatistica.Rows.Clear()
-        DataGridViewStatistica.Columns.Clear()
-
-
-        DataGridViewStatistica.Columns.Add("statistics", Dizionario.StringaTesto(3304))
-        DataGridViewStatistica.Columns("statistics").Tag = "statistics"
-        ' Statistic names lose "max_" to find the matching "text_" column for header and Tag. A
-        ' statistic without such a column throws.
-        For i As Integer = 0 To dtStatMax.Columns.Count - 1
-            Dim col_name As String = dtStatMax.Columns(i).ColumnName.Trim.ToLower(Globalization.CultureInfo.InvariantCulture).Replace("max_", "")
-            Dim col_text As String = Form_VisualizzaDati.DataGridViewDati.Columns($"text_{col_name}").HeaderText
-            Dim col_tag As String = Form_VisualizzaDati.DataGridViewDati.Columns($"text_{col_name}").Tag
-            DataGridViewStatistica.Columns.Add($"meas_{col_name}", col_text)
-            DataGridViewStatistica.Columns($"meas_{col_name}").Tag = col_tag
-        Next
-
-        DataGridViewStatistica.Rows.Add(7)
-        For icol As Integer = 0 To dtStatMax.Columns.Count - 1
-            ' Max and min are stored as text with the local separator, so the differences in rows
-            ' 4 to 6 convert them back under the current culture.
-            DataGridViewStatistica.Rows(0).Cells(icol + 1).Value = dtStatMax.Rows(0).Item(icol).ToString.Replace(".", SeparatoreDecimale)  'massimi
-            DataGridViewStatistica.Rows(1).Cells(icol + 1).Value = dtStatMin.Rows(0).Item(icol).ToString.Replace(".", SeparatoreDecimale) 'minimi
-            DataGridViewStatistica.Rows(2).Cells(icol + 1).Value = Math.Round(dtStatAvg.Rows(0).Item(icol), 2) 'media
-            DataGridViewStatistica.Rows(3).Cells(icol + 1).Value = Math.Round(dtStatStd.Rows(0).Item(icol), 4) 'std
-            DataGridViewStatistica.Rows(4).Cells(icol + 1).Value = Math.Round(DataGridViewStatistica.Rows(0).Cells(icol + 1).Value - DataGridViewStatistica.Rows(1).Cells(icol + 1).Value, 2) 'Max-Min
-            DataGridViewStatistica.Rows(5).Cells(icol + 1).Value = Math.Round(DataGridViewStatistica.Rows(0).Cells(icol + 1).Value - DataGridViewStatistica.Rows(2).Cells(icol + 1).Value, 4) 'Max-Avg
-            DataGridViewStatistica.Rows(6).Cells(icol + 1).Value = Math.Round(DataGridViewStatistica.Rows(2).Cells(icol + 1).Value - DataGridViewStatistica.Rows(1).Cells(icol + 1).Value, 4) 'Avg-Min
-        Next
-
-        DataGridViewStatistica.Rows(0).Cells("statistics").Value = "Max"
-        DataGridViewStatistica.Rows(1).Cells("statistics").Value = "Min"
-        DataGridViewStatistica.Rows(2).Cells("statistics").Value = "Avg"
-        DataGridViewStatistica.Rows(3).Cells("statistics").Value = "Std"
-        DataGridViewStatistica.Rows(4).Cells("statistics").Value = "Max-Min"
-        DataGridViewStatistica.Rows(5).Cells("statistics").Value = "Max-Avg"
-        DataGridViewStatistica.Rows(6).Cells("statistics").Value = "Avg-Min"
-
-        For icol As Integer = 0 To DataGridViewStatistica.Columns.Count - 1
-            DataGridViewStatistica.Columns(icol).AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
-        Next
-
-        DataGridViewStatistica.RowHeadersVisible = False
-        DataGridViewStatistica.Visible = True
+        CaricaStatistica(DataGridViewStatistica)
 
         Dim arrTag As New ArrayList()
         For icol As Integer = 0 To DataGridViewStatistica.Columns.Count - 1

@@ -1,10 +1,10 @@
 ''' <summary>
-''' Shared by the environment analyses opened from the data viewer (PMV, discomfort, WBGT, IREQ).
+''' Shared by the environment analyses opened from the data viewer (PMV, discomfort, WBGT, IREQ, PHS).
 ''' </summary>
 Module ModuleAnalisiAmbienti
 
     ''' <summary>
-    ''' Fills an analysis form's statistics grid as FormAmbientiSeveriCaldi_Load does: a first
+    ''' Fills an analysis form's statistics grid: a first
     ''' column of row names, then one column per measure of dtStatMax ("max_N"), headed and tagged
     ''' like the data viewer's "text_N" column, with rows Max, Min, Avg, Std, Max-Min, Max-Avg,
     ''' Avg-Min. Row 2 (Avg) is where the analyses take their averages, found by column Tag.
@@ -15,6 +15,8 @@ Module ModuleAnalisiAmbienti
 
         grid.Columns.Add("statistics", Dizionario.StringaTesto(3304))
         grid.Columns("statistics").Tag = "statistics"
+        ' Statistic names lose "max_" to find the matching "text_" column for header and Tag. A
+        ' statistic without such a column throws.
         For i As Integer = 0 To dtStatMax.Columns.Count - 1
             Dim col_name As String = dtStatMax.Columns(i).ColumnName.Trim.ToLower(Globalization.CultureInfo.InvariantCulture).Replace("max_", "")
             Dim col_text As String = Form_VisualizzaDati.DataGridViewDati.Columns($"text_{col_name}").HeaderText
@@ -25,6 +27,8 @@ Module ModuleAnalisiAmbienti
 
         grid.Rows.Add(7)
         For icol As Integer = 0 To dtStatMax.Columns.Count - 1
+            ' Max and min are stored as text with the local separator, so the differences in rows
+            ' 4 to 6 convert them back under the current culture.
             grid.Rows(0).Cells(icol + 1).Value = dtStatMax.Rows(0).Item(icol).ToString.Replace(".", SeparatoreDecimale)  'massimi
             grid.Rows(1).Cells(icol + 1).Value = dtStatMin.Rows(0).Item(icol).ToString.Replace(".", SeparatoreDecimale) 'minimi
             grid.Rows(2).Cells(icol + 1).Value = Math.Round(dtStatAvg.Rows(0).Item(icol), 2) 'media
