@@ -29,6 +29,7 @@ Partial Public Class Form1
         spHeat = 57.83 * weight / _bodySurfaceArea
         _sweatPredicted = 0
         SWtot = 0
+        _sweatTotalGrams = 0
         _rectalTemperature = 36.8
         _coreTemperature = 36.8
         _skinTemperature = 34.1
@@ -41,6 +42,10 @@ Partial Public Class Form1
         ' and 3750.
         Dmax50 = 0.075 * weight * 1000
         Dmax95 = 0.05 * weight * 1000
+        If variabili.phs_valori(0).bere = 0 Then
+            Dmax95 *= 0.6
+            Dmax50 = Dmax95
+        End If
         ' Per-minute smoothing factors. Each step moves a value the fraction 1 - c toward its
         ' target: about 9.5% for Tcreq and sweat (c ≈ 0.905) and about 28% for skin temperature (c
         ' ≈ 0.717).
@@ -308,10 +313,6 @@ Partial Public Class Form1
             End If
             If Dlimloss95 = 0 And _sweatTotalGrams >= Dmax95 Then
                 Dlimloss95 = i
-            End If
-            If Drink = 0 Then
-                Dlimloss95 *= 0.6
-                Dlimloss50 = Dlimloss95
             End If
 
             ' Set Tre, SWp, SWtotg, Dlimtre, Dlimloss50 and Dlimloss95

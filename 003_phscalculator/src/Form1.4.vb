@@ -653,6 +653,7 @@ Partial Public Class Form1
         ' The guard is raised so that writing VapourPressureInput below does not run
         ' N_Pwv_air_ValueChanged, which would convert back and set this control again.
         fg_load = True
+        Try
         Dim current_index As Integer = Convert.ToInt32(N_phase.Value - 1)
         With Variabili.phase_parameters(current_index)
             .durata = Convert.ToDouble(N_duration.Value)
@@ -684,7 +685,9 @@ Partial Public Class Form1
             ' VapourPressureInput holds after the assignment above.
             Call save_current_data()
         End With
-        fg_load = False
+        Finally
+            fg_load = False
+        End Try
     End Sub
     Private Sub N_Pwv_air_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VapourPressureInput.ValueChanged
         If fg_load Then
@@ -694,6 +697,7 @@ Partial Public Class Form1
         ' This uses the same guard as N_RH_ValueChanged, so the relative-humidity and
         ' vapour-pressure handlers do not trigger each other.
         fg_load = True
+        Try
         Dim current_index As Integer = Convert.ToInt32(N_phase.Value - 1)
         With Variabili.phase_parameters(current_index)
             .durata = Convert.ToDouble(N_duration.Value)
@@ -726,7 +730,9 @@ Partial Public Class Form1
             .direzione_cammino = Convert.ToDouble(N_walk_direction.Value)
             Call save_current_data()
         End With
-        fg_load = False
+        Finally
+            fg_load = False
+        End Try
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click

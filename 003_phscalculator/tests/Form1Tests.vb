@@ -83,6 +83,21 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub Calculate_NoDrinkLowersBothWaterLossLimitsToTheSameMinute()
+        F.N_Drink.Value = 0
+        F.ToolStripButton3.PerformClick()
+        Assert.InRange(CInt(F.Label_dlimloss95.Text), 1, 479)
+        Assert.Equal(F.Label_dlimloss95.Text, F.Label_dlimloss50.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Humidity_OutOfRangeVapourPressureLeavesTheFormWorking()
+        Assert.Throws(Of ArgumentOutOfRangeException)(Sub() F.RelativeHumidityInput.Value = 80)
+        F.N_phase.Value = 2
+        Assert.Equal(0D, F.N_duration.Value)
+    End Sub
+
+    <Fact>
     Public Sub Charts_FollowTheCalculatedMinutesAndAreSavedForTheReport()
         Dim t0 = Date.Now.AddSeconds(-2)
         F.N_duration.Value = 120
