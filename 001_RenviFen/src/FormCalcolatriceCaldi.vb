@@ -188,12 +188,12 @@ Public Class FormCalcolatriceCaldi
         TextBox_peso.Text = peso.ValDisplay
         TextBox_altezza.Text = altezza.ValDisplay
 
+        Calcola_WBGT()
         Dim temp As Double = Convert.ToDouble(Label_WBGT.Text) + Convert.ToDouble(TextBox_CAV_VAL.Text)
         Label_WBGTeff.Text = temp.ToString
 
         WBGTeffCalcolato = temp
 
-        Calcola_WBGT()
         Calcola_WBGT_Limite()
 
         ' The range labels show Min and Max in the display unit, so they change when a unit combo

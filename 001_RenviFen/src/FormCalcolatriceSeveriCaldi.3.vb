@@ -365,7 +365,7 @@ Partial Public Class FormCalcolatriceSeveriCaldi
                         Case 9
                             AbbFr = 0.07
                     End Select
-                    .Item(1, 9).Value = CDbl(AbbFr)
+                    .Item(1, 9).Value = CStr(AbbFr)
 
                     ' The text must convert to Boolean, e.g. "True" or "False". Otherwise the
                     ' conversion throws and the exception is rethrown.

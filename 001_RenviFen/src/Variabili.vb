@@ -510,8 +510,8 @@ Module Variabili
     Public EnMet_Wm2 As Double
     Public Rend As Double
     Public Postura As Integer = 1
-    Public AbbFr As Double
-    Public Abbp As Double
+    Public AbbFr As String
+    Public Abbp As String = "0"
     Public D_bool As Boolean
     Public Ddefdir_bool As Boolean
     Public Ddefspeed_bool As Boolean

@@ -144,6 +144,7 @@ Public Class CalculatorTests
         Assert.Equal(28.5, Valore(f, "Label_WBGT"))              ' outdoor with sun: 0.7·25+0.2·40+0.1·30
         C(Of RadioButton)(f, "RadioButton5").Checked = True
         Assert.Equal(29.5, Valore(f, "Label_WBGT"))              ' indoor: 0.7·25+0.3·40
+        Assert.Equal(29.5 + Valore(f, "TextBox_CAV_VAL"), Valore(f, "Label_WBGTeff"))   ' effective: this WBGT, not the last one
         Assert.Equal(30, Valore(f, "Label_WBGTlimite"))          ' 1.8 m², 1.5 met: 169 W, acclimatised
         C(Of RadioButton)(f, "RadioButton2").Checked = True
         Assert.Equal(29, Valore(f, "Label_WBGTlimite"))          ' not acclimatised
@@ -168,6 +169,31 @@ Public Class CalculatorTests
             C(Of Button)(d, "Button1").PerformClick()
         Next
         Assert.Equal({"37.5", "6168", "480", "439", "298"}, {"Label10", "Label12", "Label14", "Label16", "Label24"}.Select(Function(n) C(Of Label)(f, n).Text))
+    End Sub
+
+    <Fact>
+    Public Sub Severe_hot_prints_after_the_clothing_and_posture_pickers()
+        Dim cartella = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "rf_calc_print")).FullName
+        Variabili.GetField("DirectFiles").SetValue(Nothing, cartella)
+        Dim f = Apri("FormCalcolatriceSeveriCaldi")
+        Dim grid = C(Of DataGridView)(f, "DataGridView1")
+        For Each riga In {9, 8}         ' reflective clothing, posture
+            Evento(grid, "OnCellDoubleClick", New DataGridViewCellEventArgs(1, riga))
+            Dim d = Application.OpenForms.Cast(Of Form).Last()
+            C(Of ComboBox)(d, "ComboBox1").SelectedIndex = 1
+            C(Of Button)(d, "Button1").PerformClick()
+        Next
+        Dim chiudi As New Timer With {.Interval = 200}      ' the print dialog: cancelled
+        AddHandler chiudi.Tick, Sub()
+                                    For Each d In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                        d.Close()
+                                    Next
+                                End Sub
+        chiudi.Start()
+        C(Of ToolStrip)(f, "ToolStrip1").Items("ToolStripDropDownButton1").PerformClick()
+        chiudi.Dispose()
+        Dim testo = File.ReadAllText(Path.Combine(cartella, "Calc_SEVERICALDI.txt"))
+        Assert.Contains(0.19.ToString(CultureInfo.CurrentCulture), testo)
     End Sub
 
     <Fact>
