@@ -50,17 +50,17 @@ Public Class FormCalcolatriceDisagio
         Label_DI.Text = Math.Round(DI, 1)
         ' Classes of the index (Thom, as used in biometeorology).
         If DI < 21 Then
-            Label_Classe.Text = "No discomfort"
+            Label_Classe.Text = StringaTesto(709)
         ElseIf DI < 24 Then
-            Label_Classe.Text = "Under 50% of the population feels discomfort"
+            Label_Classe.Text = StringaTesto(710)
         ElseIf DI < 27 Then
-            Label_Classe.Text = "Over 50% of the population feels discomfort"
+            Label_Classe.Text = StringaTesto(711)
         ElseIf DI < 29 Then
-            Label_Classe.Text = "Most of the population feels discomfort"
+            Label_Classe.Text = StringaTesto(712)
         ElseIf DI < 32 Then
-            Label_Classe.Text = "Everyone feels severe stress"
+            Label_Classe.Text = StringaTesto(713)
         Else
-            Label_Classe.Text = "State of medical emergency"
+            Label_Classe.Text = StringaTesto(714)
         End If
     End Sub
 

@@ -266,7 +266,7 @@ Public Class FormCalcolatricePsicrometro
 
         Label31.Text = StringaTesto(340)
 
-        Label40.Text = StringaTesto(384)
+        Label40.Text = StringaTesto(383)
         Label41.Text = StringaTesto(384)
         Label42.Text = StringaTesto(384)
 
