@@ -40,9 +40,7 @@ Public Module Dizionario
         StringaTesto(23) = "Instrument clock"
         StringaTesto(24) = "Activity and clothing"
         StringaTesto(27) = "Instrument not connected"
-        StringaTesto(29) = "Data processing"
         StringaTesto(30) = "Save"
-        StringaTesto(31) = "Print"
         StringaTesto(36) = "Subject"
         StringaTesto(49) = "No instrument answered on the selected port. Check the cable and the connection settings."
         StringaTesto(50) = "The serial port could not be opened."
@@ -106,10 +104,6 @@ Public Module Dizionario
         'Statistics and data tables
         StringaTesto(42) = "Date/Time"
         StringaTesto(102) = "Statistics"
-        StringaTesto(103) = "Maximum"
-        StringaTesto(104) = "Minimum"
-        StringaTesto(105) = "Average"
-        StringaTesto(106) = "Standard deviation"
         StringaTesto(65) = "Not measured"
 
         'Charts
@@ -136,7 +130,6 @@ Public Module Dizionario
         StringaTesto(109) = "Hot environments"
         StringaTesto(110) = "Severe hot environments"
         StringaTesto(111) = "Overall statistics"
-        StringaTesto(112) = "Channel description"
         StringaTesto(113) = "Chart configuration"
         StringaTesto(329) = "Calculator"
         StringaTesto(397) = "Psychrometer"
@@ -198,16 +191,6 @@ Public Module Dizionario
         StringaTesto(3375) = "Clothing:"
         StringaTesto(3376) = "Activity:"
 
-        'Report headers (FormAnagraficaPMV)
-        StringaTesto(164) = "according to ISO 11079 (Required clothing insulation IREQ)"
-        StringaTesto(275) = "Sampling interval: "
-        StringaTesto(677) = "Not specified"
-        StringaTesto(692) = "Survey of hot environments"
-        StringaTesto(693) = "Hot environment"
-        StringaTesto(694) = "Predicted Heat Strain (PHS)"
-        StringaTesto(695) = "Survey of cold environments"
-        StringaTesto(696) = "Cold environment"
-        StringaTesto(697) = "Required clothing insulation (IREQ)"
 
         'FormCalcolatriceFreddi / FormIREQ (ISO 11079)
         StringaTesto(890) = "Wind chill temperature"
@@ -417,28 +400,13 @@ Public Module Dizionario
         StringaTesto(555) = "Dew point temperature"
         StringaTesto(558) = "Relative humidity"
 
-        'FormCalcolatriceFLD_Teorico (daylight factor)
-        StringaTesto(811) = "Mean daylight factor calculator"
-        StringaTesto(812) = "Mean daylight factor"
-        StringaTesto(813) = "Calculates the theoretical mean daylight factor of a room."
-        StringaTesto(814) = "Window area:"
-        StringaTesto(815) = "Transmission factor:"
-        StringaTesto(816) = "Reflection factor:"
-        StringaTesto(817) = "Total area:"
-        StringaTesto(818) = "Window factor:"
-        StringaTesto(819) = "Reduction factor:"
-        StringaTesto(822) = "Choose..."
 
         'FormAnagraficaPMV / FormRubrica / Form_addressBook
-        StringaTesto(32) = "Remove logo"
         StringaTesto(272) = "Report"
-        StringaTesto(273) = "Create report"
         StringaTesto(274) = "Report data"
         StringaTesto(276) = "Address book"
-        StringaTesto(278) = "Report notes"
         StringaTesto(302) = "Report logo"
         StringaTesto(303) = "Choose logo..."
-        StringaTesto(304) = "Print the logo in the reports"
         StringaTesto(313) = "Place of survey"
         StringaTesto(314) = "Report author"
         StringaTesto(610) = "Report header"
@@ -459,18 +427,7 @@ Public Module Dizionario
         StringaTesto(3374) = "Exit"
 
         'FormAnalisiDati
-        StringaTesto(562) = "Air temperature at head level"
-        StringaTesto(563) = "Air temperature at abdomen level"
-        StringaTesto(564) = "Air temperature at neck level"
-        StringaTesto(565) = "Air temperature at ankle level"
-        StringaTesto(566) = "Floor temperature"
-        StringaTesto(567) = "Net radiation"
-        StringaTesto(568) = "Radiant temperature asymmetry"
-        StringaTesto(881) = "Table layout"
-        StringaTesto(882) = "Standard"
-        StringaTesto(883) = "PMV PPD"
         StringaTesto(2601) = "Export"
-        StringaTesto(2602) = "Export to text file"
         StringaTesto(2603) = "Export settings"
 
         'Files, import, split, delete
@@ -554,7 +511,6 @@ Public Module Dizionario
         StringaTesto(619) = "Modules not active:"
         StringaTesto(620) = "To activate a module, send a licence request and enter the code you receive with Help > Module activation."
         StringaTesto(621) = "Print request"
-        StringaTesto(622) = "Enter activation code"
         StringaTesto(623) = "Modules to activate"
         StringaTesto(624) = "Module"
         StringaTesto(625) = "Activation code"
@@ -713,9 +669,6 @@ Public Module Dizionario
         StringaTesto(351) = "Globe temperature"
         StringaTesto(352) = "Mean radiant temperature"
 
-        'Report headers rewritten by FormAnagraficaPMV (from 693/694 or 696/697)
-        StringaTesto(290) = "Hot environment"
-        StringaTesto(291) = "Predicted Heat Strain (PHS)"
 
         'FormSetupEsportaFileText
         StringaTesto(2604) = "Date separator"
@@ -805,9 +758,7 @@ Public Module Dizionario
                 StringaTesto(23) = "Orologio strumento"
                 StringaTesto(24) = "Attività e abbigliamento"
                 StringaTesto(27) = "Strumento non collegato"
-                StringaTesto(29) = "Elaborazione dati"
                 StringaTesto(30) = "Salva"
-                StringaTesto(31) = "Stampa"
                 StringaTesto(36) = "Soggetto"
                 StringaTesto(49) = "Nessuno strumento ha risposto sulla porta selezionata. Controllare il cavo e le impostazioni di connessione."
                 StringaTesto(50) = "Impossibile aprire la porta seriale."
@@ -871,10 +822,6 @@ Public Module Dizionario
                 'Statistics and data tables
                 StringaTesto(42) = "Data/Ora"
                 StringaTesto(102) = "Statistiche"
-                StringaTesto(103) = "Massimo"
-                StringaTesto(104) = "Minimo"
-                StringaTesto(105) = "Media"
-                StringaTesto(106) = "Deviazione standard"
                 StringaTesto(65) = "Non misurato"
 
                 'Charts
@@ -901,7 +848,6 @@ Public Module Dizionario
                 StringaTesto(109) = "Ambienti caldi"
                 StringaTesto(110) = "Ambienti severi caldi"
                 StringaTesto(111) = "Statistiche complessive"
-                StringaTesto(112) = "Descrizione canali"
                 StringaTesto(113) = "Configurazione grafici"
                 StringaTesto(329) = "Calcolatrice"
                 StringaTesto(397) = "Psicrometro"
@@ -963,16 +909,6 @@ Public Module Dizionario
                 StringaTesto(3375) = "Abbigliamento:"
                 StringaTesto(3376) = "Attività:"
 
-                'Report headers (FormAnagraficaPMV)
-                StringaTesto(164) = "secondo la ISO 11079 (isolamento richiesto dell'abbigliamento IREQ)"
-                StringaTesto(275) = "Intervallo di acquisizione: "
-                StringaTesto(677) = "Non specificato"
-                StringaTesto(692) = "Indagine negli ambienti caldi"
-                StringaTesto(693) = "Ambiente caldo"
-                StringaTesto(694) = "Sollecitazione termica prevedibile (PHS)"
-                StringaTesto(695) = "Indagine negli ambienti freddi"
-                StringaTesto(696) = "Ambiente freddo"
-                StringaTesto(697) = "Isolamento richiesto dell'abbigliamento (IREQ)"
 
                 'FormCalcolatriceFreddi / FormIREQ (ISO 11079)
                 StringaTesto(890) = "Temperatura di wind chill"
@@ -1182,28 +1118,13 @@ Public Module Dizionario
                 StringaTesto(555) = "Temperatura di rugiada"
                 StringaTesto(558) = "Umidità relativa"
 
-                'FormCalcolatriceFLD_Teorico (daylight factor)
-                StringaTesto(811) = "Calcolatrice del fattore medio di luce diurna"
-                StringaTesto(812) = "Fattore medio di luce diurna"
-                StringaTesto(813) = "Calcola il valore teorico del fattore medio di luce diurna di un locale."
-                StringaTesto(814) = "Area delle finestre:"
-                StringaTesto(815) = "Fattore di trasmissione:"
-                StringaTesto(816) = "Fattore di riflessione:"
-                StringaTesto(817) = "Area totale:"
-                StringaTesto(818) = "Fattore finestra:"
-                StringaTesto(819) = "Fattore di riduzione:"
-                StringaTesto(822) = "Scegli..."
 
                 'FormAnagraficaPMV / FormRubrica / Form_addressBook
-                StringaTesto(32) = "Rimuovi logo"
                 StringaTesto(272) = "Report"
-                StringaTesto(273) = "Crea report"
                 StringaTesto(274) = "Dati del report"
                 StringaTesto(276) = "Rubrica"
-                StringaTesto(278) = "Note del report"
                 StringaTesto(302) = "Logo del report"
                 StringaTesto(303) = "Scegli logo..."
-                StringaTesto(304) = "Stampa il logo nei report"
                 StringaTesto(313) = "Sede dell'indagine"
                 StringaTesto(314) = "Autore del report"
                 StringaTesto(610) = "Intestazione del report"
@@ -1224,18 +1145,7 @@ Public Module Dizionario
                 StringaTesto(3374) = "Esci"
 
                 'FormAnalisiDati
-                StringaTesto(562) = "Temperatura dell'aria all'altezza della testa"
-                StringaTesto(563) = "Temperatura dell'aria all'altezza dell'addome"
-                StringaTesto(564) = "Temperatura dell'aria all'altezza del collo"
-                StringaTesto(565) = "Temperatura dell'aria all'altezza delle caviglie"
-                StringaTesto(566) = "Temperatura del pavimento"
-                StringaTesto(567) = "Radiazione netta"
-                StringaTesto(568) = "Asimmetria della temperatura radiante"
-                StringaTesto(881) = "Disposizione tabella"
-                StringaTesto(882) = "Standard"
-                StringaTesto(883) = "PMV PPD"
                 StringaTesto(2601) = "Esporta"
-                StringaTesto(2602) = "Esporta in file di testo"
                 StringaTesto(2603) = "Impostazioni di esportazione"
 
                 'Files, import, split, delete
@@ -1319,7 +1229,6 @@ Public Module Dizionario
                 StringaTesto(619) = "Moduli non attivi:"
                 StringaTesto(620) = "Per attivare un modulo inviare una richiesta di licenza e inserire il codice ricevuto con Aiuto > Attivazione moduli."
                 StringaTesto(621) = "Stampa richiesta"
-                StringaTesto(622) = "Inserisci codice di attivazione"
                 StringaTesto(623) = "Moduli da attivare"
                 StringaTesto(624) = "Modulo"
                 StringaTesto(625) = "Codice di attivazione"
@@ -1461,9 +1370,6 @@ Public Module Dizionario
                 StringaTesto(351) = "Temperatura di globotermometro"
                 StringaTesto(352) = "Temperatura media radiante"
 
-                'Report headers rewritten by FormAnagraficaPMV (from 693/694 or 696/697)
-                StringaTesto(290) = "Ambiente caldo"
-                StringaTesto(291) = "Sollecitazione termica prevedibile (PHS)"
 
                 'FormSetupEsportaFileText
                 StringaTesto(2604) = "Separatore data"

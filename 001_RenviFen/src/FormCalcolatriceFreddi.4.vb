@@ -535,6 +535,44 @@ Partial Public Class FormCalcolatriceFreddi
         End Try
     End Function
 
+    ' Joined to no control; they open FormDLEcalc, FormRTcalc and FormWCIcalc, which no file holds (README).
+#If False Then
+    ''' <summary>
+    ''' The index order must match what CalcIREQ, CalcRT, CalcRT_1 and CalcWCI read: 0 Ta, 1 Tr, 2
+    ''' rh, 3 va, 4 clothing, 5 activity.
+    ''' </summary>
+    Private Sub Button5_Click(sender As Object, e As EventArgs)
+        Variabili.var_app(0) = ta_IREQ.ValMeas
+        Variabili.var_app(1) = tr_IREQ.ValMeas
+        Variabili.var_app(2) = rh_IREQ.ValMeas
+        Variabili.var_app(3) = va_IREQ.ValMeas
+        Variabili.var_app(4) = vest_IREQ.ValMeas
+        Variabili.var_app(5) = activ_IREQ.ValMeas
+        FormDLEcalc.Show()
+    End Sub
+    Private Sub Button4_Click(sender As Object, e As EventArgs)
+
+        Variabili.var_app(0) = ta_IREQ.ValMeas
+        Variabili.var_app(1) = tr_IREQ.ValMeas
+        Variabili.var_app(2) = rh_IREQ.ValMeas
+        Variabili.var_app(3) = va_IREQ.ValMeas
+        Variabili.var_app(4) = vest_IREQ.ValMeas
+        Variabili.var_app(5) = activ_IREQ.ValMeas
+        FormRTcalc.Show()
+
+    End Sub
+    Private Sub Button1_Click(sender As Object, e As EventArgs)
+
+        Variabili.var_app(0) = ta_IREQ.ValMeas
+        Variabili.var_app(1) = tr_IREQ.ValMeas
+        Variabili.var_app(2) = rh_IREQ.ValMeas
+        Variabili.var_app(3) = va_IREQ.ValMeas
+        Variabili.var_app(4) = vest_IREQ.ValMeas
+        Variabili.var_app(5) = activ_IREQ.ValMeas
+        FormWCIcalc.Show()
+
+    End Sub
+#End If
     Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
 
 

@@ -104,9 +104,9 @@ Module Xmodem
     End Sub
     ''' <summary>
     ''' Results are -1 when the instrument cancels, -2 when no start NAK arrives, -4 when a block is
-    ''' not acknowledged after 26 sends, and -5 when EOT gets no ACK. If the length is a multiple of
-    ''' 128, including 0, it returns 0 without sending EOT. Otherwise it returns the length rounded
-    ''' up to whole blocks: 300 bytes give blocks at 0, 128 and 256 and a result of 384.
+    ''' not acknowledged after 26 sends, and -5 when EOT gets no ACK. Otherwise, after EOT is
+    ''' acknowledged, it returns the length rounded up to whole blocks: 300 bytes give blocks at 0,
+    ''' 128 and 256 and a result of 384; a multiple of 128 gives the length itself.
     ''' </summary>
     Public Function xmodemTransmit() As Integer
         Dim src As Integer
