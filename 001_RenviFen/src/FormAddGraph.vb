@@ -9,22 +9,22 @@ Public Class FormAddGraph
 
         fg_load = True
         'Carica dizionario
-        Me.Text = Dizionario.StringaTesto(3284)
-        ApplyToolStripButton.Text = Dizionario.StringaTesto(3283)
-        ExitToolStripButton.Text = Dizionario.StringaTesto(3285)
-        Lb_Name_Collection.Text = Dizionario.StringaTesto(3286)
-        Lb_Col_Collection.Text = Dizionario.StringaTesto(3287)
+        Me.Text = Dizionario.StringaTesto(739)
+        ApplyToolStripButton.Text = Dizionario.StringaTesto(738)
+        ExitToolStripButton.Text = Dizionario.StringaTesto(740)
+        Lb_Name_Collection.Text = Dizionario.StringaTesto(741)
+        Lb_Col_Collection.Text = Dizionario.StringaTesto(742)
         Bt_Add.Text = ""
         Bt_Del.Text = ""
         CB_1Axis.Text = ""
         CB_2Axis.Text = ""
 
-        Label3.Text = Dizionario.StringaTesto(3288)
-        Label4.Text = Dizionario.StringaTesto(3272)
-        Label5.Text = Dizionario.StringaTesto(3273)
-        Lb_Auto.Text = Dizionario.StringaTesto(3276)
-        Lb_MIN.Text = Dizionario.StringaTesto(3277)
-        Lb_MAX.Text = Dizionario.StringaTesto(3278)
+        Label3.Text = Dizionario.StringaTesto(743)
+        Label4.Text = Dizionario.StringaTesto(727)
+        Label5.Text = Dizionario.StringaTesto(728)
+        Lb_Auto.Text = Dizionario.StringaTesto(731)
+        Lb_MIN.Text = Dizionario.StringaTesto(732)
+        Lb_MAX.Text = Dizionario.StringaTesto(733)
 
         Dim param() As String = Me.Tag.ToString.Trim.Split(Convert.ToChar(";"))
         Variabili.NumeroMisure = Convert.ToInt32(param(0).Trim)
@@ -86,7 +86,7 @@ Public Class FormAddGraph
         Dim Col_checkbox As DataGridViewCheckBoxColumn
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_ShowCurve"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(3268)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto(723)
         Col_checkbox.ReadOnly = False
         DG_AddGraphs.Columns.Add(Col_checkbox)
         With DG_AddGraphs.Columns(Col_checkbox.Name)
@@ -114,7 +114,7 @@ Public Class FormAddGraph
         Col_index = 4
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_CurveWidth"
-        Col_Data.HeaderText = Dizionario.StringaTesto(3269)
+        Col_Data.HeaderText = Dizionario.StringaTesto(724)
         Col_Data.ReadOnly = False
         DG_AddGraphs.Columns.Add(Col_Data)
         With DG_AddGraphs.Columns(Col_Data.Name)
@@ -128,7 +128,7 @@ Public Class FormAddGraph
         Col_index = 10
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_ShowMarker"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(3270)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto(725)
         Col_checkbox.ReadOnly = False
         DG_AddGraphs.Columns.Add(Col_checkbox)
         With DG_AddGraphs.Columns(Col_checkbox.Name)
@@ -141,7 +141,7 @@ Public Class FormAddGraph
         Col_index = 5
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_Collection"
-        Col_Data.HeaderText = Dizionario.StringaTesto(3271)
+        Col_Data.HeaderText = Dizionario.StringaTesto(726)
         Col_Data.ReadOnly = True
         DG_AddGraphs.Columns.Add(Col_Data)
         With DG_AddGraphs.Columns(Col_Data.Name)
@@ -156,7 +156,7 @@ Public Class FormAddGraph
         Col_index = 6
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_FirstAxis"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(3272)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto(727)
         Col_checkbox.ReadOnly = False
         DG_AddGraphs.Columns.Add(Col_checkbox)
         With DG_AddGraphs.Columns(Col_checkbox.Name)
@@ -169,7 +169,7 @@ Public Class FormAddGraph
         Col_index = 7
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_FirstAxis_Autoscale"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(3276)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto(731)
         Col_checkbox.ReadOnly = False
         DG_AddGraphs.Columns.Add(Col_checkbox)
         With DG_AddGraphs.Columns(Col_checkbox.Name)
@@ -182,7 +182,7 @@ Public Class FormAddGraph
         Col_index = 8
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_FirstAxis_Min"
-        Col_Data.HeaderText = Dizionario.StringaTesto(3277)
+        Col_Data.HeaderText = Dizionario.StringaTesto(732)
         Col_Data.ReadOnly = False
         DG_AddGraphs.Columns.Add(Col_Data)
         With DG_AddGraphs.Columns(Col_Data.Name)
@@ -196,7 +196,7 @@ Public Class FormAddGraph
         Col_index = 9
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_FirstAxis_Max"
-        Col_Data.HeaderText = Dizionario.StringaTesto(3278)
+        Col_Data.HeaderText = Dizionario.StringaTesto(733)
         Col_Data.ReadOnly = False
         DG_AddGraphs.Columns.Add(Col_Data)
         With DG_AddGraphs.Columns(Col_Data.Name)
@@ -211,7 +211,7 @@ Public Class FormAddGraph
         Col_index = 11
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_SecondAxis"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(3273)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto(728)
         Col_checkbox.ReadOnly = False
         DG_AddGraphs.Columns.Add(Col_checkbox)
         With DG_AddGraphs.Columns(Col_checkbox.Name)
@@ -224,7 +224,7 @@ Public Class FormAddGraph
         Col_index = 12
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_SecondAxis_Autoscale"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(3276)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto(731)
         Col_checkbox.ReadOnly = False
         DG_AddGraphs.Columns.Add(Col_checkbox)
         With DG_AddGraphs.Columns(Col_checkbox.Name)
@@ -237,7 +237,7 @@ Public Class FormAddGraph
         Col_index = 13
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_SecondAxis_Min"
-        Col_Data.HeaderText = Dizionario.StringaTesto(3277)
+        Col_Data.HeaderText = Dizionario.StringaTesto(732)
         Col_Data.ReadOnly = False
         DG_AddGraphs.Columns.Add(Col_Data)
         With DG_AddGraphs.Columns(Col_Data.Name)
@@ -251,7 +251,7 @@ Public Class FormAddGraph
         Col_index = 14
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_SecondAxis_Max"
-        Col_Data.HeaderText = Dizionario.StringaTesto(3278)
+        Col_Data.HeaderText = Dizionario.StringaTesto(733)
         Col_Data.ReadOnly = False
         DG_AddGraphs.Columns.Add(Col_Data)
         With DG_AddGraphs.Columns(Col_Data.Name)
@@ -266,7 +266,7 @@ Public Class FormAddGraph
         Col_index = 15
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_NewAxis"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(3274)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto(729)
         Col_checkbox.ReadOnly = False
         DG_AddGraphs.Columns.Add(Col_checkbox)
         With DG_AddGraphs.Columns(Col_checkbox.Name)
@@ -279,7 +279,7 @@ Public Class FormAddGraph
         Col_index = 16
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_NewAxis_Autoscale"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(3276)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto(731)
         Col_checkbox.ReadOnly = False
         DG_AddGraphs.Columns.Add(Col_checkbox)
         With DG_AddGraphs.Columns(Col_checkbox.Name)
@@ -292,7 +292,7 @@ Public Class FormAddGraph
         Col_index = 17
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_NewAxis_Min"
-        Col_Data.HeaderText = Dizionario.StringaTesto(3277)
+        Col_Data.HeaderText = Dizionario.StringaTesto(732)
         Col_Data.ReadOnly = False
         DG_AddGraphs.Columns.Add(Col_Data)
         With DG_AddGraphs.Columns(Col_Data.Name)
@@ -306,7 +306,7 @@ Public Class FormAddGraph
         Col_index = 18
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_NewAxis_Max"
-        Col_Data.HeaderText = Dizionario.StringaTesto(3278)
+        Col_Data.HeaderText = Dizionario.StringaTesto(733)
         Col_Data.ReadOnly = False
         DG_AddGraphs.Columns.Add(Col_Data)
         With DG_AddGraphs.Columns(Col_Data.Name)
@@ -320,7 +320,7 @@ Public Class FormAddGraph
         Col_index = 19
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_Multichart"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(3275)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto(730)
         Col_checkbox.ReadOnly = False
         DG_AddGraphs.Columns.Add(Col_checkbox)
         With DG_AddGraphs.Columns(Col_checkbox.Name)
@@ -395,7 +395,7 @@ Public Class FormAddGraph
         Dim Col_checkbox As DataGridViewCheckBoxColumn
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_ShowCurve"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(3268)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto(723)
         Col_checkbox.ReadOnly = False
         DG_AddedGraphs.Columns.Add(Col_checkbox)
         With DG_AddedGraphs.Columns(Col_checkbox.Name)
@@ -421,7 +421,7 @@ Public Class FormAddGraph
         Col_index = 4
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_CurveWidth"
-        Col_Data.HeaderText = Dizionario.StringaTesto(3269)
+        Col_Data.HeaderText = Dizionario.StringaTesto(724)
         Col_Data.ReadOnly = False
         DG_AddedGraphs.Columns.Add(Col_Data)
         With DG_AddedGraphs.Columns(Col_Data.Name)
@@ -434,7 +434,7 @@ Public Class FormAddGraph
         Col_index = 10
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_ShowMarker"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(3270)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto(725)
         Col_checkbox.ReadOnly = False
         DG_AddedGraphs.Columns.Add(Col_checkbox)
         With DG_AddedGraphs.Columns(Col_checkbox.Name)
@@ -446,7 +446,7 @@ Public Class FormAddGraph
         Col_index = 5
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_Collection"
-        Col_Data.HeaderText = Dizionario.StringaTesto(3271)
+        Col_Data.HeaderText = Dizionario.StringaTesto(726)
         Col_Data.ReadOnly = True
         DG_AddedGraphs.Columns.Add(Col_Data)
         With DG_AddedGraphs.Columns(Col_Data.Name)
@@ -462,7 +462,7 @@ Public Class FormAddGraph
         Dim Col_btnFirstAxis As DataGridViewButtonColumn
         Col_btnFirstAxis = New DataGridViewButtonColumn
         Col_btnFirstAxis.Name = "Col_FirstAxis"
-        Col_btnFirstAxis.HeaderText = Dizionario.StringaTesto(3272)
+        Col_btnFirstAxis.HeaderText = Dizionario.StringaTesto(727)
         Col_btnFirstAxis.ReadOnly = False
         DG_AddedGraphs.Columns.Add(Col_btnFirstAxis)
         With DG_AddedGraphs.Columns(Col_btnFirstAxis.Name)
@@ -475,7 +475,7 @@ Public Class FormAddGraph
         Col_index = 7
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_FirstAxis_Autoscale"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(3276)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto(731)
         Col_checkbox.ReadOnly = False
         DG_AddedGraphs.Columns.Add(Col_checkbox)
         With DG_AddedGraphs.Columns(Col_checkbox.Name)
@@ -488,7 +488,7 @@ Public Class FormAddGraph
         Col_index = 8
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_FirstAxis_Min"
-        Col_Data.HeaderText = Dizionario.StringaTesto(3277)
+        Col_Data.HeaderText = Dizionario.StringaTesto(732)
         Col_Data.ReadOnly = False
         DG_AddedGraphs.Columns.Add(Col_Data)
         With DG_AddedGraphs.Columns(Col_Data.Name)
@@ -502,7 +502,7 @@ Public Class FormAddGraph
         Col_index = 9
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_FirstAxis_Max"
-        Col_Data.HeaderText = Dizionario.StringaTesto(3278)
+        Col_Data.HeaderText = Dizionario.StringaTesto(733)
         Col_Data.ReadOnly = False
         DG_AddedGraphs.Columns.Add(Col_Data)
         With DG_AddedGraphs.Columns(Col_Data.Name)
@@ -517,7 +517,7 @@ Public Class FormAddGraph
         Col_index = 11
         Dim Col_btnSecond = New DataGridViewButtonColumn
         Col_btnSecond.Name = "Col_SecondAxis"
-        Col_btnSecond.HeaderText = Dizionario.StringaTesto(3273)
+        Col_btnSecond.HeaderText = Dizionario.StringaTesto(728)
         Col_btnSecond.ReadOnly = False
         DG_AddedGraphs.Columns.Add(Col_btnSecond)
         With DG_AddedGraphs.Columns(Col_btnSecond.Name)
@@ -530,7 +530,7 @@ Public Class FormAddGraph
         Col_index = 12
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_SecondAxis_Autoscale"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(3276)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto(731)
         Col_checkbox.ReadOnly = False
         DG_AddedGraphs.Columns.Add(Col_checkbox)
         With DG_AddedGraphs.Columns(Col_checkbox.Name)
@@ -543,7 +543,7 @@ Public Class FormAddGraph
         Col_index = 13
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_SecondAxis_Min"
-        Col_Data.HeaderText = Dizionario.StringaTesto(3277)
+        Col_Data.HeaderText = Dizionario.StringaTesto(732)
         Col_Data.ReadOnly = False
         DG_AddedGraphs.Columns.Add(Col_Data)
         With DG_AddedGraphs.Columns(Col_Data.Name)
@@ -557,7 +557,7 @@ Public Class FormAddGraph
         Col_index = 14
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_SecondAxis_Max"
-        Col_Data.HeaderText = Dizionario.StringaTesto(3278)
+        Col_Data.HeaderText = Dizionario.StringaTesto(733)
         Col_Data.ReadOnly = False
         DG_AddedGraphs.Columns.Add(Col_Data)
         With DG_AddedGraphs.Columns(Col_Data.Name)
@@ -573,7 +573,7 @@ Public Class FormAddGraph
         Dim Col_btnNew As DataGridViewButtonColumn
         Col_btnNew = New DataGridViewButtonColumn
         Col_btnNew.Name = "Col_Newaxis"
-        Col_btnNew.HeaderText = Dizionario.StringaTesto(3274)
+        Col_btnNew.HeaderText = Dizionario.StringaTesto(729)
         Col_btnNew.ReadOnly = False
         DG_AddedGraphs.Columns.Add(Col_btnNew)
         With DG_AddedGraphs.Columns(Col_btnNew.Name)
@@ -587,7 +587,7 @@ Public Class FormAddGraph
         Col_index = 16
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_NewAxis_Autoscale"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(3276)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto(731)
         Col_checkbox.ReadOnly = False
         DG_AddedGraphs.Columns.Add(Col_checkbox)
         With DG_AddedGraphs.Columns(Col_checkbox.Name)
@@ -601,7 +601,7 @@ Public Class FormAddGraph
         Col_index = 17
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_NewAxis_Min"
-        Col_Data.HeaderText = Dizionario.StringaTesto(3277)
+        Col_Data.HeaderText = Dizionario.StringaTesto(732)
         Col_Data.ReadOnly = False
         Col_Data.DefaultCellStyle.BackColor = Color.WhiteSmoke
         DG_AddedGraphs.Columns.Add(Col_Data)
@@ -616,7 +616,7 @@ Public Class FormAddGraph
         Col_index = 18
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_NewAxis_Max"
-        Col_Data.HeaderText = Dizionario.StringaTesto(3278)
+        Col_Data.HeaderText = Dizionario.StringaTesto(733)
         Col_Data.ReadOnly = False
         Col_Data.DefaultCellStyle.BackColor = Color.WhiteSmoke
         DG_AddedGraphs.Columns.Add(Col_Data)
@@ -631,7 +631,7 @@ Public Class FormAddGraph
         Col_index = 19
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_Multichart"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(3275)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto(730)
         Col_checkbox.ReadOnly = False
         DG_AddedGraphs.Columns.Add(Col_checkbox)
         With DG_AddedGraphs.Columns(Col_checkbox.Name)
@@ -644,13 +644,13 @@ Public Class FormAddGraph
         Col_index = 22
         Dim col_combobox As New DataGridViewComboBoxColumn
         col_combobox.Name = "Col_ComboAxis"
-        col_combobox.HeaderText = Dizionario.StringaTesto(3265)
+        col_combobox.HeaderText = Dizionario.StringaTesto(720)
         col_combobox.ReadOnly = False
         col_combobox.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         col_combobox.Items.Clear()
-        col_combobox.Items.Add(Dizionario.StringaTesto(3272)) 'First Axis
-        col_combobox.Items.Add(Dizionario.StringaTesto(3273)) 'Second Axis
-        col_combobox.Items.Add(Dizionario.StringaTesto(3274)) 'New Axis
+        col_combobox.Items.Add(Dizionario.StringaTesto(727)) 'First Axis
+        col_combobox.Items.Add(Dizionario.StringaTesto(728)) 'Second Axis
+        col_combobox.Items.Add(Dizionario.StringaTesto(729)) 'New Axis
         DG_AddedGraphs.Columns.Add(col_combobox)
         With DG_AddedGraphs.Columns(col_combobox.Name)
             .DisplayIndex = Col_index
@@ -661,7 +661,7 @@ Public Class FormAddGraph
         Col_index = 23
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_ComboAxis_Autoscale"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(3276)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto(731)
         Col_checkbox.ReadOnly = False
         DG_AddedGraphs.Columns.Add(Col_checkbox)
         With DG_AddedGraphs.Columns(Col_checkbox.Name)
@@ -674,7 +674,7 @@ Public Class FormAddGraph
         Col_index = 24
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_ComboAxis_Min"
-        Col_Data.HeaderText = Dizionario.StringaTesto(3277)
+        Col_Data.HeaderText = Dizionario.StringaTesto(732)
         Col_Data.ReadOnly = False
         Col_Data.DefaultCellStyle.BackColor = Color.WhiteSmoke
         DG_AddedGraphs.Columns.Add(Col_Data)
@@ -688,7 +688,7 @@ Public Class FormAddGraph
         Col_index = 25
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_ComboAxis_Max"
-        Col_Data.HeaderText = Dizionario.StringaTesto(3278)
+        Col_Data.HeaderText = Dizionario.StringaTesto(733)
         Col_Data.ReadOnly = False
         Col_Data.DefaultCellStyle.BackColor = Color.WhiteSmoke
         DG_AddedGraphs.Columns.Add(Col_Data)
@@ -855,11 +855,11 @@ Public Class FormAddGraph
 
                         'Init default axis as first axis
                         If Convert.ToBoolean(DG_AddedGraphs.Rows(id).Cells("Col_FirstAxis").Value) Then
-                            DG_AddedGraphs.Rows(id).Cells("Col_ComboAxis").Value = Dizionario.StringaTesto(3272) 'First Axis
+                            DG_AddedGraphs.Rows(id).Cells("Col_ComboAxis").Value = Dizionario.StringaTesto(727) 'First Axis
                         ElseIf Convert.ToBoolean(DG_AddedGraphs.Rows(id).Cells("Col_SecondAxis").Value) Then
-                            DG_AddedGraphs.Rows(id).Cells("Col_ComboAxis").Value = Dizionario.StringaTesto(3273) 'Second axis
+                            DG_AddedGraphs.Rows(id).Cells("Col_ComboAxis").Value = Dizionario.StringaTesto(728) 'Second axis
                         ElseIf Convert.ToBoolean(DG_AddedGraphs.Rows(id).Cells("Col_NewAxis").Value) Then
-                            DG_AddedGraphs.Rows(id).Cells("Col_ComboAxis").Value = Dizionario.StringaTesto(3274) 'New Axis
+                            DG_AddedGraphs.Rows(id).Cells("Col_ComboAxis").Value = Dizionario.StringaTesto(729) 'New Axis
                         End If
                     End With
                 Next
@@ -879,12 +879,12 @@ Public Class FormAddGraph
     Private Sub SaveNewGraph(db_name As String, tb_name As String)
 
         If Tb_Col_Collection.Text = "" Then
-            MessageBox.Show(Dizionario.StringaTesto(3280), "RenviFen", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(Dizionario.StringaTesto(735), "RenviFen", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
 
         If DG_AddedGraphs.Rows.Count = 0 Then
-            MessageBox.Show(Dizionario.StringaTesto(3282), "RenviFen", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(Dizionario.StringaTesto(737), "RenviFen", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
 

@@ -425,6 +425,7 @@ Public Class FormScaricoDati_HD37
     Dim i As Integer
     Dim k As Integer
     fg_req_dump_break = False
+    dataGridView1.EndEdit()
 
     dataGridView1.ReadOnly = True
     ToolStripProgressBar1.Value = ToolStripProgressBar1.Minimum

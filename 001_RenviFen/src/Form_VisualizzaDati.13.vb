@@ -458,7 +458,7 @@ Partial Public Class Form_VisualizzaDati
                 Dim valore As String = Convert.ToString(riga.Cells(c.Index).Value)
                 If c.Index = 0 Then
                     valore = valore.Replace(SeparatoreData, Separatore_Data_file_text).Replace(SeparatoreOre, Separatore_Ora_file_text)
-                Else
+                ElseIf IsNumeric(valore) Then
                     valore = valore.Replace(SeparatoreDecimale, Separatore_Decimale_file_text)
                 End If
                 campi.Add(valore)
@@ -501,6 +501,7 @@ Partial Public Class Form_VisualizzaDati
     ' il report della tabella dati, senza indici ambientali (TipoDiReport fuori da TipoReport)
     Private Sub StampaReportGenerico()
         TipoDiReport = -1
+        If fg_CheckBox_stampa_statistica Then CalcolaStatistica()
         StampaReport()
     End Sub
 

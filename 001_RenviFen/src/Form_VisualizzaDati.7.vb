@@ -1119,6 +1119,7 @@ Partial Public Class Form_VisualizzaDati
                     ' limits chart is therefore never deleted with the graph images and never
                     ' picked up by the graphs loop.
                     Dim folder_target As String = String.Format("{0}{1}resources{2}file_wbgt.png", Variabili.DirectFiles, System.IO.Path.DirectorySeparatorChar, System.IO.Path.DirectorySeparatorChar)
+                    Directory.CreateDirectory(Path.GetDirectoryName(folder_target))
 
                     With Form_AmbientiCaldi_Tabella_WBGT_Limiti
                         ' The same 1190 x 542 px, 96 dpi size is used as for the graph images.

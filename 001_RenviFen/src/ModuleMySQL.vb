@@ -1444,7 +1444,7 @@ Module ModuleMySQL
     Public Function DeleteRowFrom_MySQL(ByVal db_name As String, ByVal tb_name As String) As Boolean
         If fg_MySQL_Connect = False Then Return False
 
-        tb_name = tb_name.Replace("chart_", "").Replace("data_", "")
+        tb_name = System.Text.RegularExpressions.Regex.Replace(tb_name, "^(chart_)?(data_)?", "")
         ' qui dichiaro uan connessione server
         Dim connstr = $"server={Server_MySQL_Text};port={Port_MySQL_Text};user id={UserId_MySQL_Text}; " +
                    $"password={Password_MySQL_Text};Allow User Variables=True; convert zero datetime=True; Charset=utf8"
