@@ -501,7 +501,7 @@ Partial Public Class Form_VisualizzaDati
     ' il report della tabella dati, senza indici ambientali (TipoDiReport fuori da TipoReport)
     Private Sub StampaReportGenerico()
         TipoDiReport = -1
-        If fg_CheckBox_stampa_statistica Then CalcolaStatistica()
+        CalcolaStatistica()
         StampaReport()
     End Sub
 
@@ -513,7 +513,7 @@ Partial Public Class Form_VisualizzaDati
     Private Function VerificoTipoMisura(ByVal tipo As Integer, ByVal tag As Object) As Boolean
         Dim codice As Integer
         If Integer.TryParse(Convert.ToString(tag), codice) = False OrElse codice < 0 OrElse codice >= StringaMisura.Length Then Return True
-        Dim grandezza As String = Convert.ToString(StringaMisura(codice)).ToUpperInvariant()
+        Dim grandezza As String = (StringaMisura(codice) & "").ToUpperInvariant()
         If grandezza = "" Then Return True
         Select Case tipo
             Case TipoReport.PMV

@@ -219,16 +219,36 @@ Public Class AnalysisTests
                    End Sub
         C(Of Button)(f, "Bt_report").PerformClick()
 
-        Dim pdf = Directory.GetFiles(cartella, "Doc_*.pdf").Single()
+        Dim testo = TestoPdf()
+        Assert.Contains("(Office 3 survey)", testo)
+        Assert.Contains("(" & pmv & ")", testo)
+        Assert.Contains("Office 3 survey", File.ReadAllText(Path.Combine(cartella, "conf.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub WBGT_report_is_written_with_its_limits_chart_on_a_new_files_folder()
+        Imposta("strActivVal", "1.5")
+        Medie({"304", "Tnw", 25}, {"302", "Tg", 40}, {"303", "Ta", 30})
+        Dim f = Mostra("FormAmbientiCaldi")
+        dialogo = "DocumentPdf_Setup"
+        risposta = Sub(d)
+                       C(Of CheckBox)(d, "CheckBox_stampa_grafici").Checked = False
+                       C(Of Button)(d, "Bt_apply").PerformClick()
+                   End Sub
+        C(Of Button)(f, "Bt_report").PerformClick()
+        Assert.True(File.Exists(Path.Combine(cartella, "resources", "file_wbgt.png")))
+        Assert.Contains("(" & C(Of Label)(f, "Lb_val_wbgti").Text & ")", TestoPdf())
+    End Sub
+
+    ' The text of the pages of the one report written in the files folder.
+    Private Function TestoPdf() As String
         Dim testo As New Text.StringBuilder
-        Dim lettore As New iTextSharp.text.pdf.PdfReader(pdf)
+        Dim lettore As New iTextSharp.text.pdf.PdfReader(Directory.GetFiles(cartella, "Doc_*.pdf").Single())
         For p As Integer = 1 To lettore.NumberOfPages
             testo.Append(Text.Encoding.GetEncoding(1252).GetString(lettore.GetPageContent(p)))
         Next
         lettore.Close()
-        Assert.Contains("(Office 3 survey)", testo.ToString)
-        Assert.Contains("(" & pmv & ")", testo.ToString)
-        Assert.Contains("Office 3 survey", File.ReadAllText(Path.Combine(cartella, "conf.txt")))
-    End Sub
+        Return testo.ToString
+    End Function
 
 End Class

@@ -85,9 +85,11 @@ Public Class DataViewerTests
         End While
     End Sub
 
-    ' The viewer as VisualizzaFileSelezionato opens it: the table name in Tag; Shown does the first load.
+    ' The viewer as VisualizzaFileSelezionato opens it: the default instance, the table name in Tag; Shown
+    ' does the first load.
     Private Function Apri() As Form_VisualizzaDati
-        Dim f As New Form_VisualizzaDati With {.Tag = DataViewerFixture.Tabella}
+        Dim f = Global.RenviFen.My.MyProject.Forms.Form_VisualizzaDati
+        f.Tag = DataViewerFixture.Tabella
         aperti.Add(f)
         f.Show()
         Attendi(500)
@@ -156,6 +158,33 @@ Public Class DataViewerTests
         Assert.Equal({(20.3).ToString("F1"), (20.0).ToString("F1"), (20.15).ToString("F2"), (0.1118).ToString("F4")}, Colonna(f.DataGridViewStatistica, 1))
         Assert.Equal({(41.0).ToString("F1"), (40.0).ToString("F1"), (40.5).ToString("F2"), (0.4082).ToString("F4")}, Colonna(f.DataGridViewStatistica, 2))
         Assert.Equal(40.5, Convert.ToDouble(Variabili.dtStatAvg.Rows(0)("avg_2")), 6)
+    End Sub
+
+    <Fact>
+    Public Sub Data_report_prints_the_statistics_table_with_the_panel_closed()
+        Variabili.CartellaDiLavoro = Directory.CreateDirectory(Path.Combine(fx.Cartella, "reports")).FullName
+        Dim f = Apri()
+        ' The set-up: statistics only; the message of the PDF that cannot be opened here gets OK.
+        Using risposte As New Timer With {.Interval = 100}
+            AddHandler risposte.Tick, Sub()
+                                          For Each d In Application.OpenForms.Cast(Of Form).ToList()
+                                              If d.GetType().Name = "MessageBoxForm" Then d.Close()
+                                              If TypeOf d Is DocumentPdf_Setup AndAlso d.Visible Then
+                                                  Dim s = CType(d, DocumentPdf_Setup)
+                                                  s.CheckBox_stampa_grafici.Checked = False
+                                                  s.CheckBox_stampa_dati.Checked = False
+                                                  s.CheckBox_stampa_statistica.Checked = True
+                                                  s.Bt_apply.PerformClick()
+                                              End If
+                                          Next
+                                      End Sub
+            risposte.Start()
+            f.TSB_report.PerformClick()
+        End Using
+        Dim lettore As New iTextSharp.text.pdf.PdfReader(Directory.GetFiles(Variabili.CartellaDiLavoro, "Doc_*.pdf").Single())
+        Dim testo = String.Concat(Enumerable.Range(1, lettore.NumberOfPages).Select(Function(p) Text.Encoding.GetEncoding(1252).GetString(lettore.GetPageContent(p))))
+        lettore.Close()
+        Assert.Contains("(" & Convert.ToString(f.DataGridViewStatistica(1, 2).Value) & ")", testo)   ' the average of Ta
     End Sub
 
     <Fact>

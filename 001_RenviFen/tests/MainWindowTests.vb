@@ -133,6 +133,55 @@ Public Class MainWindowTests
         Directory.Delete(dir, True)
     End Sub
 
+    ' A log of the working folder DL10_Data: clicked, it is imported; File > Delete, Yes removes the file,
+    ' its tables and its infonet row.
+    <Fact>
+    Public Sub Deleting_an_imported_log_drops_its_tables_and_infonet_row()
+        Dim lavoro = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "DL10_Data")
+        Dim log = Path.Combine(lavoro, "hd32_3.dlg")
+        Directory.CreateDirectory(lavoro)
+        File.Copy(Path.Combine(AppContext.BaseDirectory, "data", "logs", "hd32_3.dlg"), log, True)
+        Dim f = Avvia()
+        CartellaDiLavoro = lavoro
+        f.CaricaDirectory()
+        Attendi(300)
+        Dim conta = Function(sql As String)
+                        Using c As New MySqlConnection("server=127.0.0.1;port=23306;user id=root;password=root;database=db_renvifen")
+                            c.Open()
+                            Return CLng(New MySqlCommand(sql, c).ExecuteScalar())
+                        End Using
+                    End Function
+        Dim tabelle = "select count(*) from information_schema.tables where table_schema='db_renvifen' and table_name in ('data_dl10_data_hd32_3_dlg', 'chart_data_dl10_data_hd32_3_dlg')"
+        Dim riga = "select count(*) from infonet where tablename='data_dl10_data_hd32_3_dlg'"
+        If conta(riga) = 0 Then
+            f.Lv1.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "hd32_3.dlg").Selected = True
+            f.Lv1.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.Lv1, {EventArgs.Empty})
+            For i = 1 To 300
+                If conta(riga) = 1 AndAlso Not BackWorkers.Any(Function(w) w IsNot Nothing AndAlso w.IsBusy) Then Exit For
+                Attendi(100)
+            Next
+        End If
+        Assert.Equal(2L, conta(tabelle))
+        Assert.Equal(1L, conta(riga))
+
+        chiudi.Stop()
+        Dim si As New Timer With {.Interval = 100}
+        AddHandler si.Tick, Sub()
+                                For Each d In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                    d.Controls.OfType(Of Button).First(Function(b) b.Text = "Yes").PerformClick()
+                                Next
+                            End Sub
+        si.Start()
+        f.Lv1.SelectedItems.Clear()
+        f.Lv1.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "hd32_3.dlg").Selected = True
+        f.ToolStripMenuItem4.PerformClick()
+        si.Dispose()
+        chiudi.Start()
+        Assert.False(File.Exists(log))
+        Assert.Equal(0L, conta(tabelle))
+        Assert.Equal(0L, conta(riga))
+    End Sub
+
     <Fact>
     Public Sub Language_menu_rewrites_SerialConn_and_relabels_the_window()
         Dim f = Avvia()
