@@ -188,6 +188,61 @@ Public Class DataViewerTests
     End Sub
 
     <Fact>
+    Public Sub Chart_settings_are_applied_to_the_viewer_charts()
+        Dim f = Apri()
+        f.TSB_graph_setup.PerformClick()
+        Dim s = Global.RenviFen.My.MyProject.Forms.ChartSettingsDialog
+        aperti.Add(s)
+        s.DG_SetupGraphs.Rows(0).Cells("Col_CurveWidth").Value = "3"
+        s.DG_SetupGraphs.Rows(0).Cells("Col_AlarmA").Value = "25"
+        s.ApplyToolStripButton.PerformClick()
+        Assert.Equal(3.0F, f.myCurve(0).Line.Width)
+        Assert.NotNull(f.myCurve_alarm_a(0))
+        s.DG_SetupGraphs.Rows(0).Cells("Col_CurveWidth").Value = "1"
+        s.DG_SetupGraphs.Rows(0).Cells("Col_AlarmA").Value = ""
+        s.ApplyToolStripButton.PerformClick()
+        Assert.Null(f.myCurve_alarm_a(0))
+    End Sub
+
+    ' Chart setup > New chart: the first measure as a chart of its own, saved as one row of 28 values.
+    <Fact>
+    Public Sub New_chart_saves_its_curve_as_a_row_of_the_chart_table()
+        Dim f = Apri()
+        f.TSB_graph_setup.PerformClick()
+        Dim s = Global.RenviFen.My.MyProject.Forms.ChartSettingsDialog
+        aperti.Add(s)
+        Using risposte As New Timer With {.Interval = 100}
+            AddHandler risposte.Tick, Sub()
+                                          Dim g = Application.OpenForms.OfType(Of FormAddGraph).FirstOrDefault(Function(x) x.Visible)
+                                          If g Is Nothing Then Return
+                                          risposte.Stop()
+                                          g.Tb_Col_Collection.Text = "Comfort"
+                                          g.DG_AddGraphs.ClearSelection()
+                                          g.DG_AddGraphs.Rows(0).Selected = True
+                                          g.Bt_Add.PerformClick()
+                                          g.ApplyToolStripButton.PerformClick()
+                                          g.ExitToolStripButton.PerformClick()
+                                      End Sub
+            risposte.Start()
+            s.AddGraphToolStripButton.PerformClick()
+        End Using
+        Dim riga As New Data.DataTable
+        Using c As New MySqlConnection("server=127.0.0.1;port=23306;user id=root;password=root;database=db_renvifen")
+            c.Open()
+            Dim a As New MySqlDataAdapter($"SELECT {Variabili.Template_Chart_col().Trim(" "c, "("c, ")"c)} FROM chart_{DataViewerFixture.Tabella} WHERE col_collection=@c", c)
+            a.SelectCommand.Parameters.AddWithValue("@c", "Comfort")
+            a.Fill(riga)
+            Dim pulisci As New MySqlCommand($"DELETE FROM chart_{DataViewerFixture.Tabella} WHERE col_collection=@c", c)
+            pulisci.Parameters.AddWithValue("@c", "Comfort")
+            pulisci.ExecuteNonQuery()
+        End Using
+        Assert.Equal(1, riga.Rows.Count)
+        Assert.Equal(28, riga.Columns.Count)
+        Assert.Equal({"Ta (°C)", "Comfort", "303"}, {riga.Rows(0)("col_curvetext"), riga.Rows(0)("col_collection"), riga.Rows(0)("col_typemeas")}.Select(Function(v) Convert.ToString(v)))
+        Assert.Contains(s.DG_SetupGraphs.Rows.Cast(Of DataGridViewRow), Function(r) Convert.ToString(r.Cells("Col_Collection").Value) = "Comfort")
+    End Sub
+
+    <Fact>
     Public Sub Csv_export_writes_the_window_with_the_separators_of_SetupText()
         File.WriteAllText(Path.Combine(fx.Cartella, "SetupText.txt"), String.Join(vbCrLf, {"-", ".", ",", "^t"}))
         Dim f = Apri()

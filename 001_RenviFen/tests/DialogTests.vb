@@ -99,6 +99,22 @@ Public Class DialogTests
         Assert.False(Variabili.Licenza(0))
     End Sub
 
+    <Fact>
+    Public Sub Licence_request_print_holds_what_was_typed()
+        Dim f = Global.RenviFen.My.MyProject.Forms.FormRichiestaLicenza
+        f.Show()
+        f.Val_azienda.Text = "Acme Srl"
+        f.Val_sn.Text = "14012345"
+        f.CB_caldi.Checked = True
+        f.Bt_print.PerformClick()
+        Dim r = Global.RenviFen.My.MyProject.Forms.FormReportRichLic
+        Dim pagina = r.CrystalReportViewer1.Controls.OfType(Of TextBox).Single().Text
+        r.Close() : f.Close()
+        Assert.Contains("ValoreNomeAzienda: Acme Srl", pagina)
+        Assert.Contains("ValoreNumeroSerieStrumento: 14012345", pagina)
+        Assert.Contains("SWDL10Caldi: " & Dizionario.StringaTesto(615), pagina)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Directory.Delete(cartella, True)
         Variabili.MySQL_Connection.Close()

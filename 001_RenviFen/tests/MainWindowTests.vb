@@ -70,6 +70,14 @@ Public Class MainWindowTests
         End While
     End Sub
 
+    ' The first value of a query on db_renvifen.
+    Private Shared Function Conta(ByVal sql As String) As Long
+        Using c As New MySqlConnection("server=127.0.0.1;port=23306;user id=root;password=root;database=db_renvifen")
+            c.Open()
+            Return CLng(New MySqlCommand(sql, c).ExecuteScalar())
+        End Using
+    End Function
+
     <Fact>
     Public Sub First_start_sets_up_the_files_folder_connects_MySQL_and_lists_the_working_folder()
         If Directory.Exists(Cartella) Then Directory.Delete(Cartella, True)
@@ -145,24 +153,18 @@ Public Class MainWindowTests
         CartellaDiLavoro = lavoro
         f.CaricaDirectory()
         Attendi(300)
-        Dim conta = Function(sql As String)
-                        Using c As New MySqlConnection("server=127.0.0.1;port=23306;user id=root;password=root;database=db_renvifen")
-                            c.Open()
-                            Return CLng(New MySqlCommand(sql, c).ExecuteScalar())
-                        End Using
-                    End Function
         Dim tabelle = "select count(*) from information_schema.tables where table_schema='db_renvifen' and table_name in ('data_dl10_data_hd32_3_dlg', 'chart_data_dl10_data_hd32_3_dlg')"
         Dim riga = "select count(*) from infonet where tablename='data_dl10_data_hd32_3_dlg'"
-        If conta(riga) = 0 Then
+        If Conta(riga) = 0 Then
             f.Lv1.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "hd32_3.dlg").Selected = True
             f.Lv1.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.Lv1, {EventArgs.Empty})
             For i = 1 To 300
-                If conta(riga) = 1 AndAlso Not BackWorkers.Any(Function(w) w IsNot Nothing AndAlso w.IsBusy) Then Exit For
+                If Conta(riga) = 1 AndAlso Not BackWorkers.Any(Function(w) w IsNot Nothing AndAlso w.IsBusy) Then Exit For
                 Attendi(100)
             Next
         End If
-        Assert.Equal(2L, conta(tabelle))
-        Assert.Equal(1L, conta(riga))
+        Assert.Equal(2L, Conta(tabelle))
+        Assert.Equal(1L, Conta(riga))
 
         chiudi.Stop()
         Dim si As New Timer With {.Interval = 100}
@@ -178,8 +180,63 @@ Public Class MainWindowTests
         si.Dispose()
         chiudi.Start()
         Assert.False(File.Exists(log))
-        Assert.Equal(0L, conta(tabelle))
-        Assert.Equal(0L, conta(riga))
+        Assert.Equal(0L, Conta(tabelle))
+        Assert.Equal(0L, Conta(riga))
+    End Sub
+
+    ' Import: a folder chosen in the import window, a log of it imported into the working folder and MySQL.
+    <Fact>
+    Public Sub Import_copies_a_log_of_a_folder_into_the_working_folder_and_MySQL()
+        Dim f = Avvia()
+        Dim origine = Path.Combine(Path.GetTempPath(), "rf_import_" & Guid.NewGuid().ToString("N"), "site_b")
+        Directory.CreateDirectory(origine)
+        File.Copy(Path.Combine(AppContext.BaseDirectory, "data", "logs", "hd32_3.dlg"), Path.Combine(origine, "hd32_3.dlg"))
+        CartellaDiLavoro = Directory.CreateDirectory(Path.Combine(Path.GetDirectoryName(origine), "work")).FullName
+        Using c As New MySqlConnection("server=127.0.0.1;port=23306;user id=root;password=root;database=db_renvifen")
+            c.Open()
+            Call New MySqlCommand("DROP TABLE IF EXISTS data_site_b_hd32_3_dlg, chart_data_site_b_hd32_3_dlg; DELETE FROM infonet WHERE tablename='data_site_b_hd32_3_dlg'", c).ExecuteNonQuery()
+        End Using
+        f.TSB_Import.PerformClick()
+        Dim imp = Application.OpenForms.OfType(Of FormImport).Single()
+        imp.ExpTree1.RootItem = ExpTreeLib.CShItem.GetCShItem(origine)
+        imp.Lv1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "hd32_3.dlg").Selected = True
+        imp.TSB_Dump.PerformClick()
+        For i = 1 To 300
+            If Conta("select count(*) from infonet where tablename='data_site_b_hd32_3_dlg'") = 1 AndAlso Not BackWorkers.Any(Function(w) w IsNot Nothing AndAlso w.IsBusy) Then Exit For
+            Attendi(100)
+        Next
+        Assert.True(File.Exists(Path.Combine(CartellaDiLavoro, "site_b", "hd32_3.dlg")))
+        Assert.Equal(53L, Conta("select count(*) from data_site_b_hd32_3_dlg"))
+        imp.Close()
+        Directory.Delete(Path.GetDirectoryName(origine), True)
+    End Sub
+
+    ' A report layout of the file list (File > View data) opens in the report viewer.
+    <Fact>
+    Public Sub Report_layout_opens_in_the_report_viewer()
+        Dim f = Avvia()
+        Dim dir = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "rf_rpt_" & Guid.NewGuid().ToString("N"))).FullName
+        File.WriteAllText(Path.Combine(dir, "Rich_Prod.rpt"), "layout")
+        CartellaDiLavoro = dir
+        f.CaricaDirectory()
+        Attendi(300)
+        f.Lv1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "Rich_Prod.rpt").Selected = True
+        f.NewToolStripMenuItem.PerformClick()
+        Dim v = Application.OpenForms.OfType(Of FormVisualizzaReport).Single()
+        Assert.Equal(Dizionario.StringaTesto(272), v.Text)
+        Assert.Equal(Path.Combine(dir, "Rich_Prod.rpt"), v.CrystalReportViewer1.ReportSource)
+        Directory.Delete(dir, True)
+    End Sub
+
+    <Fact>
+    Public Sub About_shows_the_version_and_the_instrument_programs()
+        Dim f = Avvia()
+        f.AboutToolStripMenuItem.PerformClick()
+        Dim a = Application.OpenForms.OfType(Of FormAbout).Single()
+        Assert.Contains(GetType(FormAbout).Assembly.GetName().Version.ToString(), a.Label2.Text)
+        Assert.Contains(NomeFirmwareA, a.Label4.Text)
+        a.Button1.PerformClick()
+        Assert.True(a.IsDisposed)
     End Sub
 
     <Fact>
