@@ -85,9 +85,10 @@ Public Class DataViewerTests
         End While
     End Sub
 
-    ' The viewer as VisualizzaFileSelezionato opens it: the default instance, the table name in Tag; Shown
-    ' does the first load.
+    ' The viewer as VisualizzaFileSelezionato opens it: the default instance (a new one, as after the last
+    ' viewer was closed; the analyses' tests leave theirs), the table name in Tag; Shown does the first load.
     Private Function Apri() As Form_VisualizzaDati
+        Global.RenviFen.My.MyProject.Forms.Form_VisualizzaDati = Nothing
         Dim f = Global.RenviFen.My.MyProject.Forms.Form_VisualizzaDati
         f.Tag = DataViewerFixture.Tabella
         aperti.Add(f)
