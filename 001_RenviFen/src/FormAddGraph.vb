@@ -9,9 +9,9 @@ Public Class FormAddGraph
 
         fg_load = True
         'Carica dizionario
-        Me.Text = Dizionario.StringaTesto(739)
-        ApplyToolStripButton.Text = Dizionario.StringaTesto(738)
-        ExitToolStripButton.Text = Dizionario.StringaTesto(740)
+        Me.Text = Dizionario.StringaTesto1(4450)
+        ApplyToolStripButton.Text = Dizionario.StringaTesto(3308)
+        ExitToolStripButton.Text = Dizionario.StringaTesto(3374)
         Lb_Name_Collection.Text = Dizionario.StringaTesto(741)
         Lb_Col_Collection.Text = Dizionario.StringaTesto(742)
         Bt_Add.Text = ""
@@ -86,7 +86,7 @@ Public Class FormAddGraph
         Dim Col_checkbox As DataGridViewCheckBoxColumn
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_ShowCurve"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(723)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto1(4452)
         Col_checkbox.ReadOnly = False
         DG_AddGraphs.Columns.Add(Col_checkbox)
         With DG_AddGraphs.Columns(Col_checkbox.Name)
@@ -114,7 +114,7 @@ Public Class FormAddGraph
         Col_index = 4
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_CurveWidth"
-        Col_Data.HeaderText = Dizionario.StringaTesto(724)
+        Col_Data.HeaderText = Dizionario.StringaTesto1(4454)
         Col_Data.ReadOnly = False
         DG_AddGraphs.Columns.Add(Col_Data)
         With DG_AddGraphs.Columns(Col_Data.Name)
@@ -128,7 +128,7 @@ Public Class FormAddGraph
         Col_index = 10
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_ShowMarker"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(725)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto1(4455)
         Col_checkbox.ReadOnly = False
         DG_AddGraphs.Columns.Add(Col_checkbox)
         With DG_AddGraphs.Columns(Col_checkbox.Name)
@@ -141,7 +141,7 @@ Public Class FormAddGraph
         Col_index = 5
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_Collection"
-        Col_Data.HeaderText = Dizionario.StringaTesto(726)
+        Col_Data.HeaderText = Dizionario.StringaTesto1(4456)
         Col_Data.ReadOnly = True
         DG_AddGraphs.Columns.Add(Col_Data)
         With DG_AddGraphs.Columns(Col_Data.Name)
@@ -395,7 +395,7 @@ Public Class FormAddGraph
         Dim Col_checkbox As DataGridViewCheckBoxColumn
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_ShowCurve"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(723)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto1(4452)
         Col_checkbox.ReadOnly = False
         DG_AddedGraphs.Columns.Add(Col_checkbox)
         With DG_AddedGraphs.Columns(Col_checkbox.Name)
@@ -421,7 +421,7 @@ Public Class FormAddGraph
         Col_index = 4
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_CurveWidth"
-        Col_Data.HeaderText = Dizionario.StringaTesto(724)
+        Col_Data.HeaderText = Dizionario.StringaTesto1(4454)
         Col_Data.ReadOnly = False
         DG_AddedGraphs.Columns.Add(Col_Data)
         With DG_AddedGraphs.Columns(Col_Data.Name)
@@ -434,7 +434,7 @@ Public Class FormAddGraph
         Col_index = 10
         Col_checkbox = New DataGridViewCheckBoxColumn
         Col_checkbox.Name = "Col_ShowMarker"
-        Col_checkbox.HeaderText = Dizionario.StringaTesto(725)
+        Col_checkbox.HeaderText = Dizionario.StringaTesto1(4455)
         Col_checkbox.ReadOnly = False
         DG_AddedGraphs.Columns.Add(Col_checkbox)
         With DG_AddedGraphs.Columns(Col_checkbox.Name)
@@ -446,7 +446,7 @@ Public Class FormAddGraph
         Col_index = 5
         Col_Data = New DataGridViewTextBoxColumn
         Col_Data.Name = "Col_Collection"
-        Col_Data.HeaderText = Dizionario.StringaTesto(726)
+        Col_Data.HeaderText = Dizionario.StringaTesto1(4456)
         Col_Data.ReadOnly = True
         DG_AddedGraphs.Columns.Add(Col_Data)
         With DG_AddedGraphs.Columns(Col_Data.Name)
