@@ -219,7 +219,7 @@ Public Class AnalysisTests
                    End Sub
         C(Of Button)(f, "Bt_report").PerformClick()
 
-        Dim testo = TestoPdf()
+        Dim testo = TestoPdf(cartella)
         Assert.Contains("(Office 3 survey)", testo)
         Assert.Contains("(" & pmv & ")", testo)
         Assert.Contains("Office 3 survey", File.ReadAllText(Path.Combine(cartella, "conf.txt")))
@@ -237,11 +237,11 @@ Public Class AnalysisTests
                    End Sub
         C(Of Button)(f, "Bt_report").PerformClick()
         Assert.True(File.Exists(Path.Combine(cartella, "resources", "file_wbgt.png")))
-        Assert.Contains("(" & C(Of Label)(f, "Lb_val_wbgti").Text & ")", TestoPdf())
+        Assert.Contains("(" & C(Of Label)(f, "Lb_val_wbgti").Text & ")", TestoPdf(cartella))
     End Sub
 
-    ' The text of the pages of the one report written in the files folder.
-    Private Function TestoPdf() As String
+    ' The text of the pages of the one report written in the folder.
+    Friend Shared Function TestoPdf(ByVal cartella As String) As String
         Dim testo As New Text.StringBuilder
         Dim lettore As New iTextSharp.text.pdf.PdfReader(Directory.GetFiles(cartella, "Doc_*.pdf").Single())
         For p As Integer = 1 To lettore.NumberOfPages

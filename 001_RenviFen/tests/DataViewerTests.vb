@@ -182,10 +182,7 @@ Public Class DataViewerTests
             risposte.Start()
             f.TSB_report.PerformClick()
         End Using
-        Dim lettore As New iTextSharp.text.pdf.PdfReader(Directory.GetFiles(Variabili.CartellaDiLavoro, "Doc_*.pdf").Single())
-        Dim testo = String.Concat(Enumerable.Range(1, lettore.NumberOfPages).Select(Function(p) Text.Encoding.GetEncoding(1252).GetString(lettore.GetPageContent(p))))
-        lettore.Close()
-        Assert.Contains("(" & Convert.ToString(f.DataGridViewStatistica(1, 2).Value) & ")", testo)   ' the average of Ta
+        Assert.Contains("(" & Convert.ToString(f.DataGridViewStatistica(1, 2).Value) & ")", AnalysisTests.TestoPdf(Variabili.CartellaDiLavoro))   ' the average of Ta
     End Sub
 
     <Fact>

@@ -78,6 +78,14 @@ Public Class MainWindowTests
         End Using
     End Function
 
+    ' Waits (30 s at most) until the import's worker has ended and written the table's infonet row.
+    Private Shared Sub AttendiImportazione(ByVal tabella As String)
+        For i = 1 To 300
+            If Conta($"select count(*) from infonet where tablename='{tabella}'") = 1 AndAlso Not BackWorkers.Any(Function(w) w IsNot Nothing AndAlso w.IsBusy) Then Exit For
+            Attendi(100)
+        Next
+    End Sub
+
     <Fact>
     Public Sub First_start_sets_up_the_files_folder_connects_MySQL_and_lists_the_working_folder()
         If Directory.Exists(Cartella) Then Directory.Delete(Cartella, True)
@@ -158,10 +166,7 @@ Public Class MainWindowTests
         If Conta(riga) = 0 Then
             f.Lv1.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "hd32_3.dlg").Selected = True
             f.Lv1.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.Lv1, {EventArgs.Empty})
-            For i = 1 To 300
-                If Conta(riga) = 1 AndAlso Not BackWorkers.Any(Function(w) w IsNot Nothing AndAlso w.IsBusy) Then Exit For
-                Attendi(100)
-            Next
+            AttendiImportazione("data_dl10_data_hd32_3_dlg")
         End If
         Assert.Equal(2L, Conta(tabelle))
         Assert.Equal(1L, Conta(riga))
@@ -201,10 +206,7 @@ Public Class MainWindowTests
         imp.ExpTree1.RootItem = ExpTreeLib.CShItem.GetCShItem(origine)
         imp.Lv1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "hd32_3.dlg").Selected = True
         imp.TSB_Dump.PerformClick()
-        For i = 1 To 300
-            If Conta("select count(*) from infonet where tablename='data_site_b_hd32_3_dlg'") = 1 AndAlso Not BackWorkers.Any(Function(w) w IsNot Nothing AndAlso w.IsBusy) Then Exit For
-            Attendi(100)
-        Next
+        AttendiImportazione("data_site_b_hd32_3_dlg")
         Assert.True(File.Exists(Path.Combine(CartellaDiLavoro, "site_b", "hd32_3.dlg")))
         Assert.Equal(53L, Conta("select count(*) from data_site_b_hd32_3_dlg"))
         imp.Close()
