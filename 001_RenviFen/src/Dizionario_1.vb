@@ -102,7 +102,7 @@ Public Module Dizionario_1
         StringaTesto1(4090) = "Reference standards"
         StringaTesto1(4444) = "PDF report"
         StringaTesto1(4448) = "The report cannot be created: the average values of the environment are missing."
-        StringaTesto1(2632) = "Date"
+        StringaTesto1(2632) = "Curve"
         StringaTesto1(2638) = "Colour"
 
         'Chart settings (ChartSettingsDialog)
@@ -214,7 +214,7 @@ Public Module Dizionario_1
                 StringaTesto1(4090) = "Norme di riferimento"
                 StringaTesto1(4444) = "Report PDF"
                 StringaTesto1(4448) = "Impossibile creare il report: mancano i valori medi dell'ambiente."
-                StringaTesto1(2632) = "Data"
+                StringaTesto1(2632) = "Curva"
                 StringaTesto1(2638) = "Colore"
 
                 'Chart settings (ChartSettingsDialog)
