@@ -47,6 +47,7 @@ Public Module AutoUpdate
             Next
 
         Catch ex As Exception
+            WebClient.Dispose()
             Result = True
             Return Result
         End Try
@@ -109,7 +110,7 @@ Public Module AutoUpdate
                                 toInstall = True
                             End If
                         End If
-                        If toInstall Then WebClient.DownloadFile(IndirizzoWebUpdateFile & datafiles(0), UpFile)
+                        If toInstall Then WebClient.DownloadFile(IndirizzoWebUpdateFile & datafiles(0).Trim, UpFile)
                         If toDelete Then IO.File.Move(DwFile, UpFile & ToDeleteEx)
                         If toInstall Then IO.File.Move(UpFile, DwFile)
                         If DwFile.Contains(".zip") Then
@@ -134,6 +135,8 @@ Public Module AutoUpdate
             MessageBox.Show(m_ErrorMessage, "RenviFen", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Result = True
             Return Result
+        Finally
+            WebClient.Dispose()
         End Try
         Return Result
     End Function
@@ -148,7 +151,6 @@ Public Module AutoUpdate
         Dim MyAssembly As String = System.Reflection.Assembly.GetEntryAssembly.GetName.Name
         Dim ToDeleteEx As String = ".ToDelete"
         Dim IndirizzoWebUpdateFile As String = RemotePath & "\"
-        Dim WebClient As New Net.WebClient
         Try
             Dim File As String = Dir(Application.StartupPath & "\Update\*" & ToDeleteEx, FileAttribute.Normal)
             While File <> ""
@@ -207,7 +209,7 @@ Public Module AutoUpdate
                                 toInstall = True
                             End If
                         End If
-                        If toInstall Then IO.File.Copy(IndirizzoWebUpdateFile & datafiles(0), UpFile)
+                        If toInstall Then IO.File.Copy(IndirizzoWebUpdateFile & datafiles(0).Trim, UpFile)
                         If toDelete Then IO.File.Move(DwFile, UpFile & ToDeleteEx)
                         If toInstall Then IO.File.Move(UpFile, DwFile)
                     Next
