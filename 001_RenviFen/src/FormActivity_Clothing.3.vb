@@ -13,7 +13,7 @@ Partial Public Class FormActivity_Clothing
             Variabili.CaratteristicheSoggetto.ResistenzaTermica = 0
             Variabili.CaratteristicheSoggetto.EnergiaTermicaMetabolica = 0
             Variabili.CaratteristicheSoggetto.RendimentoMeccanico = 0
-            If LabelTextBox1.Text <> "0" Or LabelTextBox2.Text <> "0" Or LabelTextBox1.Text <> "0" Or LabelTextBox1.Text <> "0" Or LabelTextBox1.Text <> "0" Then
+            If LabelTextBox1.Text <> "0" Or LabelTextBox2.Text <> "0" Or LabelTextBox5.Text <> "0" Or LabelTextBox6.Text <> "0" Then
                 Dim result As DialogResult
                 ' The default button is Button3, which is Cancel here. Pressing Enter keeps the
                 ' form open instead of discarding or saving.

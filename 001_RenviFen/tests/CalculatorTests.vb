@@ -232,6 +232,20 @@ Public Class CalculatorTests
         attivita.SelectedNode = attivita.Nodes(2).Nodes(1).Nodes(0)  ' walking 4 km/h
         Assert.Equal(165, Valore(f, "LabelTextBox4"))
         Assert.Equal(2.84, Valore(f, "LabelTextBox5"))
+        ' Closing with only the activity chosen, not applied, asks whether to save it: answered No.
+        Dim chiesto As Boolean = False
+        Dim rispondi As New Timer With {.Interval = 100}
+        AddHandler rispondi.Tick, Sub()
+                                      For Each d In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                          chiesto = True
+                                          d.DialogResult = DialogResult.No
+                                      Next
+                                  End Sub
+        rispondi.Start()
+        f.Close()
+        rispondi.Dispose()
+        aperti.Remove(f)
+        Assert.True(chiesto)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
