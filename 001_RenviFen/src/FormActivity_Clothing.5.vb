@@ -14,6 +14,15 @@ Partial Public Class FormActivity_Clothing
 
         str_item = ListBox1.SelectedItem
         i = ListBox1.SelectedIndex
+        If DescrizioneParametroCorrettivoAbbigliamento <> "" And str_item = DescrizioneParametroCorrettivoAbbigliamento Then
+            ListBox1.Items.Remove(str_item)
+            ParametroCorrettivoAbbigliamento = 0
+            DescrizioneParametroCorrettivoAbbigliamento = ""
+            Refresh_valori_cloth(AbbigliamentoClo)
+            Exit Sub
+        End If
+        j = ListBox1.Items.IndexOf(DescrizioneParametroCorrettivoAbbigliamento)
+        If DescrizioneParametroCorrettivoAbbigliamento <> "" And j >= 0 And j < i Then i = i - 1
         ' Every entry after the removed index moves down one slot. This relies on ListBox1 listing
         ' cloth_item in the same order, and it reads j + 1 up to DIM_VESTB2VAL - 1.
         For j = i To Variabili.DIM_VESTB2VAL - 2
@@ -26,6 +35,8 @@ Partial Public Class FormActivity_Clothing
             cloth_item(j).Val4 = cloth_item(j + 1).Val4
             cloth_item(j).Icona = cloth_item(j + 1).Icona
         Next
+        cloth_item(Variabili.DIM_VESTB2VAL - 1).IdVal = ""
+        cloth_item(Variabili.DIM_VESTB2VAL - 1).Descrizione = ""
 
         ' The first entry with an empty description ends the list. If none is empty, j ends at
         ' DIM_VESTB2VAL.
@@ -47,6 +58,7 @@ Partial Public Class FormActivity_Clothing
             ' The total clo is the plain sum of the items' Val1.
             sum = sum + System.Convert.ToDouble(cloth_item(i).Val1)
         Next
+        If DescrizioneParametroCorrettivoAbbigliamento <> "" Then ListBox1.Items.Add(DescrizioneParametroCorrettivoAbbigliamento)
         Refresh_valori_cloth(sum)
         Exit Sub
 
@@ -370,7 +382,7 @@ Partial Public Class FormActivity_Clothing
 
     ''' <summary>
     ''' Allowed keys are digits (top row 48-57, keypad 96-105), Backspace 8, keypad decimal 110,
-    ''' period 190, comma 188 and Enter 13. Any key pressed with Control held is blocked.
+    ''' period 190, comma 188 and Enter 13. Any key pressed with Control or Shift held is blocked.
     ''' </summary>
     Private Sub Form1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox3.KeyDown, TextBox2.KeyDown, TextBox6.KeyDown
         ' Initialize the flag to false.
@@ -378,7 +390,7 @@ Partial Public Class FormActivity_Clothing
         SaveNumberEntered = False
 
         ' Determine whether the keystroke is a number from the keypad.
-        If e.Control = True Then
+        If e.Control = True Or e.Shift = True Then
             nonNumberEntered = True
         End If
         If (e.KeyValue <> 13) Then
@@ -448,6 +460,7 @@ Partial Public Class FormActivity_Clothing
                 Exit Sub
             End If
         Next
+        ListBox1.Items.Remove(DescrizioneParametroCorrettivoAbbigliamento)
         ' An empty box or the placeholder text means no correction.
         If TextBox6.Text = "" Or TextBox6.Text = StringaTesto(79) Then
             ParametroCorrettivoAbbigliamento = 0
@@ -462,6 +475,8 @@ Partial Public Class FormActivity_Clothing
         If AbbigliamentoClo + ParametroCorrettivoAbbigliamento > MAX_VAL_CLO Then
             MessageBox.Show(StringaTesto(87), "RenviFen", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ParametroCorrettivoAbbigliamento = 0
+            ListBox1.Items.Remove(DescrizioneParametroCorrettivoAbbigliamento)
+            DescrizioneParametroCorrettivoAbbigliamento = ""
             TextBox6.Text = StringaTesto(79)
         End If
         Refresh_valori_cloth(AbbigliamentoClo)
