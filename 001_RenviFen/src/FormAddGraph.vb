@@ -728,9 +728,9 @@ Public Class FormAddGraph
             Next
         End With
 
-        DG_AddGraphs.Rows.Add(Variabili.NumeroMisure)
-
         If Variabili.NumeroMisure = 0 Then Exit Sub
+
+        DG_AddGraphs.Rows.Add(Variabili.NumeroMisure)
 
         Dim n As Integer = 0
         With My.Forms.ChartSettingsDialog
@@ -889,7 +889,7 @@ Public Class FormAddGraph
         End If
 
         'Apro la connessione
-        Dim connection As New MySql.Data.MySqlClient.MySqlConnection(String.Format("server={0};port={1};user id={2}; password={3};Allow User Variables=True; convert zero datetime=True", Variabili.Server_MySQL_Text, Variabili.Port_MySQL_Text, Variabili.UserId_MySQL_Text, Variabili.Password_MySQL_Text))
+        Using connection As New MySql.Data.MySqlClient.MySqlConnection(String.Format("server={0};port={1};user id={2}; password={3};Allow User Variables=True; convert zero datetime=True", Variabili.Server_MySQL_Text, Variabili.Port_MySQL_Text, Variabili.UserId_MySQL_Text, Variabili.Password_MySQL_Text))
         connection.Open()
 
         'creo il DB se non esiste
@@ -901,6 +901,7 @@ Public Class FormAddGraph
             cmd = New MySql.Data.MySqlClient.MySqlCommand(String.Format("USE {0};", db_name), connection)
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "RenviFen", MessageBoxButtons.OK, MessageBoxIcon.Error)
             connection.Close()
             Exit Sub
         End Try
@@ -912,6 +913,7 @@ Public Class FormAddGraph
             cmd = New MySql.Data.MySqlClient.MySqlCommand(sql, connection)
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "RenviFen", MessageBoxButtons.OK, MessageBoxIcon.Error)
             connection.Close()
             Exit Sub
         End Try
@@ -934,6 +936,7 @@ Public Class FormAddGraph
                 Exit Sub
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "RenviFen", MessageBoxButtons.OK, MessageBoxIcon.Error)
             connection.Close()
             Exit Sub
         End Try
@@ -1044,6 +1047,7 @@ Public Class FormAddGraph
             Next
 
         Next
+        End Using
 
     End Sub
     Private Sub DG_AddGraphs_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles DG_AddGraphs.RowPostPaint
@@ -1052,28 +1056,16 @@ Public Class FormAddGraph
         If DG_AddGraphs.Rows(e.RowIndex).HeaderCell.Value.ToString = "" Then
             Exit Sub
         End If
-        'trasformo una Imagelist di ICON in bitmap
-
-        Dim bm As New Bitmap(imageList1.Images(3))
-        Dim img As Icon = Icon.FromHandle(bm.GetHicon)
-
         Dim g As Graphics = e.Graphics
         Dim img_h As Integer = 16
         Dim img_w As Integer = 16
         Dim x = e.RowBounds.X + 16
         Dim y = e.RowBounds.Y + Convert.ToInt32((DG_AddGraphs.Rows(e.RowIndex).Height - img_h) / 2)
 
-        Dim r As New Rectangle(x, y, img_w, img_h)
-
-        g.DrawIcon(img, r)
+        imageList1.Draw(g, x, y, img_w, img_h, 3)
 
     End Sub
     Private Sub DG_AddedGraphs_RowPostPaint(sender As Object, e As DataGridViewRowPostPaintEventArgs) Handles DG_AddedGraphs.RowPostPaint
-
-        'trasformo una Imagelist di ICON in bitmap
-
-        Dim bm As New Bitmap(imageList1.Images(3))
-        Dim img As Icon = Icon.FromHandle(bm.GetHicon)
 
         Dim g As Graphics = e.Graphics
         Dim img_h As Integer = 16
@@ -1081,9 +1073,7 @@ Public Class FormAddGraph
         Dim x = e.RowBounds.X + 16
         Dim y = e.RowBounds.Y + Convert.ToInt32((DG_AddedGraphs.Rows(e.RowIndex).Height - img_h) / 2)
 
-        Dim r As New Rectangle(x, y, img_w, img_h)
-
-        g.DrawIcon(img, r)
+        imageList1.Draw(g, x, y, img_w, img_h, 3)
 
     End Sub
 
