@@ -27,8 +27,12 @@ Partial Public Class FormAnagraficaPMV
             End Try
             ' Overwrites an earlier copy with the same name; after this the remembered path points
             ' at the copy, not at the picked file.
-            System.IO.File.Copy(FileNameLogo.nome, DirectFiles & "\" & OpenFileDialog1.SafeFileName, True)
-            FileNameLogo.nome = DirectFiles & "\" & OpenFileDialog1.SafeFileName
+            If FileNameLogo.nome = OpenFileDialog1.FileName Then
+                If Not String.Equals(System.IO.Path.GetFullPath(FileNameLogo.nome), System.IO.Path.GetFullPath(DirectFiles & "\" & OpenFileDialog1.SafeFileName), StringComparison.OrdinalIgnoreCase) Then
+                    System.IO.File.Copy(FileNameLogo.nome, DirectFiles & "\" & OpenFileDialog1.SafeFileName, True)
+                End If
+                FileNameLogo.nome = DirectFiles & "\" & OpenFileDialog1.SafeFileName
+            End If
             ' logo_file.txt keeps only the latest path, replaced on each pick.
             System.IO.File.WriteAllText(DirectFiles & "\logo_file.txt", FileNameLogo.nome)
         End If
