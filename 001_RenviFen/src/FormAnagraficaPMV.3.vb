@@ -635,16 +635,21 @@ Partial Public Class FormAnagraficaPMV
                 ModuleVarReportWBGT.StringaReport(109) = ""
                 ModuleVarReportWBGT.StringaReport(111) = ""
 
-                ' There is no Nothing check here, unlike the other cases. TipoDiVestiario and
-                ' TipoDiAttivita must therefore be set before this report type is chosen, or
-                ' Replace throws NullReferenceException.
+                ' As in the other cases, a missing or empty TipoDiVestiario or TipoDiAttivita is
+                ' skipped, so Replace is never called on Nothing.
                 ModuleVarReportWBGT.StringaReport(102) = TipoDiVestiario
-                ModuleVarReportWBGT.StringaReport(102) = ModuleVarReportWBGT.StringaReport(102).Replace(vbLf, "")
-                ModuleVarReportWBGT.StringaReport(102) = ModuleVarReportWBGT.StringaReport(102).Replace(vbCr, ";")
+
+                If ModuleVarReportWBGT.StringaReport(102) <> Nothing Then
+                    ModuleVarReportWBGT.StringaReport(102) = ModuleVarReportWBGT.StringaReport(102).Replace(vbLf, "")
+                    ModuleVarReportWBGT.StringaReport(102) = ModuleVarReportWBGT.StringaReport(102).Replace(vbCr, ";")
+                End If
 
                 ModuleVarReportWBGT.StringaReport(108) = TipoDiAttivita
-                ModuleVarReportWBGT.StringaReport(108) = ModuleVarReportWBGT.StringaReport(108).Replace(vbLf, "")
-                ModuleVarReportWBGT.StringaReport(108) = ModuleVarReportWBGT.StringaReport(108).Replace(vbCr, ";")
+
+                If ModuleVarReportWBGT.StringaReport(108) <> Nothing Then
+                    ModuleVarReportWBGT.StringaReport(108) = ModuleVarReportWBGT.StringaReport(108).Replace(vbLf, "")
+                    ModuleVarReportWBGT.StringaReport(108) = ModuleVarReportWBGT.StringaReport(108).Replace(vbCr, ";")
+                End If
 
                 'STRINGA VALORI DESCRIZIONE 'TEMPERATURA MEDIA'MISURA
                 ModuleVarReportWBGT.StringaReport(127) = Variabili.ValoreMedioAmbiente(1).Value
