@@ -301,28 +301,28 @@ Partial Public Class FormAnalisiDati
         ' copied here.
         If tipo = 0 Then
             Variabili.Misura(0).Tw.avg = Variabili.ValoreMedioAmbiente(0).Value
-            ' Misura(0) also holds the first sample, so its qual fields are overwritten with the
-            ' mean's Tipo. Nothing compares equal to "" in Visual Basic, so a valid column leaves
-            ' sample 0 valid, but "ERR." makes it read as flagged in later passes.
-            Variabili.Misura(0).Tw.qual = Variabili.ValoreMedioAmbiente(0).Tipo
+            ' Misura(0) also holds the first sample, so its qual fields take the mean's Tipo only
+            ' when the column is valid. Nothing compares equal to "" in Visual Basic, so a valid
+            ' column leaves sample 0 valid, and an "ERR." column keeps sample 0's own qual.
+            If Variabili.ValoreMedioAmbiente(0).Tipo Is Nothing Then Variabili.Misura(0).Tw.qual = Variabili.ValoreMedioAmbiente(0).Tipo
             Variabili.Misura(0).Tg.avg = Variabili.ValoreMedioAmbiente(1).Value
-            Variabili.Misura(0).Tg.qual = Variabili.ValoreMedioAmbiente(1).Tipo
+            If Variabili.ValoreMedioAmbiente(1).Tipo Is Nothing Then Variabili.Misura(0).Tg.qual = Variabili.ValoreMedioAmbiente(1).Tipo
             Variabili.Misura(0).Ta.avg = Variabili.ValoreMedioAmbiente(2).Value
-            Variabili.Misura(0).Ta.qual = Variabili.ValoreMedioAmbiente(2).Tipo
+            If Variabili.ValoreMedioAmbiente(2).Tipo Is Nothing Then Variabili.Misura(0).Ta.qual = Variabili.ValoreMedioAmbiente(2).Tipo
             Variabili.Misura(0).Pr.avg = Variabili.ValoreMedioAmbiente(3).Value
-            Variabili.Misura(0).Pr.qual = Variabili.ValoreMedioAmbiente(3).Tipo
+            If Variabili.ValoreMedioAmbiente(3).Tipo Is Nothing Then Variabili.Misura(0).Pr.qual = Variabili.ValoreMedioAmbiente(3).Tipo
             Variabili.Misura(0).RH.avg = Variabili.ValoreMedioAmbiente(4).Value
-            Variabili.Misura(0).RH.qual = Variabili.ValoreMedioAmbiente(4).Tipo
+            If Variabili.ValoreMedioAmbiente(4).Tipo Is Nothing Then Variabili.Misura(0).RH.qual = Variabili.ValoreMedioAmbiente(4).Tipo
             Variabili.Misura(0).Va.avg = Variabili.ValoreMedioAmbiente(5).Value
-            Variabili.Misura(0).Va.qual = Variabili.ValoreMedioAmbiente(5).Tipo
+            If Variabili.ValoreMedioAmbiente(5).Tipo Is Nothing Then Variabili.Misura(0).Va.qual = Variabili.ValoreMedioAmbiente(5).Tipo
             Variabili.Misura(0).Tr.avg = Variabili.ValoreMedioAmbiente(6).Value
-            Variabili.Misura(0).Tr.qual = Variabili.ValoreMedioAmbiente(6).Tipo
+            If Variabili.ValoreMedioAmbiente(6).Tipo Is Nothing Then Variabili.Misura(0).Tr.qual = Variabili.ValoreMedioAmbiente(6).Tipo
             Variabili.Misura(0).WBGTi.avg = Variabili.ValoreMedioAmbiente(7).Value
-            Variabili.Misura(0).WBGTi.qual = Variabili.ValoreMedioAmbiente(7).Tipo
+            If Variabili.ValoreMedioAmbiente(7).Tipo Is Nothing Then Variabili.Misura(0).WBGTi.qual = Variabili.ValoreMedioAmbiente(7).Tipo
             Variabili.Misura(0).WBGTo.avg = Variabili.ValoreMedioAmbiente(8).Value
-            Variabili.Misura(0).WBGTo.qual = Variabili.ValoreMedioAmbiente(8).Tipo
+            If Variabili.ValoreMedioAmbiente(8).Tipo Is Nothing Then Variabili.Misura(0).WBGTo.qual = Variabili.ValoreMedioAmbiente(8).Tipo
             Variabili.Misura(0).WCI.avg = Variabili.ValoreMedioAmbiente(9).Value
-            Variabili.Misura(0).WCI.qual = Variabili.ValoreMedioAmbiente(9).Tipo
+            If Variabili.ValoreMedioAmbiente(9).Tipo Is Nothing Then Variabili.Misura(0).WCI.qual = Variabili.ValoreMedioAmbiente(9).Tipo
             Variabili.Misura(0).Tw.max = Variabili.ValoreMaxAmbiente(0).Value
             Variabili.Misura(0).Tg.max = Variabili.ValoreMaxAmbiente(1).Value
             Variabili.Misura(0).Ta.max = Variabili.ValoreMaxAmbiente(2).Value
