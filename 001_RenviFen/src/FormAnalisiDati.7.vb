@@ -76,10 +76,10 @@ Partial Public Class FormAnalisiDati
             Me.DataGridView1.Columns(4).Visible = True
             Me.DataGridView1.Columns(5).Visible = True
             Me.DataGridView1.Columns(6).Visible = True
-            Me.DataGridView1.Columns(7).Visible = False
+            Me.DataGridView1.Columns(7).Visible = True
             Me.DataGridView1.Columns(8).Visible = False
             Me.DataGridView1.Columns(9).Visible = False
-            Me.DataGridView1.Columns(10).Visible = True
+            Me.DataGridView1.Columns(10).Visible = False
             Me.DataGridView1.Columns(11).Visible = True
             Me.DataGridView1.Columns(12).Visible = True
             Me.DataGridView1.Columns(13).Visible = True
