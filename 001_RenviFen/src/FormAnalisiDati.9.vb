@@ -52,7 +52,7 @@ Partial Public Class FormAnalisiDati
             If DataGridView1.Columns(row).Visible Then
                 ' @@@@@@@@@@@@@@@@@@@@@@ INTESTAZIONE
                 sb.Append(DataGridView1.Columns(row).HeaderText)
-                If row <> DataGridView1.ColumnCount - 1 Then
+                If row <> UltimaColonnaVisibile() Then
                     sb.Append(Separatore_Campo_file_text)
                 End If
 
@@ -82,7 +82,7 @@ Partial Public Class FormAnalisiDati
 
                     sb.Append(result)
 
-                    If j <> DataGridView1.ColumnCount - 1 Then
+                    If j <> UltimaColonnaVisibile() Then
                         sb.Append(Separatore_Campo_file_text)
                     End If
 
@@ -120,6 +120,13 @@ Partial Public Class FormAnalisiDati
 
 
     End Sub
+
+    Private Function UltimaColonnaVisibile() As Integer
+        For i As Integer = DataGridView1.ColumnCount - 1 To 0 Step -1
+            If DataGridView1.Columns(i).Visible Then Return i
+        Next
+        Return -1
+    End Function
 
     Private Sub SetupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetupToolStripMenuItem.Click
 
