@@ -68,9 +68,13 @@ Public Class FormCalcolatrice
         ' The path is built from the application's folder, so the external calculator must ship in
         ' a phs_calculator subfolder beside the program.
         Dim percorso As String = My.Application.Info.DirectoryPath & "\phs_calculator\phs_calculator.exe"
-        ' If the file is missing, Process.Start throws, so this menu stays open while the
-        ' severe-heat form is already shown.
-        Process.Start(percorso)
+        ' If the file is missing, Process.Start throws; the error is reported and this menu
+        ' still closes, since the severe-heat form is already shown.
+        Try
+            Process.Start(percorso)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
         Me.Close()
     End Sub
 
