@@ -378,7 +378,7 @@ Partial Public Class FormCalcolatriceFreddi
 
             If x >= 0 Then
 
-                ToolStripStatusLabel1.Text = "---"
+                LbVal_RT.Text = "---"
             Else
                 str_RT = Math.Round(Math.Abs(x) * activmax) / activmax  'RT'
                 LbVal_RT.Text = str_RT
@@ -509,6 +509,7 @@ Partial Public Class FormCalcolatriceFreddi
             Loop While z < 2
 
         Catch ex As Exception
+            LbVal_RT.Text = "---"
         End Try
 
     End Sub
