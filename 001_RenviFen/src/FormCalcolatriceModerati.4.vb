@@ -463,11 +463,13 @@ Partial Public Class FormCalcolatriceModerati
             sngYPosition = sngTopMargin + (intCounter * objPrintFont.GetHeight(e.Graphics))
             e.Graphics.DrawString(strLinTempo1, objPrintFont, Brushes.Black, sngLeftMargin, sngYPosition, New StringFormat)
             intCounter = intCounter + 1
-            ' The next line is read only when it fits on this page. Otherwise the last printed
-            ' line stays in strLinTempo1, which keeps HasMorePages True, and the next page reads
-            ' on from the stream.
+            ' The next line is read only when it fits on this page. Otherwise, if more text
+            ' follows, the last printed line stays in strLinTempo1, which keeps HasMorePages True,
+            ' and the next page reads on from the stream.
             If intCounter < sngLinesPerPage Then
                 strLinTempo1 = objStreamToPrint.ReadLine
+            ElseIf objStreamToPrint.Peek() = -1 Then
+                strLinTempo1 = Nothing
             End If
         End While
         If strLinTempo1 IsNot Nothing Then
