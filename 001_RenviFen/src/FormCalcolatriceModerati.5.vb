@@ -224,10 +224,12 @@ Partial Public Class FormCalcolatriceModerati
             pd.PrinterSettings = PrintDialog1.PrinterSettings
             ' PrintDocument.Print runs synchronously with the default print controller, so the
             ' reader is closed only after all pages have been printed.
-            pd.Print()
-
-            objStreamToPrint.Close()
-            objStreamToPrint = Nothing
+            Try
+                pd.Print()
+            Finally
+                objStreamToPrint.Close()
+                objStreamToPrint = Nothing
+            End Try
         End If
     End Sub
 
@@ -277,7 +279,7 @@ Partial Public Class FormCalcolatriceModerati
                 If e.KeyValue < Keys.NumPad0 Or e.KeyValue > Keys.NumPad9 Then
                     ' 8 is Backspace, which stays allowed so the user can edit the field.
                     If e.KeyValue <> 8 Then
-                        If e.KeyValue <> 109 Or e.KeyValue <> 189 Then
+                        If e.KeyValue <> 109 And e.KeyValue <> 189 Then
                             ' These key codes are the period and decimal keys, and 188 below is
                             ' the comma, so a decimal separator can be typed.
                             If e.KeyValue <> 110 And e.KeyValue <> 190 Then
