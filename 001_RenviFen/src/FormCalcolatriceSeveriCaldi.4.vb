@@ -106,7 +106,7 @@ Partial Public Class FormCalcolatriceSeveriCaldi
         End While
 
         ' Chiedere se siano presenti altre pagine da stampare
-        If line IsNot Nothing Then
+        If line IsNot Nothing AndAlso objStreamToPrint.Peek() <> -1 Then
             ' Setting HasMorePages makes the document raise PrintPage again for another page.
             e.HasMorePages = True
         Else
