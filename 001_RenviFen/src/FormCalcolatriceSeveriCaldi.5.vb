@@ -402,13 +402,15 @@ Partial Public Class FormCalcolatriceSeveriCaldi
             objPrintDocument.PrinterSettings = PrintDialog1.PrinterSettings
 
             'Print the document
-            objPrintDocument.Print()
-
-            'Close the stream
-            objStreamToPrint.Close()
-            ' The stream is released once printing ends, so the file can be deleted and rewritten
-            ' on the next click.
-            objStreamToPrint = Nothing
+            Try
+                objPrintDocument.Print()
+            Finally
+                'Close the stream
+                objStreamToPrint.Close()
+                ' The stream is released once printing ends, so the file can be deleted and rewritten
+                ' on the next click.
+                objStreamToPrint = Nothing
+            End Try
 
         End If
 
