@@ -609,13 +609,14 @@ Partial Public Class FormCalcolatriceSeveriCaldi
                 SWtotg = SWtot * 2.67 * Adu / 1.8 / 60
                 If Dlim_loss50 = 0 And SWtotg >= Dmax50 Then Dlim_loss50 = tempo
                 If Dlim_loss95 = 0 And SWtotg >= Dmax95 Then Dlim_loss95 = tempo
-                ' While no loss limit is reached it stays 0, so the fallback to durata below still
-                ' applies.
-                If bere = 0 Then
-                    Dlim_loss95 = CInt(Dlim_loss95 * 0.6)
-                    Dlim_loss50 = Dlim_loss95
-                End If
             Next
+
+            ' While no loss limit is reached it stays 0, so the fallback to durata below still
+            ' applies.
+            If bere = 0 Then
+                Dlim_loss95 = CInt(Dlim_loss95 * 0.6)
+                Dlim_loss50 = Dlim_loss95
+            End If
 
             If Dlim_loss50 = 0 Then Dlim_loss50 = durata
             If Dlim_loss95 = 0 Then Dlim_loss95 = durata
