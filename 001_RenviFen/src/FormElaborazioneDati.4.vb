@@ -145,9 +145,13 @@ Partial Public Class FormElaborazioneDati
 
             ' Print raises PrintPage for every page before returning, so the stream can be closed
             ' right after.
-            objPrintDocument.Print()
-            objStreamToPrint.Close()
-            objStreamToPrint = Nothing
+            Try
+                objPrintDocument.Print()
+            Finally
+                objStreamToPrint.Close()
+                objStreamToPrint = Nothing
+                objPrintFont.Dispose()
+            End Try
         End If
 
     End Sub
