@@ -329,6 +329,7 @@ Partial Public Class FormElaborazioneDati
                 MessageBox.Show(messaggioErrore, titoloErrore, MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
                 Me.Close()
+                Exit Sub
             End Try
 
             Me.Panel1.Cursor = Cursors.Default
@@ -351,8 +352,6 @@ Partial Public Class FormElaborazioneDati
         Dim NomeFile As String
         Dim Testo As String = ""
 
-        ' Enabled up front. A read or formatting failure below turns it off again.
-        ElabToolStripButton.Enabled = True
         Me.Panel1.Cursor = Cursors.Default
         With OpenFileDialog1
             .InitialDirectory = CartellaDiLavoro
@@ -364,6 +363,8 @@ Partial Public Class FormElaborazioneDati
         ' On Cancel, Testo stays empty, so the block below is skipped and the text already shown
         ' is kept.
         If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            ' Enabled once a file is chosen. A read or formatting failure below turns it off again.
+            ElabToolStripButton.Enabled = True
             Try
                 strFileName = OpenFileDialog1.FileName
                 RiferimentiFilePercorso = OpenFileDialog1.FileName.Split("\"c)
