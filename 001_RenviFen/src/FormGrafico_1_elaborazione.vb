@@ -4,10 +4,9 @@ Public Class FormGrafico_1_elaborazione
 
     ''' <summary>
     ''' RollingPointPairList is a ring buffer. Its size comes from NumeroCampioni when the form is
-    ''' created, and once it is full each Add drops the oldest point. The A, B, C, C1 and C2 paths
-    ''' only Clear these lists, and Clear keeps that size. NumeroCampioni must therefore already
-    ''' equal the sample count before the form is built, or the earliest samples are missing from
-    ''' the chart.
+    ''' created, and once it is full each Add drops the oldest point. Each monitor path builds new
+    ''' lists of NumeroCampioni points before adding its curves, so curves already on the pane
+    ''' keep their own points.
     ''' </summary>
     Dim List0 As New RollingPointPairList(NumeroCampioni)
     Dim List1 As New RollingPointPairList(NumeroCampioni)
@@ -83,7 +82,7 @@ Public Class FormGrafico_1_elaborazione
         For c = 0 To data.Columns.Count - 1
             For r = 0 To data.Rows.Count - 1
                 Try
-                    If Convert.ToString(data.Rows(r).Item(c)) = "ERR." Then
+                    If Convert.ToString(data.Rows(r).Item(c)) = "ERR." Or Convert.ToString(data.Rows(r).Item(c)) = "" Then
                         datai.Rows(r).Item(c) = "0"
                     End If
                 Catch ex As Exception
@@ -252,11 +251,11 @@ Public Class FormGrafico_1_elaborazione
         myPane.YAxis.Title.IsVisible = False
         myPane.Y2Axis.Title.IsVisible = False
 
-        ' Clear empties the list but keeps the size fixed when the form was created.
-        List0.Clear()
-        List1.Clear()
-        List2.Clear()
-        List3.Clear()
+        ' New lists are built so that curves already on the pane keep their own points.
+        List0 = New RollingPointPairList(NumeroCampioni)
+        List1 = New RollingPointPairList(NumeroCampioni)
+        List2 = New RollingPointPairList(NumeroCampioni)
+        List3 = New RollingPointPairList(NumeroCampioni)
         colori(0) = Color.Blue
         colori(1) = Color.Green
         colori(2) = Color.Red
@@ -552,10 +551,10 @@ Public Class FormGrafico_1_elaborazione
         myPane.YAxis.Title.IsVisible = False
         myPane.Y2Axis.Title.IsVisible = False
 
-        List0.Clear()
-        List1.Clear()
-        List2.Clear()
-        List3.Clear()
+        List0 = New RollingPointPairList(NumeroCampioni)
+        List1 = New RollingPointPairList(NumeroCampioni)
+        List2 = New RollingPointPairList(NumeroCampioni)
+        List3 = New RollingPointPairList(NumeroCampioni)
         colori(0) = Color.Blue
         colori(1) = Color.Green
         colori(2) = Color.Red
@@ -731,10 +730,10 @@ Public Class FormGrafico_1_elaborazione
         myPane.YAxis.Title.IsVisible = False
         myPane.Y2Axis.Title.IsVisible = False
 
-        List0.Clear()
-        List1.Clear()
-        List2.Clear()
-        List3.Clear()
+        List0 = New RollingPointPairList(NumeroCampioni)
+        List1 = New RollingPointPairList(NumeroCampioni)
+        List2 = New RollingPointPairList(NumeroCampioni)
+        List3 = New RollingPointPairList(NumeroCampioni)
         colori(0) = Color.Blue
         colori(1) = Color.Green
         colori(2) = Color.Red
@@ -907,10 +906,10 @@ Public Class FormGrafico_1_elaborazione
         myPane.YAxis.Title.IsVisible = False
         myPane.Y2Axis.Title.IsVisible = False
 
-        List0.Clear()
-        List1.Clear()
-        List2.Clear()
-        List3.Clear()
+        List0 = New RollingPointPairList(NumeroCampioni)
+        List1 = New RollingPointPairList(NumeroCampioni)
+        List2 = New RollingPointPairList(NumeroCampioni)
+        List3 = New RollingPointPairList(NumeroCampioni)
         colori(0) = Color.Blue
         colori(1) = Color.Green
         colori(2) = Color.Red
@@ -1104,10 +1103,10 @@ Public Class FormGrafico_1_elaborazione
         myPane.YAxis.Title.IsVisible = False
         myPane.Y2Axis.Title.IsVisible = False
 
-        List0.Clear()
-        List1.Clear()
-        List2.Clear()
-        List3.Clear()
+        List0 = New RollingPointPairList(NumeroCampioni)
+        List1 = New RollingPointPairList(NumeroCampioni)
+        List2 = New RollingPointPairList(NumeroCampioni)
+        List3 = New RollingPointPairList(NumeroCampioni)
         colori(0) = Color.Blue
         colori(1) = Color.Green
         colori(2) = Color.Red
