@@ -7,9 +7,9 @@ Public Class FormGrafico_2_elaborazione
 
     ''' <summary>
     ''' RollingPointPairList is a fixed-size circular buffer: once it is full, each Add drops the
-    ''' oldest point. These initializers take NumeroCampioni as it is when the form is created, and
-    ''' Clear() in the A, B and C monitors keeps that capacity. With capacity 100 and 150 records,
-    ''' only the last 100 are drawn.
+    ''' oldest point. These initializers take NumeroCampioni as it is when the form is created; the
+    ''' A, B and C monitors build new lists with NumeroCampioni as it is then. With capacity 100 and
+    ''' 150 records, only the last 100 are drawn.
     ''' </summary>
     Dim List0 As RollingPointPairList = New RollingPointPairList(NumeroCampioni), List1 As RollingPointPairList = New RollingPointPairList(NumeroCampioni)
     Dim List2 As RollingPointPairList = New RollingPointPairList(NumeroCampioni), List3 As RollingPointPairList = New RollingPointPairList(NumeroCampioni)
@@ -98,7 +98,7 @@ Public Class FormGrafico_2_elaborazione
                 ' values are plotted as zero instead of being skipped.
                 Try
                     'cerco eventuali valori che siano ERR. per sostituirli con 0
-                    If Convert.ToString(TabellaDati.Rows(i).Item(j)) = "ERR." Then
+                    If Convert.ToString(TabellaDati.Rows(i).Item(j)) = "ERR." Or Convert.ToString(TabellaDati.Rows(i).Item(j)) = "" Then
                         DTR.Rows(i).Item(j) = "0"
                     End If
                 Catch ex As Exception
@@ -271,10 +271,10 @@ Public Class FormGrafico_2_elaborazione
         myPane.YAxis.Title.IsVisible = False
         myPane.Y2Axis.Title.IsVisible = False
 
-        List0.Clear()
-        List1.Clear()
-        List2.Clear()
-        List3.Clear()
+        List0 = New RollingPointPairList(NumeroCampioni)
+        List1 = New RollingPointPairList(NumeroCampioni)
+        List2 = New RollingPointPairList(NumeroCampioni)
+        List3 = New RollingPointPairList(NumeroCampioni)
 
         color(0) = System.Drawing.Color.Blue
         color(1) = System.Drawing.Color.Green
@@ -461,10 +461,10 @@ Public Class FormGrafico_2_elaborazione
         ' Nothing to fill when no curve has been added.
         If ZedGraphControl1.GraphPane.CurveList.Count <= 0 Then Exit Sub
 
-        If grafo_elaborazione(4).testo = "Pr" Or grafo_elaborazione(4).testo = "CO2" Or grafo_elaborazione(0).testo = "CO" Or grafo_elaborazione(0).testo = "Patm" Then curve0.IsY2Axis = True
-        If grafo_elaborazione(5).testo = "Pr" Or grafo_elaborazione(5).testo = "CO2" Or grafo_elaborazione(1).testo = "CO" Or grafo_elaborazione(1).testo = "Patm" Then curve1.IsY2Axis = True
-        If grafo_elaborazione(6).testo = "Pr" Or grafo_elaborazione(6).testo = "CO2" Or grafo_elaborazione(2).testo = "CO" Or grafo_elaborazione(2).testo = "Patm" Then curve2.IsY2Axis = True
-        If grafo_elaborazione(7).testo = "Pr" Or grafo_elaborazione(7).testo = "CO2" Or grafo_elaborazione(3).testo = "CO" Or grafo_elaborazione(3).testo = "Patm" Then curve3.IsY2Axis = True
+        If grafo_elaborazione(4).testo = "Pr" Or grafo_elaborazione(4).testo = "CO2" Or grafo_elaborazione(4).testo = "CO" Or grafo_elaborazione(4).testo = "Patm" Then curve0.IsY2Axis = True
+        If grafo_elaborazione(5).testo = "Pr" Or grafo_elaborazione(5).testo = "CO2" Or grafo_elaborazione(5).testo = "CO" Or grafo_elaborazione(5).testo = "Patm" Then curve1.IsY2Axis = True
+        If grafo_elaborazione(6).testo = "Pr" Or grafo_elaborazione(6).testo = "CO2" Or grafo_elaborazione(6).testo = "CO" Or grafo_elaborazione(6).testo = "Patm" Then curve2.IsY2Axis = True
+        If grafo_elaborazione(7).testo = "Pr" Or grafo_elaborazione(7).testo = "CO2" Or grafo_elaborazione(7).testo = "CO" Or grafo_elaborazione(7).testo = "Patm" Then curve3.IsY2Axis = True
 
 
         If curve0 Is Nothing Then
@@ -589,10 +589,10 @@ Public Class FormGrafico_2_elaborazione
         myPane.YAxis.Title.IsVisible = False
         myPane.Y2Axis.Title.IsVisible = False
 
-        List0.Clear()
-        List1.Clear()
-        List2.Clear()
-        List3.Clear()
+        List0 = New RollingPointPairList(NumeroCampioni)
+        List1 = New RollingPointPairList(NumeroCampioni)
+        List2 = New RollingPointPairList(NumeroCampioni)
+        List3 = New RollingPointPairList(NumeroCampioni)
 
         color(0) = System.Drawing.Color.Blue
         color(1) = System.Drawing.Color.Green
@@ -784,10 +784,10 @@ Public Class FormGrafico_2_elaborazione
         myPane.YAxis.Title.IsVisible = False
         myPane.Y2Axis.Title.IsVisible = False
 
-        List0.Clear()
-        List1.Clear()
-        List2.Clear()
-        List3.Clear()
+        List0 = New RollingPointPairList(NumeroCampioni)
+        List1 = New RollingPointPairList(NumeroCampioni)
+        List2 = New RollingPointPairList(NumeroCampioni)
+        List3 = New RollingPointPairList(NumeroCampioni)
 
         color(0) = System.Drawing.Color.Blue
         color(1) = System.Drawing.Color.Green
@@ -979,10 +979,10 @@ Public Class FormGrafico_2_elaborazione
         myPane.YAxis.Title.IsVisible = False
         myPane.Y2Axis.Title.IsVisible = False
 
-        List0.Clear()
-        List1.Clear()
-        List2.Clear()
-        List3.Clear()
+        List0 = New RollingPointPairList(NumeroCampioni)
+        List1 = New RollingPointPairList(NumeroCampioni)
+        List2 = New RollingPointPairList(NumeroCampioni)
+        List3 = New RollingPointPairList(NumeroCampioni)
 
         color(0) = System.Drawing.Color.Blue
         color(1) = System.Drawing.Color.Green
@@ -1189,10 +1189,10 @@ Public Class FormGrafico_2_elaborazione
         myPane.YAxis.Title.IsVisible = False
         myPane.Y2Axis.Title.IsVisible = False
 
-        List0.Clear()
-        List1.Clear()
-        List2.Clear()
-        List3.Clear()
+        List0 = New RollingPointPairList(NumeroCampioni)
+        List1 = New RollingPointPairList(NumeroCampioni)
+        List2 = New RollingPointPairList(NumeroCampioni)
+        List3 = New RollingPointPairList(NumeroCampioni)
 
         color(0) = System.Drawing.Color.Blue
         color(1) = System.Drawing.Color.Green
