@@ -3,8 +3,8 @@ Public Class FormGrafico_3_elaborazione
     ''' <summary>
     ''' The capacity is fixed here, when the form is built. RollingPointPairList is a circular
     ''' buffer, so once more points than this are added the oldest are overwritten. The A, B, C, C1
-    ''' and C2 paths only call Clear on these lists, and Clear keeps this capacity. NumeroCampioni
-    ''' must therefore already hold the sample count when the form is created.
+    ''' and C2 paths build new lists with NumeroCampioni as it is then, so curves already on the
+    ''' pane keep their own points.
     ''' </summary>
     Dim List0 As New ZedGraph.RollingPointPairList(NumeroCampioni)
     Dim List1 As New ZedGraph.RollingPointPairList(NumeroCampioni)
@@ -82,7 +82,7 @@ Public Class FormGrafico_3_elaborazione
         For colonna = 0 To dt1.Columns.Count - 1
             For riga = 0 To dt1.Rows.Count - 1
                 Try
-                    If Convert.ToString(dt1.Rows(riga)(colonna)) = "ERR." Then
+                    If Convert.ToString(dt1.Rows(riga)(colonna)) = "ERR." Or Convert.ToString(dt1.Rows(riga)(colonna)) = "" Then
                         dt.Rows(riga)(colonna) = "0"
                     End If
                 Catch ex As Exception
@@ -270,10 +270,10 @@ Public Class FormGrafico_3_elaborazione
             .YAxis.Title.IsVisible = False
             .Y2Axis.Title.IsVisible = False
 
-            List0.Clear()
-            List1.Clear()
-            List2.Clear()
-            List3.Clear()
+            List0 = New ZedGraph.RollingPointPairList(NumeroCampioni)
+            List1 = New ZedGraph.RollingPointPairList(NumeroCampioni)
+            List2 = New ZedGraph.RollingPointPairList(NumeroCampioni)
+            List3 = New ZedGraph.RollingPointPairList(NumeroCampioni)
             cvals(0) = Color.Blue
             cvals(1) = Color.Green
             cvals(2) = Color.Red
@@ -443,14 +443,14 @@ Public Class FormGrafico_3_elaborazione
             Return
         End If
 
-        ' A curve moves to the right axis when its own slot (8 to 11) holds Pr or CO2, or when
-        ' entry 0 to 3 of grafo_elaborazione holds CO or Patm. IsY2Axis is only ever set True
+        ' A curve moves to the right axis when its own slot (8 to 11) holds Pr, CO2, CO or
+        ' Patm. IsY2Axis is only ever set True
         ' here, never back to False. This is the only place that assigns curves to Y2. The IAQ, B
         ' and C paths leave every curve on the left axis.
-        If grafo_elaborazione(8).testo = "Pr" Or grafo_elaborazione(8).testo = "CO2" Or grafo_elaborazione(0).testo = "CO" Or grafo_elaborazione(0).testo = "Patm" Then curve0.IsY2Axis = True
-        If grafo_elaborazione(9).testo = "Pr" Or grafo_elaborazione(9).testo = "CO2" Or grafo_elaborazione(1).testo = "CO" Or grafo_elaborazione(1).testo = "Patm" Then curve1.IsY2Axis = True
-        If grafo_elaborazione(10).testo = "Pr" Or grafo_elaborazione(10).testo = "CO2" Or grafo_elaborazione(2).testo = "CO" Or grafo_elaborazione(2).testo = "Patm" Then curve2.IsY2Axis = True
-        If grafo_elaborazione(11).testo = "Pr" Or grafo_elaborazione(11).testo = "CO2" Or grafo_elaborazione(3).testo = "CO" Or grafo_elaborazione(3).testo = "Patm" Then curve3.IsY2Axis = True
+        If grafo_elaborazione(8).testo = "Pr" Or grafo_elaborazione(8).testo = "CO2" Or grafo_elaborazione(8).testo = "CO" Or grafo_elaborazione(8).testo = "Patm" Then curve0.IsY2Axis = True
+        If grafo_elaborazione(9).testo = "Pr" Or grafo_elaborazione(9).testo = "CO2" Or grafo_elaborazione(9).testo = "CO" Or grafo_elaborazione(9).testo = "Patm" Then curve1.IsY2Axis = True
+        If grafo_elaborazione(10).testo = "Pr" Or grafo_elaborazione(10).testo = "CO2" Or grafo_elaborazione(10).testo = "CO" Or grafo_elaborazione(10).testo = "Patm" Then curve2.IsY2Axis = True
+        If grafo_elaborazione(11).testo = "Pr" Or grafo_elaborazione(11).testo = "CO2" Or grafo_elaborazione(11).testo = "CO" Or grafo_elaborazione(11).testo = "Patm" Then curve3.IsY2Axis = True
 
 
         ' This returns only when all four curves are Nothing. The lines below read all four, so
@@ -545,10 +545,10 @@ Public Class FormGrafico_3_elaborazione
             .XAxis.Title.IsVisible = False
             .YAxis.Title.IsVisible = False
             .Y2Axis.Title.IsVisible = False
-            List0.Clear()
-            List1.Clear()
-            List2.Clear()
-            List3.Clear()
+            List0 = New ZedGraph.RollingPointPairList(NumeroCampioni)
+            List1 = New ZedGraph.RollingPointPairList(NumeroCampioni)
+            List2 = New ZedGraph.RollingPointPairList(NumeroCampioni)
+            List3 = New ZedGraph.RollingPointPairList(NumeroCampioni)
             cvals(0) = Color.Blue
             cvals(1) = Color.Green
             cvals(2) = Color.Red
@@ -687,10 +687,10 @@ Public Class FormGrafico_3_elaborazione
             .XAxis.Title.IsVisible = False
             .YAxis.Title.IsVisible = False
             .Y2Axis.Title.IsVisible = False
-            List0.Clear()
-            List1.Clear()
-            List2.Clear()
-            List3.Clear()
+            List0 = New ZedGraph.RollingPointPairList(NumeroCampioni)
+            List1 = New ZedGraph.RollingPointPairList(NumeroCampioni)
+            List2 = New ZedGraph.RollingPointPairList(NumeroCampioni)
+            List3 = New ZedGraph.RollingPointPairList(NumeroCampioni)
             cvals(0) = Color.Blue
             cvals(1) = Color.Green
             cvals(2) = Color.Red
@@ -832,10 +832,10 @@ Public Class FormGrafico_3_elaborazione
             .XAxis.Title.IsVisible = False
             .YAxis.Title.IsVisible = False
             .Y2Axis.Title.IsVisible = False
-            List0.Clear()
-            List1.Clear()
-            List2.Clear()
-            List3.Clear()
+            List0 = New ZedGraph.RollingPointPairList(NumeroCampioni)
+            List1 = New ZedGraph.RollingPointPairList(NumeroCampioni)
+            List2 = New ZedGraph.RollingPointPairList(NumeroCampioni)
+            List3 = New ZedGraph.RollingPointPairList(NumeroCampioni)
             cvals(0) = Color.Blue
             cvals(1) = Color.Green
             cvals(2) = Color.Red
@@ -976,10 +976,10 @@ Public Class FormGrafico_3_elaborazione
             .XAxis.Title.IsVisible = False
             .YAxis.Title.IsVisible = False
             .Y2Axis.Title.IsVisible = False
-            List0.Clear()
-            List1.Clear()
-            List2.Clear()
-            List3.Clear()
+            List0 = New ZedGraph.RollingPointPairList(NumeroCampioni)
+            List1 = New ZedGraph.RollingPointPairList(NumeroCampioni)
+            List2 = New ZedGraph.RollingPointPairList(NumeroCampioni)
+            List3 = New ZedGraph.RollingPointPairList(NumeroCampioni)
             cvals(0) = Color.Blue
             cvals(1) = Color.Green
             cvals(2) = Color.Red
