@@ -75,7 +75,9 @@ Public Class FormGraphRep_Dt
         ZedGraphControl1.AxisChange()
         ZedGraphControl1.Invalidate()
 
-        ZedGraphControl1.GetImage.Save(DirectFiles & "\Graph_Dt.bmp")
+        Using img As Image = ZedGraphControl1.GetImage()
+            img.Save(DirectFiles & "\Graph_Dt.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+        End Using
 
 
     End Sub
@@ -120,6 +122,7 @@ Public Class FormGraphRep_Dt
         Dim AppoDato0 As Double
         Dim interv_min As Double
         Dim interv_max As Double
+        Dim fg_range As Boolean
 
 
         interv_min = 0
@@ -153,6 +156,7 @@ Public Class FormGraphRep_Dt
         'rileva i valori minimi e massimi
         interv_max = AppoDato0
         interv_min = AppoDato0
+        fg_range = Not fg_qualificatore
 
         For i = 1 To NumeroCampioni
             ' The x value is the zero-based sample index, so points fall within the 0 to
@@ -167,11 +171,14 @@ Public Class FormGraphRep_Dt
             ' throws. The plotted value comes from MisDiscomfort(i - 1).
             AppoDato0 = caricaDato(0, i - 1, Colonne(i))
 
-            ' A sample with a qualifier comes back as 0 and still widens the range here, even
-            ' though it is not plotted.
-            If AppoDato0 > interv_max Then interv_max = AppoDato0
+            ' A sample with a qualifier comes back as 0 and is left out of the range, as it
+            ' is not plotted.
+            If fg_qualificatore = False Then
+                If Not fg_range OrElse AppoDato0 > interv_max Then interv_max = AppoDato0
 
-            If AppoDato0 < interv_min Then interv_min = AppoDato0
+                If Not fg_range OrElse AppoDato0 < interv_min Then interv_min = AppoDato0
+                fg_range = True
+            End If
 
 
             If fg_qualificatore = False Then list.Add(dato0, AppoDato0)
