@@ -92,7 +92,9 @@ Public Class FormGraphRep_RH
         formatDefault = ImageFormat.Png
         formatDefault = ImageFormat.Bmp
         strBuffer = DirectFiles & "\Graph_RH.bmp"
-        ZedGraphControl1.GetImage.Save(strBuffer)
+        Using imgGraph As Image = ZedGraphControl1.GetImage
+            imgGraph.Save(strBuffer, formatDefault)
+        End Using
 
     End Sub
 
@@ -275,10 +277,11 @@ Public Class FormGraphRep_RH
             ' "--" marks an unused slot. No points are added, and the range stays at the seed.
             If grafo_elaborazione(0).testo <> "--" Then
                 valore = caricaDato(0, j, dati_parziali(j))
-                If valore > xmax Then
+                If Not fg_qualificatore AndAlso list.Count = 0 Then xmin = valore : xmax = valore
+                If Not fg_qualificatore AndAlso valore > xmax Then
                     xmax = valore
                 End If
-                If valore < xmin Then
+                If Not fg_qualificatore AndAlso valore < xmin Then
                     xmin = valore
                 End If
                 ' The flag reflects only the most recent caricaDato call, so it must be checked
