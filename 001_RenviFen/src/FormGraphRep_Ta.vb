@@ -109,7 +109,9 @@ Public Class FormGraphRep_Ta
         Formato_Immagine = Imaging.ImageFormat.Png
         Formato_Immagine = Imaging.ImageFormat.Bmp
         ' The image is taken after AxisChange, so it includes the loaded data and the Y margins.
-        ZedGraphControl1.GetImage.Save(DirectFiles & "\Graph_Ta.bmp")
+        Using immagine As System.Drawing.Image = ZedGraphControl1.GetImage
+            immagine.Save(DirectFiles & "\Graph_Ta.bmp", Formato_Immagine)
+        End Using
 
     End Sub
 
@@ -355,12 +357,13 @@ Public Class FormGraphRep_Ta
             If grafo_elaborazione(0).testo <> "--" Then
 
                 dato = caricaDato(0, i, Temp1(i))
+                If Not (fg_qualificatore) AndAlso List.Count = 0 Then min = dato : max = dato
                 ' faccio il tracciamento solo se la colonna esiste nel file dati.csv
-                If dato > max Then
+                If Not (fg_qualificatore) AndAlso dato > max Then
                     max = dato
                 End If
 
-                If dato < min Then
+                If Not (fg_qualificatore) AndAlso dato < min Then
                     min = dato
                 End If
                 If Not (fg_qualificatore) Then
