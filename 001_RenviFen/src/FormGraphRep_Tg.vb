@@ -93,7 +93,9 @@ Public Class FormGraphRep_Tg
 
         mimeType = System.Drawing.Imaging.ImageFormat.Bmp
 
-        ZedGraphControl1.GetImage().Save(DirectFiles & "\Graph_Tg.bmp")
+        Using img = ZedGraphControl1.GetImage()
+            img.Save(DirectFiles & "\Graph_Tg.bmp", mimeType)
+        End Using
 
     End Sub
 
@@ -356,13 +358,14 @@ Public Class FormGraphRep_Tg
 
                 valore = caricaDato(0, i, Vt(i))
 
-                'Scelta valore max e min
-                If valore > max Then max = valore
-                ' The range is updated before the flag check, so a row that fails to parse still
-                ' adds 0 to min/max even though it is not plotted.
-                If valore < min Then min = valore
-
                 If fg_qualificatore = False Then
+                    If list.Count = 0 Then min = valore : max = valore
+                    'Scelta valore max e min
+                    If valore > max Then max = valore
+                    ' The range is updated only for rows that parse, so only plotted values
+                    ' widen min/max.
+                    If valore < min Then min = valore
+
                     list.Add(tempo, valore)
                 End If
             End If
