@@ -100,7 +100,9 @@ Public Class FormGraphRep_Tr
 
         ' GetImage renders the pane into a bitmap, so the save does not depend on the form being
         ' visible.
-        ZedGraphControl1.GetImage().Save(DirectFiles & "\Graph_Tr.bmp")
+        Using img As Image = ZedGraphControl1.GetImage()
+            img.Save(DirectFiles & "\Graph_Tr.bmp", oFormat)
+        End Using
 
     End Sub
 
@@ -288,11 +290,12 @@ Public Class FormGraphRep_Tr
             ' the first row's value.
             If grafo_elaborazione(0).testo <> "--" Then
                 occupazione = caricaDato(0, i, ArrayDati(i))
+                If fg_qualificatore = False And pointsCpu.Count = 0 Then minoccup = occupazione : maxoccup = occupazione
                 'Salva i valori massimi e minimi per poter impostare gli assi
-                If (occupazione > maxoccup) Then
+                If (fg_qualificatore = False And occupazione > maxoccup) Then
                     maxoccup = occupazione
                 End If
-                If (occupazione < minoccup) Then
+                If (fg_qualificatore = False And occupazione < minoccup) Then
                     minoccup = occupazione
                 End If
 
