@@ -77,8 +77,9 @@ Public Class FormGraphRep_Tw
 
         Dim img As ImageFormat = ImageFormat.Png
         img = ImageFormat.Bmp
-        ZedGraphControl1.GetImage().Save( _
-            DirectFiles + "\Graph_Tw.bmp")
+        Using bmp As Image = ZedGraphControl1.GetImage()
+            bmp.Save(DirectFiles + "\Graph_Tw.bmp", img)
+        End Using
     End Sub
 
     ''' <summary>
@@ -174,10 +175,10 @@ Public Class FormGraphRep_Tw
         i = 0
         '
         ' Recupera il primo Tw per definire il valore minY maxY
-        yTw = caricaDato(0, 1, Valori(1))
+        If Valori.Length > 1 Then yTw = caricaDato(0, 1, Valori(1))
         ' Seeding from the first sample keeps the range from being anchored at 0.
         minY = yTw : maxY = yTw
-        For i = 1 To NumeroCampioni
+        For i = 1 To Math.Min(NumeroCampioni, Valori.Length - 1)
             xindex = i - 1
             If grafo_elaborazione(0).testo <> "--" Then
                 '
@@ -185,10 +186,11 @@ Public Class FormGraphRep_Tw
                 '
                 yTw = caricaDato(0, i, Valori(i))
                 '
-                If yTw > maxY Then maxY = yTw
-                If yTw < minY Then minY = yTw
                 'add new data point
                 If fg_qualificatore = False Then
+                    If list.Count = 0 Then minY = yTw : maxY = yTw
+                    If yTw > maxY Then maxY = yTw
+                    If yTw < minY Then minY = yTw
                     ' Flagged rows add no point, and the line joins the neighbouring samples.
                     list.Add(xindex, yTw)
                 End If
