@@ -84,7 +84,9 @@ Public Class FormGraphRep_Va
 
         ' Must follow AxisChange so the saved image shows the loaded data; any earlier file of
         ' this name is overwritten.
-        ZedGraphControl1.GetImage().Save(DirectFiles & "\Graph_Va.bmp")
+        Using img As System.Drawing.Image = ZedGraphControl1.GetImage()
+            img.Save(DirectFiles & "\Graph_Va.bmp", myFormat)
+        End Using
 
 
     End Sub
@@ -239,23 +241,26 @@ Public Class FormGraphRep_Va
         strVett = str1.Split(vbCr)
 
         i = 0
+        If strVett.Length < 2 Then
+            Exit Sub
+        End If
         ' Seeds min and max from the first data row instead of 0.
         x = caricaDato(0, 1, strVett(1))
         max = x
         min = x
 
-        ' The file needs at least NumeroCampioni + 1 lines; fewer throw when indexing strVett.
-        For i = 1 To NumeroCampioni
+        ' Reads at most NumeroCampioni rows, fewer when the file is shorter.
+        For i = 1 To Math.Min(NumeroCampioni, strVett.Length - 1)
             y = i - 1
 
             ' A "--" label skips every row, leaving the curve empty.
             If Not grafo_elaborazione(0).testo = "--" Then
                 x = caricaDato(0, i, strVett(i))
-                ' Flagged rows still feed min and max with their 0 value.
-                If x > max Then
+                If fg_qualificatore = False And list.Count = 0 Then min = x : max = x
+                If fg_qualificatore = False And x > max Then
                     max = x
                 End If
-                If x < min Then
+                If fg_qualificatore = False And x < min Then
                     min = x
                 End If
 
