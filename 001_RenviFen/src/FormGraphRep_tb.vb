@@ -82,7 +82,9 @@ Public Class FormGraphRep_tb
         ZedGraphControl1.AxisChange()
         ZedGraphControl1.Invalidate()
 
-        ZedGraphControl1.GetImage.Save(DirectFiles & "\Graph_Tb.bmp")
+        Using img As Image = ZedGraphControl1.GetImage
+            img.Save(DirectFiles & "\Graph_Tb.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+        End Using
 
     End Sub
     ''' <summary>
@@ -179,7 +181,7 @@ Public Class FormGraphRep_tb
         strDati = s.Split(New String() {vbCr}, StringSplitOptions.None)
 
         i = 0
-        ' Min and max start from sample 0 rather than from 0.
+        ' Min and max start from the first unflagged sample rather than from 0.
         Mass_app = caricaDato(0, 0, strDati(1))
         Mass = Mass_app
         Min = Mass_app
@@ -190,14 +192,18 @@ Public Class FormGraphRep_tb
             'NON PLOTTO SE NON HO INDIVIDUATO L'OGGETTO
             If grafo_elaborazione(0).testo <> "--" Then
                 Mass_app = caricaDato(0, i - 1, strDati(i))
-                If Mass_app > Mass Then
-                    Mass = Mass_app
-                End If
-                If Mass_app < Min Then
-                    Min = Mass_app
-                End If
                 ' Flagged samples get no point, which leaves a gap on the X axis.
                 If fg_qualificatore = False Then
+                    If py.Count = 0 Then
+                        Mass = Mass_app
+                        Min = Mass_app
+                    End If
+                    If Mass_app > Mass Then
+                        Mass = Mass_app
+                    End If
+                    If Mass_app < Min Then
+                        Min = Mass_app
+                    End If
                     py.Add(Count, Mass_app)
                 End If
             End If
