@@ -98,7 +98,9 @@ Public Class FormGraphRep_th
         ZedGraphControl1.Invalidate()
 
         ' The image is written before the form closes in Load.
-        ZedGraphControl1.GetImage().Save(DirectFiles & "\Graph_Th.bmp")
+        Using img As Bitmap = ZedGraphControl1.GetImage()
+            img.Save(DirectFiles & "\Graph_Th.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+        End Using
 
 
     End Sub
@@ -179,6 +181,7 @@ Public Class FormGraphRep_th
         Dim mystr As String
         Dim arrayStr() As String
         Dim dato, datomassimo, datoMinimo As Double
+        Dim fg_minmax As Boolean
         Dim pl As IPointListEdit
 
         datomassimo = 0
@@ -212,10 +215,11 @@ Public Class FormGraphRep_th
         dato = caricaDato(0, 0, arrayStr(1))
 
 
-        ' Min and max start from the first data record rather than from zero, so a series lying
+        ' Min and max start from the first plotted data record rather than from zero, so a series lying
         ' wholly above zero does not stretch the axis down to 0.
         datomassimo = dato
         datoMinimo = dato
+        fg_minmax = Not fg_qualificatore
 
         ' Entry 0 holds the headers, so entry cont is measurement cont - 1. The file must hold at
         ' least NumeroCampioni records after the header, or arrayStr(cont) throws.
@@ -228,11 +232,14 @@ Public Class FormGraphRep_th
 
                     dato = caricaDato(0, cont - 1, arrayStr(cont))
 
-                    If dato > datomassimo Then datomassimo = dato
-                    If dato < datoMinimo Then datoMinimo = dato
-
-
                     If Not fg_qualificatore Then
+                        If Not fg_minmax Then
+                            datomassimo = dato
+                            datoMinimo = dato
+                            fg_minmax = True
+                        End If
+                        If dato > datomassimo Then datomassimo = dato
+                        If dato < datoMinimo Then datoMinimo = dato
                         ' X is the zero-based measurement index, so left-out points leave a gap
                         ' rather than shifting later points.
                         pl.Add(cont - 1, dato)
