@@ -92,7 +92,9 @@ Public Class FormGraphRep_tk
         ZedGraphControl1.Invalidate()
 
         ' Salva immagine
-        ZedGraphControl1.GetImage().Save(DirectFiles & "\Graph_Tk.bmp")
+        Using img As Image = ZedGraphControl1.GetImage()
+            img.Save(DirectFiles & "\Graph_Tk.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+        End Using
 
     End Sub
 
@@ -192,6 +194,7 @@ Public Class FormGraphRep_tk
         dato = caricaDato(0, i, stringahdr(1)) ' così prende la prima misura
         minimo = dato
         massimo = dato
+        Dim fg_seme As Boolean = Not fg_qualificatore
 
         For i = 1 To NumeroCampioni
             Dim X As Double = i - 1
@@ -200,8 +203,15 @@ Public Class FormGraphRep_tk
 
                 dato = caricaDato(0, i - 1, stringahdr(i))
 
-                If (dato > massimo) Then massimo = dato
-                If (dato < minimo) Then minimo = dato
+                If fg_qualificatore = False Then
+                    If Not fg_seme Then
+                        minimo = dato
+                        massimo = dato
+                        fg_seme = True
+                    End If
+                    If (dato > massimo) Then massimo = dato
+                    If (dato < minimo) Then minimo = dato
+                End If
 
                 ' Samples with a qualifier are left out, which leaves a gap at that X position.
                 If fg_qualificatore = False Then list.Add(X, dato)
