@@ -316,7 +316,7 @@ Partial Public Class FormIREQ
 
     ''' <summary>
     ''' Locals shadow the form fields, so this run leaves CalcIREQ's fields untouched. Any
-    ''' exception, including unparsable label text, is swallowed and LbVal_RT keeps its old text.
+    ''' exception, including unparsable label text, is caught and LbVal_RT shows "---".
     ''' </summary>
     Private Sub CalcRT_1()
 
@@ -471,6 +471,7 @@ Partial Public Class FormIREQ
 
 
         Catch EX As Exception
+            LbVal_RT.Text = "---"
         End Try
 
 
@@ -479,7 +480,7 @@ Partial Public Class FormIREQ
 
     ''' <summary>
     ''' Wind chill index with speed in km/h. For example, Ta=-10 °C and 5 m/s (18 km/h) gives about
-    ''' -17.45. Any exception returns 0, which looks the same as a real 0 result.
+    ''' -17.45. Any exception returns Double.NaN, so it cannot be taken for a real result.
     ''' </summary>
     Private Function CalcWCI() As Double
         Try
@@ -501,7 +502,7 @@ Partial Public Class FormIREQ
             Return WCI
 
         Catch EX As Exception
-            Return 0
+            Return Double.NaN
         End Try
     End Function
 
