@@ -12,6 +12,10 @@ Public Class FormImport
     ''' reset.
     ''' </summary>
     Private Shared Event1 As New ManualResetEvent(True)
+    ''' <summary>
+    ''' Items the icon loader works through, taken on the UI thread before it starts.
+    ''' </summary>
+    Private loaderItems As ArrayList
 
 
     Public Sub New()
@@ -121,6 +125,7 @@ Public Class FormImport
         t.ApartmentState = ApartmentState.STA
         'Segnalo che il Loader sta formattando per il Thread principale
         Event1.Reset()
+        loaderItems = New ArrayList(Lv1.Items)
         t.Start()
     End Sub
 
@@ -129,13 +134,20 @@ Public Class FormImport
         ' the process, not only Lv1.
         Control.CheckForIllegalCrossThreadCalls = False
 
-        Dim item As ListViewItem
-        For Each item In Lv1.Items
-            item.ImageIndex = SystemImageListManager.GetIconIndex(CType(item.Tag,  _
+        Try
+            Dim item As ListViewItem
+            For Each item In loaderItems
+                Dim index As Integer = SystemImageListManager.GetIconIndex(CType(item.Tag,  _
                                                                 CShItem), False, False)
-        Next item
-        'Segnalo che il Loader ha terminato
-        Event1.Set()
+                Dim target As ListViewItem = item
+                Lv1.BeginInvoke(New MethodInvoker(Sub() target.ImageIndex = index))
+            Next item
+        Catch ex As InvalidOperationException
+            ' The list view is gone; nothing left to update.
+        Finally
+            'Segnalo che il Loader ha terminato
+            Event1.Set()
+        End Try
 
     End Sub
 
