@@ -47,6 +47,9 @@ Public Class FormImpostaDatiSeveriCaldi_6
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bt_apply.Click
         ' The stored total changes only on confirm.
         Abbp = List_X
+        For i = 0 To 7
+            flag_Ap(i) = CheckedListBox1.GetItemChecked(i)
+        Next
         FormAmbientiSeveriCaldi.DataGridView_1.Item(1, 13).Value = CDbl(Abbp)
         Me.Close()
     End Sub
@@ -63,10 +66,7 @@ Public Class FormImpostaDatiSeveriCaldi_6
         List_X = 0
         For i = 0 To 7
             If CheckedListBox1.GetItemChecked(i) = True Then
-                flag_Ap(i) = True
                 List_X += Var_X(i)
-            Else
-                flag_Ap(i) = False
             End If
         Next
         Label1.Text = List_X
