@@ -63,6 +63,10 @@ Public Class FormImpostaDatiSeveriCaldi_6Calc
     Dim Var_X(7) As Double
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Abbp = List_X
+        Dim i As Integer
+        For i = 0 To 7
+            flag_Ap(i) = Me.CheckedListBox1.GetItemChecked(i)
+        Next
         ' The sum goes to column 1, row 13 of the calculator grid.
         FormCalcolatriceSeveriCaldi.DataGridView1.Item(1, 13).Value = Abbp
         Me.Close()
@@ -79,11 +83,8 @@ Public Class FormImpostaDatiSeveriCaldi_6Calc
         Dim i As Integer = 0
         For i = 0 To 7
             If Me.CheckedListBox1.GetItemChecked(i) = True Then
-                ' flag_Ap is written here on every change, before Apply.
-                flag_Ap(i) = True
+                ' flag_Ap is written only on Apply.
                 List_X += Var_X(i)
-            Else
-                flag_Ap(i) = False
             End If
         Next
         Me.Label1.Text = List_X
