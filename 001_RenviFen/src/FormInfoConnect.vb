@@ -12,25 +12,25 @@ Public Class FormInfoConnect
         fs = New FileStream(fname, FileMode.Open, FileAccess.Read)
         ' The stream is opened with FileMode.Open, so a missing image file throws here and the
         ' form cannot be constructed.
-        PictureBox_HD32_3TC.Image = Image.FromStream(fs)
+        PictureBox_HD32_3TC.Image = New Bitmap(Image.FromStream(fs))
         fs.Close()
 
         'caricamento immagine HD21ABE17
         fname = String.Format("{0}{1}HD21ABE17.png", My.Application.Info.DirectoryPath, System.IO.Path.DirectorySeparatorChar)
         fs = New FileStream(fname, FileMode.Open, FileAccess.Read)
-        PictureBox_HD21ABE17.Image = Image.FromStream(fs)
+        PictureBox_HD21ABE17.Image = New Bitmap(Image.FromStream(fs))
         fs.Close()
 
         'caricamento immagine HD32.1 fronte
         fname = String.Format("{0}{1}HD32.1fronte.jpg", My.Application.Info.DirectoryPath, System.IO.Path.DirectorySeparatorChar)
         fs = New FileStream(fname, FileMode.Open, FileAccess.Read)
-        PictureBox_HD32_1.Image = Image.FromStream(fs)
+        PictureBox_HD32_1.Image = New Bitmap(Image.FromStream(fs))
         fs.Close()
 
         'caricamento immagine HD32.3 fronte
         fname = String.Format("{0}{1}HD32.3fronte.jpg", My.Application.Info.DirectoryPath, System.IO.Path.DirectorySeparatorChar)
         fs = New FileStream(fname, FileMode.Open, FileAccess.Read)
-        PictureBox_HD32_3.Image = Image.FromStream(fs)
+        PictureBox_HD32_3.Image = New Bitmap(Image.FromStream(fs))
         fs.Close()
 
         'controllo se esiste il file impostazioni
