@@ -86,7 +86,15 @@ Public Class FormRubrica
             Dim risposta As MsgBoxResult = CType(MessageBox.Show(Dizionario.StringaTesto(611), Dizionario.StringaTesto(612), MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2), MsgBoxResult)
 
             If risposta = MsgBoxResult.No Then e.Handled = True
-            If risposta = MsgBoxResult.Yes Then e.Handled = False
+            If risposta = MsgBoxResult.Yes Then
+                e.Handled = True
+                Try
+                    DeleteFromMySQL(DataGridView_address.SelectedRows(0).Index)
+                    LoadMySQL_to_DatagridView_address()
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message, "RenviFen", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                End Try
+            End If
 
         End If
 
@@ -94,8 +102,8 @@ Public Class FormRubrica
 
     ''' <summary>
     ''' Deletes the contact in the given grid row on its own connection. It returns without a
-    ''' message when there is no MySQL connection or when any setup step fails, and a failed delete
-    ''' is ignored, so the caller cannot tell whether a row was removed.
+    ''' message when there is no MySQL connection or when the table setup fails. A failure creating
+    ''' or selecting the database, or running the delete, is passed to the caller.
     ''' </summary>
     Private Sub DeleteFromMySQL(selectedRow As Integer)
 
@@ -107,7 +115,7 @@ Public Class FormRubrica
         ' E SE E' RAGGIUNGIBILE
         ' **********************************************************
 
-        Dim id_cod As Integer = Convert.ToInt16(DataGridView_address.Item(0, selectedRow).Value)
+        Dim id_cod As Integer = Convert.ToInt32(DataGridView_address.Item(0, selectedRow).Value)
 
         If fg_MySQL_Connect = False Then
             Exit Sub
@@ -125,7 +133,7 @@ Public Class FormRubrica
             mysqlCommand.ExecuteNonQuery()
         Catch ex As Exception
             MySQL_connection.Close()
-            Exit Sub
+            Throw
         End Try
 
         Try
@@ -136,7 +144,7 @@ Public Class FormRubrica
 
         Catch ex As Exception
             MySQL_connection.Close()
-            Exit Sub
+            Throw
         End Try
 
         ' elimina la riga id
@@ -146,7 +154,9 @@ Public Class FormRubrica
             mysqlCommand_0 = New MySql.Data.MySqlClient.MySqlCommand(command_0, MySQL_connection)
             mysqlCommand_0.ExecuteNonQuery()
         Catch ex As Exception
-            ' nessun record presente chiudo
+            ' chiudo la connessione e passo l'errore al chiamante
+            MySQL_connection.Close()
+            Throw
         End Try
 
         MySQL_connection.Close()
