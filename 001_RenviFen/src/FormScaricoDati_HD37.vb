@@ -158,8 +158,8 @@ Public Class FormScaricoDati_HD37
     Dim myStr As String = ""
 
     ' A bare carriage return is sent, and the reply up to the next carriage return is read and
-    ' thrown away. No read timeout has been set yet, so ReadTo waits until a carriage return
-    ' arrives.
+    ' thrown away. If no carriage return arrives within the read timeout, ReadTo throws.
+    SerialPort1.ReadTimeout = 3000
     SerialPort1.Write("" & Chr(13))
 
     myStr = SerialPort1.ReadTo(Chr(13))
@@ -175,7 +175,8 @@ Public Class FormScaricoDati_HD37
     Dim ex As Exception
     Try
       Me.Cursor = Cursors.WaitCursor
-      ' The form is enabled again only inside RicercaFileLogStrumento.
+      ' The form is enabled again inside RicercaFileLogStrumento, or below when the port is not
+      ' used or cannot be read.
       Me.Enabled = False
       ToolStripStatusLabel1.Text = StringaTesto(1119)
       Me.Refresh()
@@ -187,10 +188,16 @@ Public Class FormScaricoDati_HD37
         SerialPort1.Open()
         AperturaSeriale()
         RicercaFileLogStrumento()
+      Else
+        Me.Cursor = Cursors.Default
+        Me.Enabled = True
       End If
 
       ToolStripProgressBar1.Visible = False
     Catch ex
+      Me.Cursor = Cursors.Default
+      Me.Enabled = True
+      MessageBox.Show(ex.Message, StringaTesto(572), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
     End Try
   End Sub
   '#########################################################################
@@ -213,10 +220,10 @@ Public Class FormScaricoDati_HD37
         ' step.
         fg_serial = True
 
-        st = SerialPort1.ReadTo("|").Trim
         NumeroFileStrumento = 0
 
         Try
+          st = SerialPort1.ReadTo("|").Trim
           st = st.Replace("&", "").Trim
           fg_serial = False
           Exit Do 'OK
@@ -225,8 +232,9 @@ Public Class FormScaricoDati_HD37
           k += 1
           If k < 5 Then
           Else
+            fg_serial = False
             Me.Close()  'abort
-            Exit Do
+            Exit Sub
           End If
         End Try
       Loop
@@ -600,9 +608,13 @@ Public Class FormScaricoDati_HD37
   Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
 
     If fg_serial = True Then
-      ' The Maximum check keeps Value from going out of range, which would throw.
-      If ToolStripProgressBar1.Value < ToolStripProgressBar1.Maximum Then ToolStripProgressBar1.Value += 1
+      Me.BeginInvoke(New MethodInvoker(AddressOf AvanzaProgresso))
     End If
+  End Sub
+  '#########################################################################
+  Private Sub AvanzaProgresso()
+    ' The Maximum check keeps Value from going out of range, which would throw.
+    If ToolStripProgressBar1.Value < ToolStripProgressBar1.Maximum Then ToolStripProgressBar1.Value += 1
   End Sub
   '#########################################################################
   Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
