@@ -259,13 +259,17 @@ Partial Public Class Form_VisualizzaDati
                                     ' compared alphabetically, keep the chart order, with file_09
                                     ' before file_10. This holds for indices 0 to 99 only.
                                     If ic < 10 Then
-                                        zed(ic).GraphPane.GetImage(ww, hh, dpi).Save(String.Format("{0}{1}resources{2}img{3}file_0{4}.png", _
+                                        Using bmp As System.Drawing.Image = zed(ic).GraphPane.GetImage(ww, hh, dpi)
+                                            bmp.Save(String.Format("{0}{1}resources{2}img{3}file_0{4}.png", _
                                                                               DirectFiles, Path.DirectorySeparatorChar, Path.DirectorySeparatorChar, _
                                                                               Path.DirectorySeparatorChar, ic))
+                                        End Using
                                     Else
-                                        zed(ic).GraphPane.GetImage(ww, hh, dpi).Save(String.Format("{0}{1}resources{2}img{3}file_{4}.png", _
+                                        Using bmp As System.Drawing.Image = zed(ic).GraphPane.GetImage(ww, hh, dpi)
+                                            bmp.Save(String.Format("{0}{1}resources{2}img{3}file_{4}.png", _
                                                                               DirectFiles, Path.DirectorySeparatorChar, Path.DirectorySeparatorChar, _
                                                                               Path.DirectorySeparatorChar, ic))
+                                        End Using
                                     End If
                                     zed(ic).GraphPane.Title.IsVisible = False
                                 End If
@@ -375,7 +379,7 @@ Partial Public Class Form_VisualizzaDati
                             For Each cell As DataGridViewCell In rw.Cells
                                 ' Cells are added in column order after the header cells, so each
                                 ' grid row fills exactly one PDF row.
-                                Dim pcell As PdfPCell = New PdfPCell(New Phrase(cell.Value.ToString(), fontGrid))
+                                Dim pcell As PdfPCell = New PdfPCell(New Phrase(Convert.ToString(cell.Value), fontGrid))
                                 ptable(c2).AddCell(pcell)
                             Next
 
@@ -792,7 +796,7 @@ Partial Public Class Form_VisualizzaDati
 
                                     For j = 0 To DataGridViewStatistica.Columns.Count - 1
                                         If DataGridViewStatistica.Columns(j).Visible = True Then
-                                            Dim pcell As PdfPCell = New PdfPCell(New Phrase(DataGridViewStatistica.Rows(i).Cells(j).Value.ToString(), fontGrid))
+                                            Dim pcell As PdfPCell = New PdfPCell(New Phrase(Convert.ToString(DataGridViewStatistica.Rows(i).Cells(j).Value), fontGrid))
                                             ptableStat.AddCell(pcell)
                                         End If
                                     Next
@@ -926,14 +930,18 @@ Partial Public Class Form_VisualizzaDati
 
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
+                    Me.Cursor = Cursors.Default
+                    TSB_report.Enabled = True
+                    Exit Sub
                 End Try
 
             Catch ex As Exception
                 ' Any failure while creating the folder, copying the grid or building the data
-                ' tables ends up here. That includes a grid cell with no value, whose ToString
-                ' fails. The routine then ends with no PDF and no message, and only the cursor is
-                ' restored.
+                ' tables ends up here. The error is shown and the routine ends with no PDF; the
+                ' cursor and the report button are restored.
+                MessageBox.Show(ex.Message)
                 Me.Cursor = Cursors.Default
+                TSB_report.Enabled = True
                 Exit Sub
             End Try
 
