@@ -14,12 +14,13 @@ Partial Class Form_VisualizzaDati
                 Return result
             Catch ex As Exception
                 Threading.Thread.Sleep(300)
+                If indice = 5 Then Throw
             End Try
 
         Next
 
 
-        ' Reached only when every attempt threw, so this returns Nothing.
+        ' Not reached in practice: the last failed attempt rethrows its exception.
         Return result
 
     End Function
