@@ -611,6 +611,7 @@ Partial Public Class Form_VisualizzaDati
         End If
 
         Panel_MultiGraphs.VerticalScroll.Value = val
+        Panel_MultiGraphs.ResumeLayout(False)
         Panel_MultiGraphs.PerformLayout()
 
     End Sub
