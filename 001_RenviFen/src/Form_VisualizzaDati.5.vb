@@ -131,9 +131,13 @@ Partial Public Class Form_VisualizzaDati
                                 ' file_99 of equal length. Their names then compare in graph
                                 ' order, which holds only up to index 99.
                                 If ii < 10 Then
-                                    zed(ii).GraphPane.GetImage(width_immagine, height_immagine, resolution).Save(String.Format("{0}{1}file_0{2}.png", dir_in_, System.IO.Path.DirectorySeparatorChar, ii))
+                                    Using img As System.Drawing.Image = zed(ii).GraphPane.GetImage(width_immagine, height_immagine, resolution)
+                                        img.Save(String.Format("{0}{1}file_0{2}.png", dir_in_, System.IO.Path.DirectorySeparatorChar, ii))
+                                    End Using
                                 Else
-                                    zed(ii).GraphPane.GetImage(width_immagine, height_immagine, resolution).Save(String.Format("{0}{1}file_{2}.png", dir_in_, System.IO.Path.DirectorySeparatorChar, ii))
+                                    Using img As System.Drawing.Image = zed(ii).GraphPane.GetImage(width_immagine, height_immagine, resolution)
+                                        img.Save(String.Format("{0}{1}file_{2}.png", dir_in_, System.IO.Path.DirectorySeparatorChar, ii))
+                                    End Using
                                 End If
                                 '*********
                                 zed(ii).GraphPane.Title.IsVisible = False
@@ -201,11 +205,10 @@ Partial Public Class Form_VisualizzaDati
             For i = 0 To dgv.Length - 1
                 If dgv(i).ColumnCount > 0 Then
                     cont = 0
-                    ' At least two copied columns are needed here, or Columns(1) throws and the
-                    ' outer Catch ends the method. The count starts at 1 for column 0, which the
-                    ' loop below never filters. Every column from 1 on, including the one set
-                    ' here, takes its visibility from VerificoTipoMisura.
-                    dgv(i).Columns(NgRow_e).Visible = True
+                    ' Column 0 is always shown. The count starts at 1 for column 0, which the
+                    ' loop below never filters. Every column from 1 on takes its visibility
+                    ' from VerificoTipoMisura.
+                    dgv(i).Columns(0).Visible = True
                     cont = cont + 1
                     For j = 1 To dgv(i).ColumnCount - 1
                         dgv(i).Columns(j).Visible = VerificoTipoMisura(TipoDiReport, dgv(i).Columns(j).Tag)
@@ -238,9 +241,8 @@ Partial Public Class Form_VisualizzaDati
                     For Each row As DataGridViewRow In dgv(i).Rows
                         For Each cell As DataGridViewCell In row.Cells
                             If dgv(i).Columns(cell.ColumnIndex).Visible Then
-                                ' A cell whose Value is Nothing throws here. Control then goes to
-                                ' the outer Catch and no report is produced.
-                                Dim cella As New PdfPCell(New Phrase(cell.Value.ToString, FFH8))
+                                ' A cell whose Value is Nothing is printed as an empty cell.
+                                Dim cella As New PdfPCell(New Phrase(Convert.ToString(cell.Value), FFH8))
                                 Pdf(i).AddCell(cella)
                             End If
                         Next
@@ -948,9 +950,9 @@ Partial Public Class Form_VisualizzaDati
                     For ii As Integer = 0 To FormAmbientiSeveriCaldi.DataGridView_1.Rows.Count - 1
                         ' Each row of DataGridView_1 must have values in its first three cells. A
                         ' Nothing value throws, and the writing Catch shows the message.
-                        pdfmaxminCell = New PdfPCell(New Phrase(FormAmbientiSeveriCaldi.DataGridView_1.Rows(ii).Cells(0).Value.ToString, FFNB))
-                        pdfmaxminCell2 = New PdfPCell(New Phrase(FormAmbientiSeveriCaldi.DataGridView_1.Rows(ii).Cells(1).Value.ToString, FFNB))
-                        pdfmaxminCell3 = New PdfPCell(New Phrase(FormAmbientiSeveriCaldi.DataGridView_1.Rows(ii).Cells(2).Value.ToString, FFNB))
+                        pdfmaxminCell = New PdfPCell(New Phrase(Convert.ToString(FormAmbientiSeveriCaldi.DataGridView_1.Rows(ii).Cells(0).Value), FFNB))
+                        pdfmaxminCell2 = New PdfPCell(New Phrase(Convert.ToString(FormAmbientiSeveriCaldi.DataGridView_1.Rows(ii).Cells(1).Value), FFNB))
+                        pdfmaxminCell3 = New PdfPCell(New Phrase(Convert.ToString(FormAmbientiSeveriCaldi.DataGridView_1.Rows(ii).Cells(2).Value), FFNB))
                         pdfmaxminCell.BorderWidth = 0
                         pdfmaxminCell2.BorderWidth = 0
                         pdfmaxminCell3.BorderWidth = 0
@@ -1207,7 +1209,7 @@ Partial Public Class Form_VisualizzaDati
                                     If DataGridViewStatistica.Columns(NgRow_e).Visible Then
                                         ' A Nothing value throws here, and the writing Catch shows
                                         ' the message.
-                                        Dim cella As New PdfPCell(New Phrase(DataGridViewStatistica.Rows(Rig).Cells(NgRow_e).Value.ToString, FFH8))
+                                        Dim cella As New PdfPCell(New Phrase(Convert.ToString(DataGridViewStatistica.Rows(Rig).Cells(NgRow_e).Value), FFH8))
                                         myPdf.AddCell(cella)
                                     End If
                                 Next
@@ -1247,15 +1249,19 @@ Partial Public Class Form_VisualizzaDati
                     stream.Close()
                 End Using
             Catch ex As Exception
-                ' A failure while writing the PDF is shown here. Execution then leaves the Try and
-                ' goes on to the completion message and to opening the file name chosen above.
+                ' A failure while writing the PDF is shown here. The method then ends without the
+                ' completion message and without opening the file.
                 MessageBox.Show(ex.Message)
+                Me.Cursor = Cursors.Default
+                TSB_report.Enabled = True
+                Exit Sub
             End Try
         Catch EX As Exception
-            ' Errors before the file is opened end here with no message, for example a copied cell
-            ' with no value. The cursor is reset, but the method returns before TSB_report is
-            ' enabled again.
+            ' Errors before the file is opened end here and are shown. The cursor is reset and
+            ' TSB_report is enabled again before the method returns.
+            MessageBox.Show(EX.Message)
             Me.Cursor = Cursors.Default
+            TSB_report.Enabled = True
             Exit Sub
         End Try
         '*********************************************************
