@@ -135,10 +135,14 @@ Partial Public Class Form_VisualizzaDati
                                     ' chart order. Without it file_2 would sort after file_10.
                                     ' These names never contain "file_all_", so the per-chart
                                     ' filter further down keeps them.
-                                    zed(ic).GraphPane.GetImage(sc1, sc2, res).Save(String.Format("{0}{1}file_0{2}.png", temp_dir_name, Path.DirectorySeparatorChar, ic))
+                                    Using img As System.Drawing.Image = zed(ic).GraphPane.GetImage(sc1, sc2, res)
+                                        img.Save(String.Format("{0}{1}file_0{2}.png", temp_dir_name, Path.DirectorySeparatorChar, ic))
+                                    End Using
                                 Else
 
-                                    zed(ic).GraphPane.GetImage(sc1, sc2, res).Save(String.Format("{0}{1}file_{2}.png", temp_dir_name, Path.DirectorySeparatorChar, ic))
+                                    Using img As System.Drawing.Image = zed(ic).GraphPane.GetImage(sc1, sc2, res)
+                                        img.Save(String.Format("{0}{1}file_{2}.png", temp_dir_name, Path.DirectorySeparatorChar, ic))
+                                    End Using
                                 End If
 
 
@@ -279,10 +283,9 @@ Partial Public Class Form_VisualizzaDati
                         For Each cCell As DataGridViewCell In dRow.Cells
 
                             If DataGridViewStorymore(id).Columns(cCell.ColumnIndex).Visible Then
-                                ' Every copied cell must hold a value, because ToString on Nothing
-                                ' throws. That exception reaches the outer Catch, which leaves the
-                                ' method with no report and no message.
-                                Dim CellOverview As PdfPCell = New PdfPCell(New Phrase(cCell.Value.ToString, sTitolo_6))
+                                ' A cell without a value is written as an empty text, so the row
+                                ' keeps one cell per visible column.
+                                Dim CellOverview As PdfPCell = New PdfPCell(New Phrase(Convert.ToString(cCell.Value), sTitolo_6))
                                 TableStorymore(id).AddCell(CellOverview)
 
                             End If
@@ -1113,9 +1116,6 @@ Partial Public Class Form_VisualizzaDati
                     paragraph_text.Alignment = Element.ALIGN_JUSTIFIED
                     doc.Add(paragraph_text)
 
-                    tableList.SpacingBefore = 10
-                    doc.Add(tableList)
-
                     doc.Add(Chunk.NEWLINE)
 
                     '----------------------------------------
@@ -1644,7 +1644,7 @@ Partial Public Class Form_VisualizzaDati
                                         ' value, because ToString on Nothing throws and the inner
                                         ' Catch then shows the error instead of finishing the
                                         ' document.
-                                        Dim CellWorkformation As PdfPCell = New PdfPCell(New Phrase(DataGridViewStatistica.Rows(i2).Cells(k2).Value.ToString, sTitolo_6))
+                                        Dim CellWorkformation As PdfPCell = New PdfPCell(New Phrase(Convert.ToString(DataGridViewStatistica.Rows(i2).Cells(k2).Value), sTitolo_6))
                                         TableStatistic.AddCell(CellWorkformation)
                                     End If
                                 Next
@@ -1694,15 +1694,20 @@ Partial Public Class Form_VisualizzaDati
 
                 End Using
             Catch ex As System.Exception
-                ' Execution continues after this Catch, so the completion message and the viewer
-                ' call below still run.
+                ' The error is shown and the method ends here, so the completion message and the
+                ' viewer call below do not run.
                 MessageBox.Show(ex.Message)
+                Me.Cursor = Cursors.Default
+                TSB_report.Enabled = True
+                Exit Sub
             End Try
 
         Catch ex As System.Exception
-            ' Leaves the method without a message and without opening a file. TSB_report keeps
-            ' whatever state the chart loop gave it.
+            ' Leaves the method with the error's message and without opening a file. TSB_report is
+            ' enabled again so that another report can be made.
+            MessageBox.Show(ex.Message)
             Me.Cursor = Cursors.Default
+            TSB_report.Enabled = True
             Exit Sub
         End Try
 
