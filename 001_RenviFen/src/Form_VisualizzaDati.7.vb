@@ -110,11 +110,13 @@ Partial Public Class Form_VisualizzaDati
                                 ' The index is zero-padded to two digits: index 3 gives
                                 ' file_03.png and index 12 gives file_12.png. Names stay the same
                                 ' width only up to index 99.
-                                If (index < 10) Then
-                                    zed(index).GraphPane.GetImage(graf_width, graf_height, graf_resolution).Save(String.Format("{0}{1}file_0{2}.png", folder_target, System.IO.Path.DirectorySeparatorChar, index))
-                                Else
-                                    zed(index).GraphPane.GetImage(graf_width, graf_height, graf_resolution).Save(String.Format("{0}{1}file_{2}.png", folder_target, System.IO.Path.DirectorySeparatorChar, index))
-                                End If
+                                Using bmp_graf As System.Drawing.Image = zed(index).GraphPane.GetImage(graf_width, graf_height, graf_resolution)
+                                    If (index < 10) Then
+                                        bmp_graf.Save(String.Format("{0}{1}file_0{2}.png", folder_target, System.IO.Path.DirectorySeparatorChar, index))
+                                    Else
+                                        bmp_graf.Save(String.Format("{0}{1}file_{2}.png", folder_target, System.IO.Path.DirectorySeparatorChar, index))
+                                    End If
+                                End Using
                                 zed(index).GraphPane.Title.IsVisible = False
                             End If
                         Catch ex As Exception
@@ -140,9 +142,9 @@ Partial Public Class Form_VisualizzaDati
         Dim file_pdf As String
         Dim filename As String
 
-        ' Anything thrown in this block that the inner handler does not catch resets the cursor
-        ' and leaves with no message. In that case the completion message, the viewer and the
-        ' re-enabling of TSB_report are all skipped.
+        ' Anything thrown in this block that the inner handler does not catch shows its message,
+        ' resets the cursor, re-enables TSB_report and leaves. In that case the completion
+        ' message and the viewer are skipped.
         Try
             'Prendo le colonne da stampare
             Column_D_grid = Nothing
@@ -231,10 +233,8 @@ Partial Public Class Form_VisualizzaDati
                     For Each row As DataGridViewRow In dgv_dati(index_x).Rows
                         For Each cell As DataGridViewCell In row.Cells
                             If dgv_dati(index_x).Columns(cell.ColumnIndex).Visible Then
-                                ' Every printed cell must hold a value. ToString on a Nothing
-                                ' value throws, and the outer handler then ends the method with no
-                                ' report.
-                                Dim cell_pdf As New PdfPCell(New Phrase(cell.Value.ToString, labelFont8))
+                                ' A cell holding no value prints as an empty cell.
+                                Dim cell_pdf As New PdfPCell(New Phrase(Convert.ToString(cell.Value), labelFont8))
                                 pdftable_dati(index_x).AddCell(cell_pdf)
                             End If
                         Next
@@ -1127,7 +1127,9 @@ Partial Public Class Form_VisualizzaDati
                         Dim graf_height As Integer = 2 * Convert.ToInt32((PageSize.A4.Height - 300) / 2)
                         Dim graf_resolution As Single = 96
 
-                        .zg1.GraphPane.GetImage(graf_width, graf_height, graf_resolution).Save(folder_target)
+                        Using img As System.Drawing.Image = .zg1.GraphPane.GetImage(graf_width, graf_height, graf_resolution)
+                            img.Save(folder_target)
+                        End Using
                         .zg1.GraphPane.Title.IsVisible = False
                     End With
 
@@ -1292,7 +1294,7 @@ Partial Public Class Form_VisualizzaDati
                                     If (DataGridViewStatistica.Columns(i).Visible) Then
                                         ' Each statistics cell must hold a value, because ToString
                                         ' on Nothing throws into the inner handler.
-                                        Dim cell_pdf As New PdfPCell(New Phrase(DataGridViewStatistica.Rows(j).Cells(i).Value.ToString, labelFont8))
+                                        Dim cell_pdf As New PdfPCell(New Phrase(Convert.ToString(DataGridViewStatistica.Rows(j).Cells(i).Value), labelFont8))
                                         pdftable_statistica.AddCell(cell_pdf)
                                     End If
                                 Next
@@ -1328,13 +1330,18 @@ Partial Public Class Form_VisualizzaDati
                     fs.Close()
                 End Using
             Catch ex As Exception
-                ' A failure while writing the PDF shows only its message here. Execution then goes
-                ' on to the completion message and opens whatever part of the file was written.
+                ' A failure while writing the PDF shows its message here and leaves without the
+                ' completion message or opening the file.
                 MessageBox.Show(ex.Message)
+                Me.Cursor = Cursors.Default
+                TSB_report.Enabled = True
+                Exit Sub
             End Try
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
             Me.Cursor = Cursors.Default
+            TSB_report.Enabled = True
             Exit Sub
         End Try
 
