@@ -137,9 +137,13 @@ Partial Public Class Form_VisualizzaDati
                                 ' file_99. Sorted by name, they then keep the chart order for up
                                 ' to 100 charts.
                                 If (i < 10) Then
-                                    zed(i).GraphPane.GetImage(pdfWidth, pdfHeight, dpi).Save(String.Format("{0}{1}file_0{2}.png", my_dir_name, Path.DirectorySeparatorChar, i))
+                                    Using bmp As System.Drawing.Image = zed(i).GraphPane.GetImage(pdfWidth, pdfHeight, dpi)
+                                        bmp.Save(String.Format("{0}{1}file_0{2}.png", my_dir_name, Path.DirectorySeparatorChar, i))
+                                    End Using
                                 Else
-                                    zed(i).GraphPane.GetImage(pdfWidth, pdfHeight, dpi).Save(String.Format("{0}{1}file_{2}.png", my_dir_name, Path.DirectorySeparatorChar, i))
+                                    Using bmp As System.Drawing.Image = zed(i).GraphPane.GetImage(pdfWidth, pdfHeight, dpi)
+                                        bmp.Save(String.Format("{0}{1}file_{2}.png", my_dir_name, Path.DirectorySeparatorChar, i))
+                                    End Using
                                 End If
 
                                 zed(i).GraphPane.Title.IsVisible = False
@@ -1345,7 +1349,7 @@ Partial Public Class Form_VisualizzaDati
                                         ' A cell whose Value is Nothing raises an exception here,
                                         ' which ends the report in the catch that shows the error
                                         ' message.
-                                        cell_table = New PdfPCell(New Phrase(DataGridViewStatistica.Rows(Ire).Cells(Ica).Value.ToString, font_bold_7))
+                                        cell_table = New PdfPCell(New Phrase(Convert.ToString(DataGridViewStatistica.Rows(Ire).Cells(Ica).Value), font_bold_7))
                                         t_table.AddCell(cell_table)
                                     End If
                                 Next
@@ -1396,12 +1400,17 @@ Partial Public Class Form_VisualizzaDati
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+                Me.Cursor = Cursors.Default
+                TSB_report.Enabled = True
+                Exit Sub
             End Try
 
         Catch ex As Exception
             ' An error while building the data table ends the method here. The cursor is restored,
-            ' but no message is shown and no file is opened.
+            ' the message is shown and no file is opened.
+            MessageBox.Show(ex.Message)
             Me.Cursor = Cursors.Default
+            TSB_report.Enabled = True
             Exit Sub
         End Try
 
