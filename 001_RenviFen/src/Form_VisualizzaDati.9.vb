@@ -165,9 +165,13 @@ Partial Public Class Form_VisualizzaDati
 								' file_10), so names up to 99 order by index when compared as
 								' text.
 								If diz < 10 Then
-									zed(diz).GraphPane.GetImage(Height, Width, ImageResolution).Save(String.Format("{0}{1}file_0{2}.png", PathImage, System.IO.Path.DirectorySeparatorChar, diz))
+									Using img As System.Drawing.Image = zed(diz).GraphPane.GetImage(Height, Width, ImageResolution)
+										img.Save(String.Format("{0}{1}file_0{2}.png", PathImage, System.IO.Path.DirectorySeparatorChar, diz))
+									End Using
 								Else
-									zed(diz).GraphPane.GetImage(Height, Width, ImageResolution).Save(String.Format("{0}{1}file_{2}.png", PathImage, System.IO.Path.DirectorySeparatorChar, diz))
+									Using img As System.Drawing.Image = zed(diz).GraphPane.GetImage(Height, Width, ImageResolution)
+										img.Save(String.Format("{0}{1}file_{2}.png", PathImage, System.IO.Path.DirectorySeparatorChar, diz))
+									End Using
 								End If
 
 								zed(diz).GraphPane.Title.IsVisible = False
@@ -229,7 +233,7 @@ Partial Public Class Form_VisualizzaDati
 				If DataGridViewDati.Rows.Count > 0 Then
 					Dim Colonne As Integer = 0
 					If DataGridViewDati.Columns.Count > 0 Then
-						For Col As Integer = 0 To DataGridViewDati.Columns.Count - 1
+						For Col As Integer = 1 To DataGridViewDati.Columns.Count - 1
 							If DataGridViewDati.Columns(Col).Visible = True Then
 								' Header test is a case-insensitive substring match, so any
 								' visible header containing tg, ta, rh, va or tr is counted, not
@@ -1348,7 +1352,9 @@ Partial Public Class Form_VisualizzaDati
 						Dim ImageResolution As Single = 96
 						' The chart is saved with its current title setting; its title is hidden
 						' after the save.
-						.zg_PMV.GraphPane.GetImage(Height, Width, ImageResolution).Save(pathImgPMV)
+						Using img As System.Drawing.Image = .zg_PMV.GraphPane.GetImage(Height, Width, ImageResolution)
+							img.Save(pathImgPMV)
+						End Using
 						.zg_PMV.GraphPane.Title.IsVisible = False
 
 					End With
@@ -1489,7 +1495,7 @@ Partial Public Class Form_VisualizzaDati
 							For Row As Integer = 0 To DataGridViewStatistica.Rows.Count - 1
 								For c As Integer = 0 To DataGridViewStatistica.Columns.Count - 1
 									If DataGridViewStatistica.Columns(c).Visible = True Then
-										Dim pdfCell As New PdfPCell(New Phrase(DataGridViewStatistica.Rows(Row).Cells(c).Value.ToString, font))
+										Dim pdfCell As New PdfPCell(New Phrase(Convert.ToString(DataGridViewStatistica.Rows(Row).Cells(c).Value), font))
 										pdfGridReport.AddCell(pdfCell)
 									End If
 								Next
@@ -1525,15 +1531,20 @@ Partial Public Class Form_VisualizzaDati
 					fs.Close()
 				End Using
 			Catch ex As Exception
-				' After this message the method still goes on to the completion message and opens
-				' the report file.
+				' After this message the method leaves without the completion message and does not
+				' open the report file.
 				MessageBox.Show(ex.Message)
+				Me.Cursor = Cursors.Default
+				TSB_report.Enabled = True
+				Exit Sub
 			End Try
 
 		Catch ex As Exception
 			' Any failure outside the PDF writing block, such as the table copy or folder
-			' creation, only restores the cursor and leaves with no message and no report.
+			' creation, shows the error, restores the cursor and the button, and leaves with no report.
+			MessageBox.Show(ex.Message)
 			Me.Cursor = Cursors.Default
+			TSB_report.Enabled = True
 			Exit Sub
 		End Try
 
@@ -1548,8 +1559,8 @@ Partial Public Class Form_VisualizzaDati
 
 		Me.Cursor = Cursors.Default
 
-		' Enabled again only when the method reaches its end; the early exit above leaves it
-		' disabled.
+		' Enabled again when the method reaches its end; the early exits above also enable it
+		' again.
 		TSB_report.Enabled = True
 
 	End Sub
