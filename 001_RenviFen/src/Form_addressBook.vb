@@ -60,6 +60,7 @@ Public Class Form_addressBook
             mycmd.ExecuteNonQuery()
         Catch ex As Exception
             mycon.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
             Exit Sub
         End Try
 
@@ -71,6 +72,7 @@ Public Class Form_addressBook
             mycmd.ExecuteNonQuery()
         Catch ex As Exception
             mycon.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
             Exit Sub
         End Try
 
@@ -100,6 +102,7 @@ Public Class Form_addressBook
                 AddAddressParameters(mycmd)
                 mycmd.ExecuteNonQuery()
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
             End Try
         Else
             Try
@@ -109,6 +112,7 @@ Public Class Form_addressBook
                 AddAddressParameters(mycmd)
                 mycmd.ExecuteNonQuery()
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
             End Try
 
         End If
@@ -133,9 +137,9 @@ Public Class Form_addressBook
     End Sub
 
     Private Sub Bt_apply_Click(sender As Object, e As EventArgs) Handles Bt_apply.Click
-        ' Lb_id.Text must hold a whole number within Int16 range, with -1 meaning a new contact.
+        ' Lb_id.Text must hold a whole number, with -1 meaning a new contact.
         ' Any other text makes Convert throw before anything is saved.
-        SaveAddressToMySQL(tb_name_address, Convert.ToInt16(Lb_id.Text))
+        SaveAddressToMySQL(tb_name_address, Convert.ToInt32(Lb_id.Text))
         ' The list is reloaded even when the save was skipped or failed.
         FormRubrica.LoadMySQL_to_DatagridView_address()
     End Sub
