@@ -8,6 +8,7 @@ Partial Public Class MDIParent1
     ''' each load starts, so a wait on it covers only the latest load.
     ''' </summary>
     Private Shared Event1 As New Threading.ManualResetEvent(True)
+    Private loaderItems As ArrayList
     Private Sub LoadLV1Images()
         Dim i As ThreadStart = New ThreadStart(AddressOf DoLoadLv)
         Dim t As Thread = New Thread(i)
@@ -17,19 +18,24 @@ Partial Public Class MDIParent1
         ' Reset comes before Start on purpose. If it came after, the worker could finish and call
         ' Set first, and this Reset would then wipe out that signal.
         Event1.Reset()
+        loaderItems = New ArrayList(Lv1.Items)
         t.Start()
     End Sub
     Private Sub DoLoadLv()
         ' This flag is shared by all controls. Clearing it here keeps WinForms from raising on Lv1
         ' access from this worker thread, and it stays off for the whole application afterwards.
         Control.CheckForIllegalCrossThreadCalls = False
-        For Each li As ListViewItem In Lv1.Items
+        For Each li As ListViewItem In loaderItems
             ' Each item's Tag is passed to the icon lookup as is, so items added to Lv1 must carry
             ' the value that lookup expects.
-            li.ImageIndex = ExpTreeLib.SystemImageListManager.GetIconIndex(li.Tag, False, False)
+            Dim idx As Integer = ExpTreeLib.SystemImageListManager.GetIconIndex(li.Tag, False, False)
+            If Me.IsHandleCreated Then Me.BeginInvoke(New Action(Of ListViewItem, Integer)(AddressOf SetLv1ImageIndex), li, idx) Else li.ImageIndex = idx
         Next
         ' Set runs only after the loop completes. If the lookup throws, the event stays reset.
         Event1.Set()
+    End Sub
+    Private Sub SetLv1ImageIndex(ByVal li As ListViewItem, ByVal idx As Integer)
+        li.ImageIndex = idx
     End Sub
     Private Sub OpenFile(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
