@@ -171,17 +171,20 @@ Partial Public Class MDIParent1
         '***********************************************************************
         ' Image_StreamWhite mi serve per rispondere alla query From SAMPLINGS
         '  quando non c'è più immagine da visualizzare nella hard disk del pc
-        Dim ds_stream As MemoryStream = New System.IO.MemoryStream
+        Using ds_stream As MemoryStream = New System.IO.MemoryStream
         ' The image is re-encoded as BMP while its file stream is still open, and both streams
         ' close only after the bytes are taken.
-        Dim str_whiteBMP As System.IO.FileStream = New System.IO.FileStream(String.Format("{0}{1}white.bmp", DirectFiles, Path.DirectorySeparatorChar), FileMode.Open, FileAccess.Read)
-        Dim img_white As System.Drawing.Image = System.Drawing.Image.FromStream(str_whiteBMP)
+        Using str_whiteBMP As System.IO.FileStream = New System.IO.FileStream(String.Format("{0}{1}white.bmp", DirectFiles, Path.DirectorySeparatorChar), FileMode.Open, FileAccess.Read)
+        Using img_white As System.Drawing.Image = System.Drawing.Image.FromStream(str_whiteBMP)
         img_white.Save(ds_stream, System.Drawing.Imaging.ImageFormat.Bmp)
-        ' GetBuffer returns the stream's internal array. Its size is the capacity, not
-        ' ds_stream.Length.
-        Image_StreamWhite = ds_stream.GetBuffer()
+        ' ToArray copies only the written bytes. Its size is ds_stream.Length, not the
+        ' capacity.
+        Image_StreamWhite = ds_stream.ToArray()
+        End Using
         ds_stream.Close()
         str_whiteBMP.Close()
+        End Using
+        End Using
         '***********************************************************************
         ' immagine Bianca
         '***********************************************************************
@@ -367,7 +370,7 @@ Partial Public Class MDIParent1
             s = s + vbCrLf
             s = s + "# set basedir to your installation path"
             s = s + vbCrLf
-            s = s + String.Format("basedir={0}", MySQLCfgPath)
+            s = s + String.Format("basedir={0}", destinationDir)
             s = s + vbCrLf
             s = s + String.Format("port={0}", MySQLServicePort)
             s = s + vbCrLf
