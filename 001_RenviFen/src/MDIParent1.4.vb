@@ -194,11 +194,10 @@ Partial Public Class MDIParent1
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
-            Using cItem As ExpTreeLib.CShItem = ExpTreeLib.CShItem.GetCShItem("C:\")
-                If (cItem.IsFolder) Then
-                    ExpTree1.RootItem = cItem
-                End If
-            End Using
+            Dim cItem As ExpTreeLib.CShItem = ExpTreeLib.CShItem.GetCShItem("C:\")
+            If (cItem.IsFolder) Then
+                ExpTree1.RootItem = cItem
+            End If
 
         End Try
 
@@ -290,10 +289,11 @@ Partial Public Class MDIParent1
             stopBits = HID_UART_STOP_BITS.HID_UART_SHORT_STOP_BIT
             flowControl = HID_UART_FLOW_CONTROL.HID_UART_NO_FLOW_CONTROL
             ' The cable UART is always 38400 baud, 8N1, with no flow control, independent of
-            ' SerialConn.txt. On failure this returns at once, skipping the close and label update
-            ' below.
+            ' SerialConn.txt. On failure this closes the device and returns at once, skipping the
+            ' label update below.
             Status_HID_CP2110 = SLAB_CP2110.HidUart_SetUartConfig(m_hidUart, baud, databits, parity, stopBits, flowControl)
             If (Status_HID_CP2110 <> HID_UART_STATUS.HID_UART_SUCCESS) Then
+                SLAB_CP2110.HidUart_Close(m_hidUart)
                 Return Status_HID_CP2110
             End If
             Status_HID_CP2110 = SLAB_CP2110.HidUart_GetUartConfig(m_hidUart, baud, databits, parity, stopBits, flowControl)
