@@ -52,11 +52,11 @@ Partial Public Class MDIParent1
                             UnitMeasTemp = "F"
                         ElseIf Separata(m).Trim.ToLower(CultureInfo.InvariantCulture).Contains("k") Then
                             UnitMeasTemp = "K"
-                        ElseIf Separata(m + 1).Trim.ToLower(CultureInfo.InvariantCulture).Contains("c") Then
+                        ElseIf m + 1 < Separata.Length AndAlso Separata(m + 1).Trim.ToLower(CultureInfo.InvariantCulture).Contains("c") Then
                             UnitMeasTemp = "C"
-                        ElseIf Separata(m + 1).Trim.ToLower(CultureInfo.InvariantCulture).Contains("f") Then
+                        ElseIf m + 1 < Separata.Length AndAlso Separata(m + 1).Trim.ToLower(CultureInfo.InvariantCulture).Contains("f") Then
                             UnitMeasTemp = "F"
-                        ElseIf Separata(m + 1).Trim.ToLower(CultureInfo.InvariantCulture).Contains("k") Then
+                        ElseIf m + 1 < Separata.Length AndAlso Separata(m + 1).Trim.ToLower(CultureInfo.InvariantCulture).Contains("k") Then
                             UnitMeasTemp = "K"
                         End If
                     End If
@@ -159,11 +159,11 @@ Partial Public Class MDIParent1
         Dim fileinfo As New FileInfo(strFile)
 
         Dim regs As Integer = 0
+        Dim stream_reader As System.IO.StreamReader = Nothing
         Try
             If tipo = 1 Then
                 '___________________________________________________________________________________________________________________________________________
                 Dim lineNum As Integer = 0
-                Dim stream_reader As System.IO.StreamReader
                 Dim Riga As String
                 stream_reader = My.Computer.FileSystem.OpenTextFileReader(strFile)
                 Riga = ""
@@ -257,6 +257,8 @@ Partial Public Class MDIParent1
                 End If
                 Dim line1 As String = Nothing
                 Dim line2 As String = Nothing
+                Label10.Text = ""
+                Label29.Text = ""
                 While (Not reader1.EndOfStream())
                     line2 = reader1.ReadLine().Trim()
                     If line2.ToLower(CultureInfo.InvariantCulture).StartsWith("-->end of log session") Then
@@ -399,7 +401,7 @@ Partial Public Class MDIParent1
                 '_________________________________________________________________________________________________________________________________________
             End If
         Catch ex As Exception
-
+            If stream_reader IsNot Nothing Then stream_reader.Close()
         End Try
     End Sub
 
@@ -439,12 +441,12 @@ Partial Public Class MDIParent1
                     If regs(cmq).Contains("SN=") Then Exit For
 
                 Next
-                Label4.Text = regs(cmq)
+                If cmq < regs.Count Then Label4.Text = regs(cmq) Else Return False
                 For cmq = 0 To regs.Count - 1
                     If regs(cmq).Contains("User ID=") Then Exit For
 
                 Next
-                Label6.Text = regs(cmq)
+                If cmq < regs.Count Then Label6.Text = regs(cmq) Else Return False
 
                 For cmq = 0 To regs.Count - 1
                     If regs(cmq).Contains("Sample interval=") Then Exit For
@@ -478,7 +480,7 @@ Partial Public Class MDIParent1
                 For cmq = 0 To regs.Count - 1
                     If regs(cmq).Contains("Sample interval=") Then Exit For
                 Next
-                If cmq < regs.Count Then Label8.Text = regs(cmq + 1).Substring(5, 19) Else Return False
+                If cmq + 1 < regs.Count Then Label8.Text = regs(cmq + 1).Substring(5, 19) Else Return False
 
                 ' The end marker is sought backwards in the last 512 bytes, so its last occurrence
                 ' there counts.
