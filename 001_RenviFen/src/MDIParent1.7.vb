@@ -80,6 +80,8 @@ Partial Public Class MDIParent1
                     End If
                 Next
                 new_contenuto_file.Add(str_new_record)
+            Else
+                new_contenuto_file.Add(nuovo_contenuto(i))
             End If
         Next
 
@@ -396,7 +398,7 @@ Partial Public Class MDIParent1
 
     Private Sub WorkerDoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs)
         Dim arguments As Variabili.WorkerArgs
-        Button4.Enabled = True          'enabled tasto cancel operation
+        Me.Invoke(New MethodInvoker(Sub() Button4.Enabled = True))          'enabled tasto cancel operation
         arguments = e.Argument
         ' The integer returned by ParsingDumpMemory becomes e.Result and is decoded in
         ' WorkerCompleted: 0 success, -1 connection, -2 table creation, -3 data insert.
@@ -766,10 +768,13 @@ Partial Public Class MDIParent1
 
             ' verifichiamo se lo strumeento è bloccato prima di inviare l'orario
             If Not SerialPort1.IsOpen Then  'se era scollegato lo colleghiamo
-                SerialPort1.Open()
-                ' A 2 s pause after opening, then pending input is dropped before the query.
-                Thread.Sleep(2000)          'pausa per aprire porta seriale
-                SerialPort1.DiscardInBuffer()
+                Try
+                    SerialPort1.Open()
+                    ' A 2 s pause after opening, then pending input is dropped before the query.
+                    Thread.Sleep(2000)          'pausa per aprire porta seriale
+                    SerialPort1.DiscardInBuffer()
+                Catch ex As Exception
+                End Try
             End If
 
             If SerialPort1.IsOpen Then      'se era connesso lo sconnnettiamo
@@ -786,6 +791,7 @@ Partial Public Class MDIParent1
                     If stato.Contains("L") Then
                         '"Impossibile inviare orario talmente le batterie sono cariche"
                         MessageBox.Show(Dizionario.StringaTesto(1145), "RenviFen", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        SerialPort1.Close()
                         Exit Sub
 
                     End If
