@@ -461,7 +461,7 @@ Partial Public Class MDIParent1
         Dim x As Integer
         Dim porte_disponibili() As String
 
-        ScriviStatoInConnessione()
+        Me.Invoke(New MethodInvoker(AddressOf ScriviStatoInConnessione))
 
         porte_disponibili = IO.Ports.SerialPort.GetPortNames()
 
@@ -469,9 +469,12 @@ Partial Public Class MDIParent1
             Dim p_com As String
             p_com = porte_disponibili(x).Trim
             SerialPort1.PortName = p_com
-            ToolStripStatusLabel1.Text = p_com & " - " & xBaudRate.ToString & " - 8N1"
-            StatusStrip.Refresh()
-            Me.Refresh()
+            Dim testoPorta As String = p_com & " - " & xBaudRate.ToString & " - 8N1"
+            Me.Invoke(New MethodInvoker(Sub()
+                                            ToolStripStatusLabel1.Text = testoPorta
+                                            StatusStrip.Refresh()
+                                            Me.Refresh()
+                                        End Sub))
             ' Ports already open are skipped. A failed Open just moves on to the next port.
             If SerialPort1.IsOpen = False Then
                 Try
@@ -489,7 +492,7 @@ Partial Public Class MDIParent1
                     'strumento non idoneo
                     If SerialPort1.IsOpen = True Then SerialPort1.Close()
                 Else
-                    AggiornaConnessione(xBaudRate, p_com)
+                    Me.Invoke(New MethodInvoker(Sub() AggiornaConnessione(xBaudRate, p_com)))
                     Return True
                 End If
             End If
@@ -516,6 +519,7 @@ Partial Public Class MDIParent1
             SerialPort1.PortName = Info_SerialPort.PortCom
             SerialPort1.BaudRate = Info_SerialPort.BaudRate.ToString
         Catch ex As Exception
+            FileClose(dummy)
             'Prepara l'oggetto seriale
             SerialPort1.DataBits = 8
             SerialPort1.Parity = IO.Ports.Parity.None
@@ -558,10 +562,11 @@ Partial Public Class MDIParent1
             Me.Enabled = True
             Dim porte_disponibili() As String
             porte_disponibili = IO.Ports.SerialPort.GetPortNames()
-            ' With no ports, the buttons are re-enabled, but fg_connesso stays 0.
+            ' With no ports, the buttons are re-enabled and fg_connesso returns to -1.
             If porte_disponibili.Length = 0 Then
                 MessageBox.Show(RenviFen.Dizionario.StringaTesto(907), RenviFen.Dizionario.StringaTesto(908), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 TSB_Connect.Enabled = True : TSM_Connect.Enabled = True
+                fg_connesso = -1
             Else
                 Me.Cursor = Cursors.WaitCursor
                 Me.Refresh()
@@ -689,6 +694,7 @@ Partial Public Class MDIParent1
                     'verifica se partito
                     If strtemp.Contains("L") Then
                         MessageBox.Show(Dizionario.StringaTesto(1143), "RenviFen", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        SerialPort1.Close()
                         Exit Sub
                     End If
                 Catch ex As Exception
