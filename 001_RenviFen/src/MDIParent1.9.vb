@@ -71,6 +71,7 @@ Partial Public Class MDIParent1
 
     Private Sub ToolStripMenuItem4_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem4.Click
         If BackWorkers_Busy() Then : Exit Sub : End If
+        If Lv1.SelectedItems.Count = 0 Then Exit Sub
         Try
             Dim b As ExpTreeLib.CShItem
             b = DirectCast(Lv1.SelectedItems(0).Tag, ExpTreeLib.CShItem)
@@ -82,14 +83,14 @@ Partial Public Class MDIParent1
                         For i As Integer = 0 To Lv1.Items.Count - 1
                             If Lv1.Items.Item(i).Selected = True Then
                                 b = DirectCast(Lv1.Items.Item(i).Tag, ExpTreeLib.CShItem)
-                                System.IO.Directory.Delete(b.Path, True)
+                                If b.IsFolder Then System.IO.Directory.Delete(b.Path, True) Else System.IO.File.Delete(b.Path)
                             End If
                         Next
                     Else
                         For i As Integer = 0 To Lv1.Items.Count - 1
                             If Lv1.Items.Item(i).Selected = True Then
                                 b = DirectCast(Lv1.Items.Item(i).Tag, ExpTreeLib.CShItem)
-                                System.IO.File.Delete(b.Path)
+                                If b.IsFolder Then System.IO.Directory.Delete(b.Path, True) Else System.IO.File.Delete(b.Path)
                             End If
                         Next
                     End If
@@ -116,7 +117,12 @@ Partial Public Class MDIParent1
                 CaricaDirectory()
                 ExpTree1.Refresh()
             End If
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "RenviFen", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            If ExpTree1.Visible = True Then
+                CaricaDirectory()
+                ExpTree1.Refresh()
+            End If
         End Try
     End Sub
     Private Function Controllo_stringa(stx As String) As String
@@ -234,8 +240,10 @@ Partial Public Class MDIParent1
     End Sub
     Private Sub AperturaSeriale()
 
+        SerialPort1.ReadTimeout = 3000
         SerialPort1.Write(vbCr)
         SerialPort1.ReadTo(vbCr)
+        SerialPort1.ReadTimeout = IO.Ports.SerialPort.InfiniteTimeout
         SerialPort1.DiscardInBuffer()
         If SerialPort1.BytesToRead > 0 Then SerialPort1.ReadExisting()
     End Sub
@@ -251,8 +259,11 @@ Partial Public Class MDIParent1
             System.IO.File.Delete(DirectFiles & "\MonitorEventi.csv")
         End If
 
-        ToolStripStatusLabel1.Text = info_Serial.PortCom & " - " & info_Serial.BaudRate.ToString & " - 8N1"
-        StatusStrip.Refresh()
+        Dim testoStato As String = info_Serial.PortCom & " - " & info_Serial.BaudRate.ToString & " - 8N1"
+        Me.Invoke(New MethodInvoker(Sub()
+                                        ToolStripStatusLabel1.Text = testoStato
+                                        StatusStrip.Refresh()
+                                    End Sub))
         If (SerialPort1.IsOpen = False) Then
             Try
                 SerialPort1.Open()
@@ -278,6 +289,7 @@ Partial Public Class MDIParent1
         End If
 
         If fg_RicercaAutomatica = True Then
+            If SerialPort1.IsOpen Then SerialPort1.Close()
             info_Serial.BaudRate = 460800
             SerialPort1.BaudRate = info_Serial.BaudRate.ToString
             SerialPort1.PortName = info_Serial.PortCom
@@ -297,13 +309,15 @@ Partial Public Class MDIParent1
     End Function
 
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
-        Cursor = Cursors.WaitCursor
-        ExpTree1.Cursor = Cursors.WaitCursor
-        ExpTree2.Cursor = Cursors.WaitCursor
+        Me.Invoke(New MethodInvoker(Sub()
+                                        Cursor = Cursors.WaitCursor
+                                        ExpTree1.Cursor = Cursors.WaitCursor
+                                        ExpTree2.Cursor = Cursors.WaitCursor
 
-        ToolStrip1.Enabled = False
-        MenuStrip.Enabled = False
-        ContextMenuStrip1.Enabled = False
+                                        ToolStrip1.Enabled = False
+                                        MenuStrip.Enabled = False
+                                        ContextMenuStrip1.Enabled = False
+                                    End Sub))
 
         e.Result = AvvioConnessioneSeriale()
     End Sub
@@ -378,7 +392,7 @@ Partial Public Class MDIParent1
             MySQL_Connection = New MySqlConnection(MyConnectionString)
             'PER ABILITARE FUNZIONAMENTO DI HEIDISQL
             MySQL_Connection.Open()
-            cmd = New Global.MySql.Data.MySqlClient.MySqlCommand("alter user 'root'@localhost identified by 'root';", MySQL_Connection)
+            cmd = New Global.MySql.Data.MySqlClient.MySqlCommand(String.Format("alter user 'root'@localhost identified by '{0}';", MySqlHelper.EscapeString(If(Password_MySQL_Text, ""))), MySQL_Connection)
             cmd.CommandTimeout = 0
             cmd.ExecuteNonQuery()
             cmd = New Global.MySql.Data.MySqlClient.MySqlCommand(String.Format("grant all privileges on *.* to 'root'@'%' identified by '{0}' with grant option;", MySqlHelper.EscapeString(If(Password_MySQL_Text, ""))), MySQL_Connection)
@@ -390,6 +404,7 @@ Partial Public Class MDIParent1
         Try
             Dim MyConnectionString = String.Format("server={0};port={1};user id={2}; password={3};Allow User Variables=True; convert zero datetime=True",
                                                   Server_MySQL_Text, Port_MySQL_Text, UserId_MySQL_Text, Password_MySQL_Text)
+            If MySQL_Connection IsNot Nothing Then MySQL_Connection.Close()
             MySQL_Connection = New MySqlConnection(MyConnectionString)
             MySQL_Connection.Open()
             MySQL_status.Text = String.Format("{0} {1}:{2}", Dizionario.StringaTesto(3254), Server_MySQL_Text, Port_MySQL_Text)
@@ -493,7 +508,11 @@ Partial Public Class MDIParent1
         FormCalcolatriceSeveriCaldi.Show()
 
         Dim pth As String = (My.Application.Info.DirectoryPath & "\phs_calculator\phs_calculator.exe").Replace("\"c, IO.Path.DirectorySeparatorChar)
-        System.Diagnostics.Process.Start(pth)
+        Try
+            System.Diagnostics.Process.Start(pth)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
     Private Sub TSB_biomet_Click(sender As Object, e As EventArgs) Handles TSB_biomet.Click, TSM_biomet.Click
         FormCalcolatriceDisagio.Show()
