@@ -92,9 +92,25 @@ Public Class MDIStopMonitor
                     ' rooted second argument unchanged. The file therefore goes where the user
                     ' chose, not into My Documents.
                     Dim Pathdir As String = System.IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, strFileName)
-                    ' WriteAllText without an encoding writes UTF-8. SaveToolStripButton_Click
-                    ' writes with Encoding.Default and, for Prog_IAQ, also packs the cabinet.
-                    My.Computer.FileSystem.WriteAllText(Pathdir, FStringaDest, False)
+                    ' Written with Encoding.Default and, for Prog_IAQ, packed into the cabinet,
+                    ' as in SaveToolStripButton_Click.
+                    My.Computer.FileSystem.WriteAllText(Pathdir, FStringaDest, False, System.Text.Encoding.Default)
+                    If ProgrammaOperativo = Prog_IAQ Then
+                        Dim FullFileNameXml As String = Pathdir.Replace(".dlg", ".xml")
+                        Dim strFileNamexml As String = Path.GetFileName(Pathdir).Replace(".dlg", ".xml")
+                        dmonitor.AcceptChanges()
+                        dmonitor.WriteXml(FullFileNameXml, XmlWriteMode.WriteSchema, False)
+                        Dim fname As String = Pathdir.Replace(".dlg", ".cab")
+                        Dim filesList As New ArrayList
+                        filesList.Add(New String() {Pathdir, Path.GetFileName(Pathdir)})
+                        filesList.Add(New String() {FullFileNameXml, strFileNamexml})
+                        Dim compBox As New CabLib.Compress
+                        compBox.CompressFileList(filesList, fname, False, 0)
+                        System.IO.File.Delete(Pathdir)
+                        System.IO.File.Delete(FullFileNameXml)
+                        Dim existing As New FileInfo(fname)
+                        existing.MoveTo(Pathdir)
+                    End If
                     antwoord = True
                 Catch ex As Exception
                     Throw ex
@@ -472,6 +488,8 @@ Public Class MDIStopMonitor
         For nn = 0 To BufferMarker.Length - 1
             BufferMarker(nn) = ""
         Next
+        dmonitor.Rows.Clear()
+        MisuraIAQ = New Variabili.RecordMisuraIAQ
         ' NumberLog counts sessions started and is not reset here.
         NumberLog = NumberLog + 1
         ' The x-axis scale of the charts is not reset here, only the point counter.
@@ -577,6 +595,7 @@ Public Class MDIStopMonitor
         Dim readw = ""
         Dim lengthBuff As Integer
         Dim lengthRead As UInteger = 0
+        Dim scadenza As DateTime = DateTime.Now.AddMilliseconds(7000)
         Do
             lengthRead = 0
             lengthBuff = 10000
@@ -593,9 +612,10 @@ Public Class MDIStopMonitor
                 End If
             End If
 
-            ' The loop has no exit other than finding readTo. If the device never sends the
-            ' terminator, this call does not return and the UI thread stays blocked.
+            ' Without readTo within 7000 ms, as the serial read timeout, the call returns with
+            ' readData untouched.
             If (readw.Contains(readTo) = False) Then
+                If DateTime.Now > scadenza Then Return Status_HID_CP2110
                 Continue Do
             End If
             readData = readw
@@ -613,7 +633,7 @@ Public Class MDIStopMonitor
         Dim readData As String = ""
 
         ' Sends RA until a reply parses. Only the parsing is inside the Try. A reply with too few
-        ' fields sends RA again, with no retry limit. On the serial path a 7000 ms ReadTo timeout
+        ' fields asks the user whether to send RA again. On the serial path a 7000 ms ReadTo timeout
         ' escapes to the caller.
         While True
             Dim strLog() As String
@@ -686,6 +706,7 @@ Public Class MDIStopMonitor
                 File.AppendAllText(DirectFiles & "\MonitorFile.csv", strPrint, System.Text.Encoding.Default)
 
             Catch ex As Exception
+                If MessageBox.Show(ex.Message, Dizionario.StringaTesto(572), MessageBoxButtons.RetryCancel, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Cancel Then Exit Sub
                 Continue While
             End Try
 
@@ -770,6 +791,7 @@ Public Class MDIStopMonitor
                 File.AppendAllText(DirectFiles & "\MonitorFile.csv", strPrint, System.Text.Encoding.Default)
 
             Catch ex As Exception
+                If MessageBox.Show(ex.Message, Dizionario.StringaTesto(572), MessageBoxButtons.RetryCancel, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Cancel Then Exit Sub
                 Continue While
             End Try
 
@@ -846,6 +868,7 @@ Public Class MDIStopMonitor
                 File.AppendAllText(DirectFiles & "\MonitorFile.csv", strPrint, System.Text.Encoding.Default)
 
             Catch ex As Exception
+                If MessageBox.Show(ex.Message, Dizionario.StringaTesto(572), MessageBoxButtons.RetryCancel, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Cancel Then Exit Sub
                 Continue While
             End Try
 
@@ -900,7 +923,7 @@ Public Class MDIStopMonitor
                 UnitMeasCO = Trim(strLog(4))
                 ValRx(2) = Trim(strLog(5))
                 UnitMeasRh = Trim(strLog(6))
-                ValRx(4) = Trim(strLog(7))
+                ValRx(3) = Trim(strLog(7))
                 UnitMeasTemp = Trim(strLog(8))
                 If UnitMeasTemp.Contains("C") Then
                     UnitMeasTemp = "°C"
@@ -911,7 +934,7 @@ Public Class MDIStopMonitor
                 If UnitMeasTemp.Contains("K") Then
                     UnitMeasTemp = "°K"
                 End If
-                ValRx(5) = Trim(strLog(9))
+                ValRx(4) = Trim(strLog(9))
                 UnitMeasPressure = Trim(strLog(10))
                 ValRx(5) = Trim(strLog(11))
                 UnitMeasVelocity = Trim(strLog(12))
@@ -937,6 +960,7 @@ Public Class MDIStopMonitor
                 File.AppendAllText(DirectFiles & "\MonitorFile.csv", strPrint, System.Text.Encoding.Default)
 
             Catch ex As Exception
+                If MessageBox.Show(ex.Message, Dizionario.StringaTesto(572), MessageBoxButtons.RetryCancel, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Cancel Then Exit Sub
                 Continue While
             End Try
 
@@ -1010,6 +1034,7 @@ Public Class MDIStopMonitor
                 File.AppendAllText(DirectFiles & "\MonitorFile.csv", DescrizioneStrumento, System.Text.Encoding.Default)
                 File.AppendAllText(DirectFiles & "\MonitorFile.csv", strPrint, System.Text.Encoding.Default)
             Catch ex As Exception
+                If MessageBox.Show(ex.Message, Dizionario.StringaTesto(572), MessageBoxButtons.RetryCancel, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Cancel Then Exit Sub
                 Continue While
             End Try
 
@@ -1091,6 +1116,7 @@ Public Class MDIStopMonitor
                 File.AppendAllText(DirectFiles & "\MonitorFile.csv", strPrint, System.Text.Encoding.Default)
 
             Catch ex As Exception
+                If MessageBox.Show(ex.Message, Dizionario.StringaTesto(572), MessageBoxButtons.RetryCancel, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Cancel Then Exit Sub
                 Continue While
             End Try
             Exit While
@@ -1563,10 +1589,13 @@ Public Class MDIStopMonitor
             SerialPort1.DiscardInBuffer()
             SerialPort1.ReadTimeout = 7000
             SerialPort1.WriteTimeout = 1000
-            SerialPort1.Write("HA" & vbNewLine)
-            ' This read sits outside the Try below. A 7000 ms TimeoutException leaves the Tick
-            ' handler instead of being swallowed with the other errors.
-            txt = SerialPort1.ReadTo(vbCr)
+            ' A write or 7000 ms read timeout drops this record, as other failures do.
+            Try
+                SerialPort1.Write("HA" & vbNewLine)
+                txt = SerialPort1.ReadTo(vbCr)
+            Catch ex As TimeoutException
+                Exit Sub
+            End Try
         Else
             ' è stato usato il metodo della libreria HID
             readData = ""
@@ -1692,9 +1721,8 @@ Public Class MDIStopMonitor
                 ' which is N, DATE, CO2, CO, RH, T1, PATM, VA, T2, FVA, DP, AH, MR, TW, H. Only N
                 ' is a Double; the rest are strings.
                 dmonitor.Rows.Add(MisuraIAQ.N, MisuraIAQ.DateLog, MisuraIAQ.CO2.qual, MisuraIAQ.CO.qual, MisuraIAQ.RH.qual, MisuraIAQ.T1.qual, MisuraIAQ.Patm.qual, MisuraIAQ.Va.qual, MisuraIAQ.T2.qual, MisuraIAQ.FVa.qual, MisuraIAQ.DP.qual, MisuraIAQ.AH.qual, MisuraIAQ.MR.qual, MisuraIAQ.TW.qual, MisuraIAQ.HE.qual)
-                ' NuovaAcquisizione resets neither N nor dmonitor. The XML written on save
-                ' therefore holds every IAQ row since the form loaded, numbered on from the first
-                ' one.
+                ' NuovaAcquisizione resets N and dmonitor. The XML written on save therefore holds
+                ' only the IAQ rows of the current session.
                 MisuraIAQ.N = MisuraIAQ.N + 1
             End If
 
