@@ -1,6 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.IO
 Imports System.Security.AccessControl
+Imports System.Security.Principal
 Imports System.Globalization
 Imports System.Threading
 Imports System.ComponentModel
@@ -659,7 +660,7 @@ Module ModuleMySQL
         End If
         Directory.CreateDirectory(path)
         Dim dinfo As DirectorySecurity = Directory.GetAccessControl(path)
-        dinfo.AddAccessRule(New FileSystemAccessRule("Everyone", FileSystemRights.FullControl, AccessControlType.Allow))
+        dinfo.AddAccessRule(New FileSystemAccessRule(New SecurityIdentifier(WellKnownSidType.WorldSid, Nothing), FileSystemRights.FullControl, AccessControlType.Allow))
         Directory.SetAccessControl(path, dinfo)
         Return True
     End Function
@@ -680,6 +681,7 @@ Module ModuleMySQL
 
         Dim conn = New MySql.Data.MySqlClient.MySqlConnection(connstr)
         conn.Open()
+        Try
 
         Dim dbName As String = "db_renvifen"
 
@@ -745,14 +747,14 @@ Module ModuleMySQL
         infodev.Met = 0
         For i = 0 To curCampi.Length - 1
             If curCampi(i).Trim.ToLower(System.Globalization.CultureInfo.InvariantCulture).StartsWith("met=") = True Then
-                infodev.Met = curCampi(i).Trim
+                infodev.Met = curCampi(i).Trim.Split("="c)(1).Trim.Replace(".", SeparatoreDecimale)
                 Exit For
             End If
         Next
         infodev.Clo = 0
         For i = 0 To curCampi.Length - 1
             If curCampi(i).Trim.ToLower(System.Globalization.CultureInfo.InvariantCulture).StartsWith("clo=") = True Then
-                infodev.Clo = curCampi(i).Trim
+                infodev.Clo = curCampi(i).Trim.Split("="c)(1).Trim.Replace(".", SeparatoreDecimale)
                 Exit For
             End If
         Next
@@ -850,6 +852,7 @@ Module ModuleMySQL
                 previousLog = actualLog
             End If
         End While
+        my_stream_reader_MT.Close()
 
         Dim dataInizioMemoria As DateTime = Convert.ToDateTime(curCampi(num_data).Substring(5, 19))
 
@@ -1020,6 +1023,7 @@ Module ModuleMySQL
         Try
             oCommand.ExecuteNonQuery()
         Catch ex As Exception
+            objReader.Close()
             conn.Close()
             Return -1
         End Try
@@ -1122,15 +1126,18 @@ Module ModuleMySQL
                         Dim report As Double = CType(1000 * numRecord, Double) / CType(statistics, Double)
                         BackWorkers(handle).ReportProgress(Convert.ToInt32(report))
                         If BackWorkers(handle).CancellationPending Then
+                            objReader.Close()
                             conn.Close()
                             Return -3
                         End If
                     End If
                 Catch ex As Exception
+                    objReader.Close()
                     conn.Close()
                     Return -1
                 End Try
             Catch ex As Exception
+                objReader.Close()
                 conn.Close()
                 Return -1
             End Try
@@ -1140,6 +1147,10 @@ Module ModuleMySQL
 
         conn.Close()
         Return 0
+        Catch ex As Exception
+            conn.Close()
+            Return -1
+        End Try
     End Function
 
     Private Sub WorkerDoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
@@ -1277,7 +1288,7 @@ Module ModuleMySQL
 
         Catch ex As Exception
             conn.Close()
-            Return
+            Throw
         End Try
 
         ' qui creo infonet se non esiste
@@ -1286,6 +1297,8 @@ Module ModuleMySQL
             Dim cmd As MySqlCommand = New MySqlCommand(sqlcommand, conn)
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            conn.Close()
+            Throw
         End Try
 
 
@@ -1295,6 +1308,8 @@ Module ModuleMySQL
             Dim cmd As MySqlCommand = New MySqlCommand(sqlcommand, conn)
             cmd.ExecuteNonQuery()
         Catch ex As Exception
+            conn.Close()
+            Throw
         End Try
 
         conn.Close()
@@ -1794,6 +1809,7 @@ Module ModuleMySQL
                 previousLog = actualLog
             End If
         End While
+        my_stream_reader_MT.Close()
         ' qui ho l'header e esatto numero di misure 
         Dim types_id As String
         Dim stat_id As String
@@ -2063,7 +2079,6 @@ Module ModuleMySQL
         Try
             ' qui scrivo tutte le curve presenti nel chart
             For k = 0 To NumeroMisure - 1
-                fg_FirstAxis(k) = True
 
                 cmd = $"replace into {db_name}.chart_{tb_name} {query} values("
                 ' qui scrivo il pri,o campo curvename

@@ -119,7 +119,9 @@ Public Class InstrumentTests
         Assert.Equal(240, righe.Count(Function(r) r.StartsWith("Date=")))
         Assert.Equal(1, f.VerificaFile(nome))
 
-        ' the import as the file tree runs it
+        ' the import as the file tree runs it, of the log with the subject's Met= and Clo= lines
+        Dim campione = Array.FindIndex(righe, Function(r) r.StartsWith("Sample"))
+        File.WriteAllLines(nome, righe.Take(campione).Concat({"Met=1.2", "Clo=0.5"}).Concat(righe.Skip(campione)))
         fg_MySQL_Connect = True
         BackWorkers = {New ComponentModel.BackgroundWorker With {.WorkerReportsProgress = True}}
         Assert.Equal(0, ParsingDumpMemory(0, lavoro, Path.GetFileName(nome), "data_instrument_test"))
