@@ -86,7 +86,9 @@ Partial Public Class Form1
         ' Refresh the control
         zg1.Refresh()
         ' Overwrites waterloss.bmp in directoryuser on every call.
-        zg1.GetImage().Save(Path.Combine(Variabili.directoryuser, "waterloss.bmp"))
+        Using bmp As System.Drawing.Image = zg1.GetImage()
+            bmp.Save(Path.Combine(Variabili.directoryuser, "waterloss.bmp"))
+        End Using
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -635,9 +637,10 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToolStripButton7_Click(sender As Object, e As EventArgs) Handles ToolStripButton7.Click
-        Dim F As New DocumentPreview
+        Using F As New DocumentPreview
 
-        F.ShowDialog()
+            F.ShowDialog()
+        End Using
     End Sub
 
     Private Sub ToolStripButton8_Click(sender As Object, e As EventArgs) Handles ToolStripButton8.Click
