@@ -745,11 +745,11 @@ Public Class FormAmbientiSeveriCaldi
                 ' meaning not reached.
                 If limitLoss50 = 0 And sweatTotalGrams >= maxLoss50 Then limitLoss50 = stepTime
                 If limitLoss95 = 0 And sweatTotalGrams >= maxLoss95 Then limitLoss95 = stepTime
-                If pDrinkBool = 0 Then
-                    limitLoss95 *= 0.6
-                    limitLoss50 = limitLoss95
-                End If
             Next
+            If pDrinkBool = 0 Then
+                limitLoss95 *= 0.6
+                limitLoss50 = limitLoss95
+            End If
 
             If (limitLoss50 = 0) Then
                 limitLoss50 = human_duration
