@@ -1035,7 +1035,7 @@ Public Class FormCalcolatriceCaldi
             End If
         End While
         'If more lines exist, print another page. 
-        If sLine <> Nothing Then
+        If sLine IsNot Nothing AndAlso objStreamToPrint.Peek() <> -1 Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False
@@ -1271,11 +1271,14 @@ Public Class FormCalcolatriceCaldi
             objPrintDocument.PrinterSettings = PrintDialog1.PrinterSettings
             ' kick off the printing process ... rest is handled by the events
 
-            objPrintDocument.Print()
-            ' PrintDocument.Print returns after every page is rendered, so the reader can be
-            ' closed here.
-            objStreamToPrint.Close()
-            objStreamToPrint = Nothing
+            Try
+                objPrintDocument.Print()
+            Finally
+                ' PrintDocument.Print returns after every page is rendered, so the reader can be
+                ' closed here.
+                objStreamToPrint.Close()
+                objStreamToPrint = Nothing
+            End Try
         End If
 
 

@@ -1426,10 +1426,12 @@ Public Class FormCalcolatriceDiscomfort
             AddHandler objPrintDocument.PrintPage, AddressOf objPrintDocument_PrintPage
             objPrintDocument.PrinterSettings = PrintDialog1.PrinterSettings
 
-            objPrintDocument.Print()
-
-            objStreamToPrint.Close()
-            objStreamToPrint = Nothing
+            Try
+                objPrintDocument.Print()
+            Finally
+                objStreamToPrint.Close()
+                objStreamToPrint = Nothing
+            End Try
         End If
     End Sub
 
@@ -1458,9 +1460,9 @@ Public Class FormCalcolatriceDiscomfort
             If count < numberOfLinesPerPage Then line = objStreamToPrint.ReadLine()
         End While
 
-        ' After a full page, line still holds the last drawn line, so another page is requested;
+        ' After a full page, line still holds the last drawn line, so another page is requested if text follows;
         ' the next call starts by reading a fresh line.
-        If line <> Nothing Then
+        If line IsNot Nothing AndAlso objStreamToPrint.Peek() <> -1 Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False

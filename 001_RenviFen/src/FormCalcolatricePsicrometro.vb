@@ -1075,7 +1075,7 @@ Public Class FormCalcolatricePsicrometro
             End If
         End While
         'If more lines exist, print another page.
-        If strLine <> Nothing Then
+        If strLine IsNot Nothing AndAlso objStreamToPrint.Peek() <> -1 Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False
@@ -1266,10 +1266,13 @@ Public Class FormCalcolatricePsicrometro
             ' A new PrintDocument is made on every click, so each one gets this handler only once.
             AddHandler objPD.PrintPage, AddressOf objPrintDocument_PrintPage 'Add the Event handler for PrintPage.
             objPD.PrinterSettings = PrintDialog1.PrinterSettings
-            objPD.Print()
-            ' Print returns after all pages are produced, so the reader can be closed here.
-            objStreamToPrint.Close()
-            objStreamToPrint = Nothing
+            Try
+                objPD.Print()
+            Finally
+                ' Print returns after all pages are produced, so the reader can be closed here.
+                objStreamToPrint.Close()
+                objStreamToPrint = Nothing
+            End Try
         End If
 
 
