@@ -523,7 +523,7 @@ Public Class FormCalcolatricePsicrometro
             If e.KeyValue < 48 Or e.KeyValue > 57 Then
                 If e.KeyValue < 96 Or e.KeyValue > 105 Then
                     If Not e.KeyValue = 8 Then
-                        If Not (e.KeyValue = 109) Or Not (e.KeyValue = 189) Then
+                        If Not (e.KeyValue = 109) And Not (e.KeyValue = 189) Then
                             If Not e.KeyValue = 110 And Not e.KeyValue = 190 Then
                                 If Not e.KeyValue = 188 Then nonNumberEntered = True
                             End If
