@@ -560,7 +560,9 @@ Partial Public Class Form1
         zg1.AxisChange()
         zg1.Refresh()
         'salvo imagine
-        zg1.GetImage().Save(Path.Combine(directoryuser, "tre.bmp"))
+        Using img As System.Drawing.Image = zg1.GetImage()
+            img.Save(Path.Combine(directoryuser, "tre.bmp"))
+        End Using
     End Sub
     Private Sub CreateGraph_SWp(ByVal zg1 As ZedGraphControl)
         ' Clear out old objects. Otherwise they accumulate...
@@ -640,7 +642,9 @@ Partial Public Class Form1
         zg1.AxisChange()
         zg1.Refresh()
         'salvo imagine
-        zg1.GetImage().Save(Path.Combine(directoryuser, "swp.bmp"))
+        Using img As System.Drawing.Image = zg1.GetImage()
+            img.Save(Path.Combine(directoryuser, "swp.bmp"))
+        End Using
     End Sub
 
 End Class
