@@ -63,7 +63,11 @@ Public Class FormCalcolatrice1
         ' working directory.
         Dim percorso = (My.Application.Info.DirectoryPath & "\phs_calculator\phs_calculator.exe").Replace("\"c, IO.Path.DirectorySeparatorChar)
 
-        System.Diagnostics.Process.Start(percorso)
+        Try
+            System.Diagnostics.Process.Start(percorso)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
         Me.Close()
     End Sub
 
