@@ -52,6 +52,7 @@ Public Class FormImposta_MySQL
         fg_MySQL_Connect = False
         Dim MyConnectionString = String.Format("server={0};port={1};user id={2}; password={3};Allow User Variables=True; convert zero datetime=True",
                                               Server_MySQL_Text, Port_MySQL_Text, UserId_MySQL_Text, Password_MySQL_Text)
+        If MySQL_Connection IsNot Nothing Then MySQL_Connection.Close()
         MySQL_Connection = New MySqlConnection(MyConnectionString)
         MySQL_Connection.Open()
         fg_MySQL_Connect = True
