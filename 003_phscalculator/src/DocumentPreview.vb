@@ -531,13 +531,13 @@ Public Class DocumentPreview
                 Variabili.FileNameLogo = OpenFileDialog1.SafeFileName
 
                 Dim fs As New System.IO.FileStream(Variabili.directoryuser & "\" & OpenFileDialog1.SafeFileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                PictureBox1B_0.Image = System.Drawing.Image.FromStream(fs)
+                PictureBox1B_0.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(fs))
                 fs.Close()
             Catch ex As Exception
                 ' If the chosen image cannot be opened, white.png is used instead.
                 Variabili.FileNameLogo = "white.png"
                 Dim fs As New System.IO.FileStream(Variabili.directoryuser & "\white.png", System.IO.FileMode.Open, System.IO.FileAccess.Read)
-                PictureBox1B_0.Image = System.Drawing.Image.FromStream(fs)
+                PictureBox1B_0.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(fs))
                 fs.Close()
             End Try
 
@@ -570,7 +570,7 @@ Public Class DocumentPreview
         End Try
 
         Dim fs As New System.IO.FileStream(Variabili.directoryuser & "\" & Variabili.FileNameLogo, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-        picLogo.Image = System.Drawing.Image.FromStream(fs)
+        picLogo.Image = New System.Drawing.Bitmap(System.Drawing.Image.FromStream(fs))
         fs.Close()
     End Sub
 #End Region
