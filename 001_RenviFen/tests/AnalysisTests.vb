@@ -3,7 +3,7 @@ Imports System.Globalization
 Imports System.Reflection
 Imports RenviFen
 
-' The environment analyses of the data viewer (issue 10). Each opens as the viewer's buttons open it
+' The environment analyses of the data viewer. Each opens as the viewer's buttons open it
 ' (the default instance, after the subject data of FormCaricaDatiSoggetto) on the averages the
 ' viewer leaves for it: dtStatMax/Min/Avg/Std with one "max_N"... column per measure, and the
 ' viewer's "text_N" data column (header, Tag = type code of EstraiTypeMeasRes). Expected values are

@@ -2,7 +2,7 @@ Imports System.Globalization
 Imports System.Reflection
 Imports RenviFen
 
-' The calculators (issue 8), each opened as the program opens it and fed as a user feeds it:
+' The calculators, each opened as the program opens it and fed as a user feeds it:
 ' a value typed and Enter, a unit picked, a bar moved, a button pressed. Expected values are the
 ' standards' own (ISO 7730, 7243, 11079, 7933; ASHRAE psychrometrics).
 Public Class CalculatorTests

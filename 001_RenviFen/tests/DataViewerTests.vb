@@ -2,7 +2,7 @@ Imports System.ComponentModel
 Imports MySql.Data.MySqlClient
 Imports RenviFen
 
-' A log file imported into MySQL as the main window does it, then opened in the data viewer (issue 9).
+' A log file imported into MySQL as the main window does it, then opened in the data viewer.
 ' The file is data/logs/hd32_3.dlg: an HD32.3 session of 53 samples every 30 minutes, 2014/05/12 10:00 to
 ' 2014/05/13 12:00, with Ta, RH, Va, Tg and an RH sample in error at 11:30. MySQL is the MariaDB server of
 ' the README (127.0.0.1:23306, root/root).

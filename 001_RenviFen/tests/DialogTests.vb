@@ -1,7 +1,7 @@
 Imports System.Data
 Imports RenviFen
 
-' The shell's dialogs (issue 12) on a files folder of their own; the MySQL one also against the
+' The shell's dialogs on a files folder of their own; the MySQL one also against the
 ' MariaDB server of the README (127.0.0.1:23306, root/root).
 Public Class DialogTests
     Implements IDisposable

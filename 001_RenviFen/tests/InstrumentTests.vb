@@ -2,7 +2,7 @@ Imports System.Globalization
 Imports MySql.Data.MySqlClient
 Imports RenviFen
 
-' The instrument (issue 11) against the stand-in of stubs/renvifen_instrument: each test starts a socat
+' The instrument against the stand-in of stubs/renvifen_instrument: each test starts a socat
 ' pseudo-terminal pair (/dev/ttyS96 for RenviFen, /dev/ttyS97 for the stand-in) and the stand-in, then drives
 ' the program's own windows. The test host needs LD_PRELOAD of stubs/ptyshim (SerialPort on a pseudo-terminal
 ' under Mono); the download's import uses the MariaDB server of the README.

@@ -4,7 +4,7 @@ Imports System.Globalization
 Imports MySql.Data.MySqlClient
 Imports RenviFen
 
-' The main window (issue 7), made as the program makes it (My.Forms.MDIParent1, the MainForm) and
+' The main window, made as the program makes it (My.Forms.MDIParent1, the MainForm) and
 ' shown, so New, Load and Shown run. Its files folder is $HOME/RenviFenini: test.runsettings gives the
 ' tests a HOME of their own. MySQL is the MariaDB server of the README (127.0.0.1:23306, root/root).
 Public Class MainWindowTests

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports MySql.Data.MySqlClient
 Imports RenviFen
 
-' The rules of the shared modules (issue 5) that the jobs rest on: the stored MySQL password, the
+' The rules of the shared modules that the jobs rest on: the stored MySQL password, the
 ' tables of the SQL templates (on the MariaDB server of the README, 127.0.0.1:23306 root/root, in a
 ' scratch database), the licence check, the integrity code of the saved data files, the reading of
 ' a data file's header and the report strings.
