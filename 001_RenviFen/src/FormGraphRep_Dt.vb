@@ -122,7 +122,6 @@ Public Class FormGraphRep_Dt
         Dim AppoDato0 As Double
         Dim interv_min As Double
         Dim interv_max As Double
-        Dim fg_range As Boolean
 
 
         interv_min = 0
@@ -156,7 +155,6 @@ Public Class FormGraphRep_Dt
         'rileva i valori minimi e massimi
         interv_max = AppoDato0
         interv_min = AppoDato0
-        fg_range = Not fg_qualificatore
 
         For i = 1 To NumeroCampioni
             ' The x value is the zero-based sample index, so points fall within the 0 to
@@ -174,10 +172,9 @@ Public Class FormGraphRep_Dt
             ' A sample with a qualifier comes back as 0 and is left out of the range, as it
             ' is not plotted.
             If fg_qualificatore = False Then
-                If Not fg_range OrElse AppoDato0 > interv_max Then interv_max = AppoDato0
+                If list.Count = 0 OrElse AppoDato0 > interv_max Then interv_max = AppoDato0
 
-                If Not fg_range OrElse AppoDato0 < interv_min Then interv_min = AppoDato0
-                fg_range = True
+                If list.Count = 0 OrElse AppoDato0 < interv_min Then interv_min = AppoDato0
             End If
 
 

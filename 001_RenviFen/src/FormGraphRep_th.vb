@@ -181,7 +181,6 @@ Public Class FormGraphRep_th
         Dim mystr As String
         Dim arrayStr() As String
         Dim dato, datomassimo, datoMinimo As Double
-        Dim fg_minmax As Boolean
         Dim pl As IPointListEdit
 
         datomassimo = 0
@@ -219,7 +218,6 @@ Public Class FormGraphRep_th
         ' wholly above zero does not stretch the axis down to 0.
         datomassimo = dato
         datoMinimo = dato
-        fg_minmax = Not fg_qualificatore
 
         ' Entry 0 holds the headers, so entry cont is measurement cont - 1. The file must hold at
         ' least NumeroCampioni records after the header, or arrayStr(cont) throws.
@@ -233,10 +231,9 @@ Public Class FormGraphRep_th
                     dato = caricaDato(0, cont - 1, arrayStr(cont))
 
                     If Not fg_qualificatore Then
-                        If Not fg_minmax Then
+                        If pl.Count = 0 Then
                             datomassimo = dato
                             datoMinimo = dato
-                            fg_minmax = True
                         End If
                         If dato > datomassimo Then datomassimo = dato
                         If dato < datoMinimo Then datoMinimo = dato

@@ -194,7 +194,6 @@ Public Class FormGraphRep_tk
         dato = caricaDato(0, i, stringahdr(1)) ' così prende la prima misura
         minimo = dato
         massimo = dato
-        Dim fg_seme As Boolean = Not fg_qualificatore
 
         For i = 1 To NumeroCampioni
             Dim X As Double = i - 1
@@ -204,10 +203,9 @@ Public Class FormGraphRep_tk
                 dato = caricaDato(0, i - 1, stringahdr(i))
 
                 If fg_qualificatore = False Then
-                    If Not fg_seme Then
+                    If list.Count = 0 Then
                         minimo = dato
                         massimo = dato
-                        fg_seme = True
                     End If
                     If (dato > massimo) Then massimo = dato
                     If (dato < minimo) Then minimo = dato
