@@ -158,7 +158,7 @@ Partial Public Class FormAnalisiDati
         ' at least one row.
         PrimoCampione.DateLog = CStr(DataGridView1.Item(1, 0).Value)
         UltimoCampione.DateLog = CStr(DataGridView1.Item(1, NRighe - 1).Value)
-        ' Reads fixed indexes 0 to 11, so at least twelve measured columns must be present. Each
+        ' Reads fixed indexes 0 to 12, so at least thirteen measured columns must be present. Each
         ' qual field receives Tipo: Nothing marks a computed value and "ERR." marks a column with
         ' an unconvertible cell.
         MisuraIAQ(0).CO2.avg = ValoreMedioAmbiente(0).Value
@@ -173,53 +173,58 @@ Partial Public Class FormAnalisiDati
         MisuraIAQ(0).Patm.qual = ValoreMedioAmbiente(4).Tipo
         MisuraIAQ(0).Va.avg = ValoreMedioAmbiente(5).Value
         MisuraIAQ(0).Va.qual = ValoreMedioAmbiente(5).Tipo
-        MisuraIAQ(0).FVa.avg = ValoreMedioAmbiente(6).Value
-        MisuraIAQ(0).FVa.qual = ValoreMedioAmbiente(6).Tipo
-        MisuraIAQ(0).DP.avg = ValoreMedioAmbiente(7).Value
-        MisuraIAQ(0).DP.qual = ValoreMedioAmbiente(7).Tipo
-        MisuraIAQ(0).AH.avg = ValoreMedioAmbiente(8).Value
-        MisuraIAQ(0).AH.qual = ValoreMedioAmbiente(8).Tipo
-        MisuraIAQ(0).MR.avg = ValoreMedioAmbiente(9).Value
-        MisuraIAQ(0).MR.qual = ValoreMedioAmbiente(9).Tipo
-        MisuraIAQ(0).TW.avg = ValoreMedioAmbiente(10).Value
-        MisuraIAQ(0).TW.qual = ValoreMedioAmbiente(10).Tipo
-        MisuraIAQ(0).HE.avg = ValoreMedioAmbiente(11).Value
-        MisuraIAQ(0).HE.qual = ValoreMedioAmbiente(11).Tipo
+        MisuraIAQ(0).T2.avg = ValoreMedioAmbiente(6).Value
+        MisuraIAQ(0).T2.qual = ValoreMedioAmbiente(6).Tipo
+        MisuraIAQ(0).FVa.avg = ValoreMedioAmbiente(7).Value
+        MisuraIAQ(0).FVa.qual = ValoreMedioAmbiente(7).Tipo
+        MisuraIAQ(0).DP.avg = ValoreMedioAmbiente(8).Value
+        MisuraIAQ(0).DP.qual = ValoreMedioAmbiente(8).Tipo
+        MisuraIAQ(0).AH.avg = ValoreMedioAmbiente(9).Value
+        MisuraIAQ(0).AH.qual = ValoreMedioAmbiente(9).Tipo
+        MisuraIAQ(0).MR.avg = ValoreMedioAmbiente(10).Value
+        MisuraIAQ(0).MR.qual = ValoreMedioAmbiente(10).Tipo
+        MisuraIAQ(0).TW.avg = ValoreMedioAmbiente(11).Value
+        MisuraIAQ(0).TW.qual = ValoreMedioAmbiente(11).Tipo
+        MisuraIAQ(0).HE.avg = ValoreMedioAmbiente(12).Value
+        MisuraIAQ(0).HE.qual = ValoreMedioAmbiente(12).Tipo
         MisuraIAQ(0).CO2.max = ValoreMaxAmbiente(0).Value
         MisuraIAQ(0).CO.max = ValoreMaxAmbiente(1).Value
         MisuraIAQ(0).RH.max = ValoreMaxAmbiente(2).Value
         MisuraIAQ(0).T1.max = ValoreMaxAmbiente(3).Value
         MisuraIAQ(0).Patm.max = ValoreMaxAmbiente(4).Value
         MisuraIAQ(0).Va.max = ValoreMaxAmbiente(5).Value
-        MisuraIAQ(0).FVa.max = ValoreMaxAmbiente(6).Value
-        MisuraIAQ(0).DP.max = ValoreMaxAmbiente(7).Value
-        MisuraIAQ(0).AH.max = ValoreMaxAmbiente(8).Value
-        MisuraIAQ(0).MR.max = ValoreMaxAmbiente(9).Value
-        MisuraIAQ(0).TW.max = ValoreMaxAmbiente(10).Value
-        MisuraIAQ(0).HE.max = ValoreMaxAmbiente(11).Value
+        MisuraIAQ(0).T2.max = ValoreMaxAmbiente(6).Value
+        MisuraIAQ(0).FVa.max = ValoreMaxAmbiente(7).Value
+        MisuraIAQ(0).DP.max = ValoreMaxAmbiente(8).Value
+        MisuraIAQ(0).AH.max = ValoreMaxAmbiente(9).Value
+        MisuraIAQ(0).MR.max = ValoreMaxAmbiente(10).Value
+        MisuraIAQ(0).TW.max = ValoreMaxAmbiente(11).Value
+        MisuraIAQ(0).HE.max = ValoreMaxAmbiente(12).Value
         MisuraIAQ(0).CO2.min = ValoreMinAmbiente(0).Value
         MisuraIAQ(0).CO.min = ValoreMinAmbiente(1).Value
         MisuraIAQ(0).RH.min = ValoreMinAmbiente(2).Value
         MisuraIAQ(0).T1.min = ValoreMinAmbiente(3).Value
         MisuraIAQ(0).Patm.min = ValoreMinAmbiente(4).Value
         MisuraIAQ(0).Va.min = ValoreMinAmbiente(5).Value
-        MisuraIAQ(0).FVa.min = ValoreMinAmbiente(6).Value
-        MisuraIAQ(0).DP.min = ValoreMinAmbiente(7).Value
-        MisuraIAQ(0).AH.min = ValoreMinAmbiente(8).Value
-        MisuraIAQ(0).MR.min = ValoreMinAmbiente(9).Value
-        MisuraIAQ(0).TW.min = ValoreMinAmbiente(10).Value
-        MisuraIAQ(0).HE.min = ValoreMinAmbiente(11).Value
+        MisuraIAQ(0).T2.min = ValoreMinAmbiente(6).Value
+        MisuraIAQ(0).FVa.min = ValoreMinAmbiente(7).Value
+        MisuraIAQ(0).DP.min = ValoreMinAmbiente(8).Value
+        MisuraIAQ(0).AH.min = ValoreMinAmbiente(9).Value
+        MisuraIAQ(0).MR.min = ValoreMinAmbiente(10).Value
+        MisuraIAQ(0).TW.min = ValoreMinAmbiente(11).Value
+        MisuraIAQ(0).HE.min = ValoreMinAmbiente(12).Value
         MisuraIAQ(0).CO2.dev = ValoreDvStAmbiente(0).Value
         MisuraIAQ(0).CO.dev = ValoreDvStAmbiente(1).Value
         MisuraIAQ(0).RH.dev = ValoreDvStAmbiente(2).Value
         MisuraIAQ(0).T1.dev = ValoreDvStAmbiente(3).Value
         MisuraIAQ(0).Patm.dev = ValoreDvStAmbiente(4).Value
         MisuraIAQ(0).Va.dev = ValoreDvStAmbiente(5).Value
-        MisuraIAQ(0).FVa.dev = ValoreDvStAmbiente(6).Value
-        MisuraIAQ(0).DP.dev = ValoreDvStAmbiente(7).Value
-        MisuraIAQ(0).AH.dev = ValoreDvStAmbiente(8).Value
-        MisuraIAQ(0).MR.dev = ValoreDvStAmbiente(9).Value
-        MisuraIAQ(0).TW.dev = ValoreDvStAmbiente(10).Value
-        MisuraIAQ(0).HE.dev = ValoreDvStAmbiente(11).Value
+        MisuraIAQ(0).T2.dev = ValoreDvStAmbiente(6).Value
+        MisuraIAQ(0).FVa.dev = ValoreDvStAmbiente(7).Value
+        MisuraIAQ(0).DP.dev = ValoreDvStAmbiente(8).Value
+        MisuraIAQ(0).AH.dev = ValoreDvStAmbiente(9).Value
+        MisuraIAQ(0).MR.dev = ValoreDvStAmbiente(10).Value
+        MisuraIAQ(0).TW.dev = ValoreDvStAmbiente(11).Value
+        MisuraIAQ(0).HE.dev = ValoreDvStAmbiente(12).Value
     End Sub
 End Class
