@@ -211,6 +211,9 @@ Partial Public Class FormActivity_Clothing
         Visualizza_tabelle_abbigliamento()
         Visualizza_tabelle_attivita()
 
+        Elimina_tutto_vestiario()
+        Elimina_tutto_metabolismo()
+
         If fg_AutoLoad_Met_Clo = True Then
             Try
                 ListBox1.Items.Clear()
@@ -233,9 +236,6 @@ Partial Public Class FormActivity_Clothing
 
             End Try
         End If
-
-        Elimina_tutto_vestiario()
-        Elimina_tutto_metabolismo()
 
         Refresh_limiti_cloth()
         Refresh_limiti_attivita()
