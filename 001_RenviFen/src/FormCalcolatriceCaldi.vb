@@ -536,7 +536,8 @@ Public Class FormCalcolatriceCaldi
             End If
 
         Catch ex As Exception
-            Throw ex
+            ' A short or non-numeric file is not recognised either; Load goes on to clear fg_load.
+            MsgBox(StringaTesto(480), MsgBoxStyle.Critical)
         End Try
 
     End Sub
@@ -1374,7 +1375,8 @@ Public Class FormCalcolatriceCaldi
     End Sub
 
     ''' <summary>
-    ''' The correction's ValMeas is the number as typed, with no unit conversion.
+    ''' The correction is a temperature difference: in Fahrenheit it is divided by 1.8, with no
+    ''' 32 offset.
     ''' </summary>
     Private Sub TextBox3_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox_CAV_VAL.TextChanged
         Try
@@ -1382,6 +1384,7 @@ Public Class FormCalcolatriceCaldi
         Catch ex As Exception
             cav.ValMeas = 0.0
         End Try
+        If cav.Unit = 1 Then cav.ValMeas = cav.ValMeas / 1.8
     End Sub
 
     Private Sub ComboBox5_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox5.SelectedIndexChanged
@@ -1396,9 +1399,9 @@ Public Class FormCalcolatriceCaldi
                     cav.Min = cavmin
                     cav.Max = cavmax
                 Case 1
-                    cav.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(cav.ValMeas), 1)
-                    cav.Min = Arrotonda(Celsius_to_Fahrenheit(cavmin), 1)
-                    cav.Max = Arrotonda(Celsius_to_Fahrenheit(cavmax), 1)
+                    cav.ValDisplay = Arrotonda(cav.ValMeas * 1.8, 1)
+                    cav.Min = Arrotonda(cavmin * 1.8, 1)
+                    cav.Max = Arrotonda(cavmax * 1.8, 1)
             End Select
             ' The converted value can fall outside the new range, so it is clamped at once instead
             ' of on the next Enter.
