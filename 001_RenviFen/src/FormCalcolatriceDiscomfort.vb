@@ -173,17 +173,17 @@ Public Class FormCalcolatriceDiscomfort
 
         ' Computes with the defaults first, so the form has results even when no file is opened.
         Ricalcola()
+
+        ' Still inside fg_load, so the tah and tak handlers return at once and their Unit fields
+        ' are not changed here. They come before the file, whose units they would otherwise undo.
+        ComboBox_tak.SelectedIndex = 0
+        ComboBox_tah.SelectedIndex = 0
         If AperturaAutomaticaFile Then
-            ' Cleared before the open, so the request is used only once even if apriFileAuto
-            ' throws.
+            ' Cleared before the open, so the request is used only once even if the file fails
+            ' to load.
             AperturaAutomaticaFile = False
             apriFileAuto(FileDiLavoro)
         End If
-
-        ' Still inside fg_load, so the tah and tak handlers return at once and their Unit fields
-        ' are not changed here.
-        ComboBox_tak.SelectedIndex = 0
-        ComboBox_tah.SelectedIndex = 0
         fg_load = False
     End Sub
 
@@ -265,7 +265,7 @@ Public Class FormCalcolatriceDiscomfort
                         tpr.ValDisplay = Arrotonda(tpr.ValMeas, 1)
                         tpr.Unit = 0
                     Case ComboBox_tpr.Items(1)
-                        tpr.ValDisplay = Arrotonda(Celsius_to_Fahrenheit(tpr.ValMeas), 1)
+                        tpr.ValDisplay = Arrotonda(tpr.ValMeas * 1.8, 1)
                         tpr.Unit = 1
                 End Select
 
@@ -309,7 +309,8 @@ Public Class FormCalcolatriceDiscomfort
                 MsgBox(StringaTesto(480), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
             End If
         Catch ex As Exception
-            Throw ex
+            ' A short or non-numeric file is not recognised either; Load goes on to clear fg_load.
+            MsgBox(StringaTesto(480), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
         End Try
     End Sub
 
@@ -984,7 +985,7 @@ Public Class FormCalcolatriceDiscomfort
                 Case 0
                     tpr.ValDisplay = tpr.ValMeas
                 Case 1
-                    tpr.ValDisplay = Celsius_to_Fahrenheit(tpr.ValMeas)
+                    tpr.ValDisplay = tpr.ValMeas * 1.8
             End Select
             Ricalcola()
         End If
@@ -1124,7 +1125,7 @@ Public Class FormCalcolatriceDiscomfort
         End Try
         Select Case tpr.Unit
             Case 1
-                tpr.ValMeas = Fahrenheit_to_Celsius(tpr.ValMeas)
+                tpr.ValMeas = tpr.ValMeas / 1.8
         End Select
     End Sub
 
