@@ -186,6 +186,12 @@ Partial Public Class FormCalcolatriceModerati
         ' recalculates again.
         Ricalcola()
 
+        ' fg_load is still True here, so these index changes trigger no unit conversion and no
+        ' recalculation. They come before the file, whose units they would otherwise undo.
+        ComboBox1.SelectedIndex = 0
+        ComboBox5.SelectedIndex = 0
+        ComboBox6.SelectedIndex = 0
+
         ' se è stata richiesta l'apertura di un file con doppio click
         If AperturaAutomaticaFile = True Then
             ' The flag is cleared before opening, so a file that fails to load is not reopened by
@@ -193,12 +199,6 @@ Partial Public Class FormCalcolatriceModerati
             AperturaAutomaticaFile = False
             ApriFileAuto(FileDiLavoro)
         End If
-
-        ' fg_load is still True here, so these index changes trigger no unit conversion and no
-        ' recalculation.
-        ComboBox1.SelectedIndex = 0
-        ComboBox5.SelectedIndex = 0
-        ComboBox6.SelectedIndex = 0
 
         fg_load = False
 
@@ -354,9 +354,9 @@ Partial Public Class FormCalcolatriceModerati
 
         Catch ex As Exception
             ' A file with fewer than 26 lines or a non-numeric value throws partway through.
-            ' Fields read before the failure are already overwritten, and the exception reaches
-            ' the caller, which is Load itself when the file is opened automatically.
-            Throw ex
+            ' Fields read before the failure are already overwritten, and the file is reported as
+            ' not recognised, so Load still goes on to clear fg_load.
+            MsgBox(Dizionario.StringaTesto(480), MsgBoxStyle.Critical)
         End Try
 
     End Sub
