@@ -208,7 +208,7 @@ Partial Public Class FormCalcolatriceSeveriCaldi
     ''' <summary>
     ''' Expected line layout: 0 header, 1 to 11 measures, each unit saved as combo item text, 12 to
     ''' 19 table rows 0 to 7, 20 Postura, 21 flag_AbbFr, 22 to 24 the three flags. A file with fewer
-    ''' than 25 lines raises IndexOutOfRangeException, which is rethrown.
+    ''' than 25 lines raises IndexOutOfRangeException, and is reported as not recognised.
     ''' </summary>
     Private Sub ApriFileAuto(ByVal strfile As String)
         Try
@@ -368,7 +368,7 @@ Partial Public Class FormCalcolatriceSeveriCaldi
                     .Item(1, 9).Value = CStr(AbbFr)
 
                     ' The text must convert to Boolean, e.g. "True" or "False". Otherwise the
-                    ' conversion throws and the exception is rethrown.
+                    ' conversion throws and the file is reported as not recognised.
                     D_bool = righe(22)
                     If D_bool Then
                         .Item(1, 10).Value = StringaTesto(153)
@@ -405,7 +405,10 @@ Partial Public Class FormCalcolatriceSeveriCaldi
 
             flag_Calcolo_severo = True
         Catch ex As Exception
-            Throw ex
+            ' A short or non-numeric file is not recognised either, and cell edits recalculate
+            ' again.
+            flag_Calcolo_severo = True
+            MsgBox(StringaTesto(480), MsgBoxStyle.Critical)
         End Try
     End Sub
 
