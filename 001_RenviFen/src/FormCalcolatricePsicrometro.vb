@@ -188,12 +188,12 @@ Public Class FormCalcolatricePsicrometro
         Mixing_ratio = temp
     End Function
     ''' <summary>
-    ''' Depends only on dw and pr.ValMeas through Mixing_ratio; with the numbers above it returns
-    ''' about 8.62.
+    ''' Depends only on dw and pr.ValMeas through Mixing_ratio, in g/kg: w / (1 + w / 1000). With
+    ''' the numbers above it returns about 7.56.
     ''' </summary>
     Private Function Umid_Spec() As Double
         Dim temp As Double
-        temp = Mixing_ratio() + 1
+        temp = Mixing_ratio() / (1 + Mixing_ratio() / 1000)
         Umid_Spec = temp
     End Function
     ''' <summary>
