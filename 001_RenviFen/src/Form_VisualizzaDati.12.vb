@@ -96,7 +96,7 @@ Partial Public Class Form_VisualizzaDati
             Dim Query As String = "insert into RenviFen.documents (date_red,fg_red,login_red,note_red,date_ver,fg_ver,login_ver,note_ver,date_app,fg_app,login_app,note_app,status,name,doc) "
             ' Only the date, the two logins, the name and the file bytes come from parameters.
             ' Every other column gets the fixed literal written here.
-            Query += "values(@DateRed,'1','','','0000-00-00','0',@LoginVer,'','0000-00-01','0',@LoginApp,'','0',@Name,@ImageData);"
+            Query += "values(@DateRed,'1','','',null,'0',@LoginVer,'',null,'0',@LoginApp,'','0',@Name,@ImageData);"
             Myquery = New MySqlCommand(Query, Variabili.MySQL_VisualizzaDati_Connection)
 
             With Myquery
