@@ -397,7 +397,8 @@ Partial Public Class MDIParent1
             cmd.ExecuteNonQuery()
             cmd = New Global.MySql.Data.MySqlClient.MySqlCommand(String.Format("grant all privileges on *.* to 'root'@'%' identified by '{0}' with grant option;", MySqlHelper.EscapeString(If(Password_MySQL_Text, ""))), MySQL_Connection)
             cmd.CommandTimeout = 0
-            cmd.ExecuteNonQuery()
+            ' Root is opened to other hosts only with a password.
+            If Password_MySQL_Text <> "" Then cmd.ExecuteNonQuery()
         Catch ex As Exception
         End Try
 
