@@ -347,8 +347,9 @@ uscita:
                 fstring_tx = SerialPort1.ReadLine()
                 fstring_tx = fstring_tx.Replace(vbCr, vbNewLine)
             Catch TimeOutExcept As TimeoutException
+                Exit While
             End Try
-            If (fstring_tx.Substring(fstring_tx.Length - 4, 2) = "*/") Then
+            If (fstring_tx.Length >= 4 AndAlso fstring_tx.Substring(fstring_tx.Length - 4, 2) = "*/") Then
                 Exit While
             End If
         End While
