@@ -466,7 +466,8 @@ Public Class DocumentPreview
 
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Any error while rendering, saving or opening the PDF is caught here, so the cursor
-            ' and button are always restored below.
+            ' and button are always restored below. Only a PDF that was not saved is reported.
+            Dim salvato As Boolean = False
             Try
                 nome_salvataggio = SaveFileDialog1.FileName
                 ' SaveFileDialog returns a rooted path, and Path.Combine returns a rooted second
@@ -477,6 +478,7 @@ Public Class DocumentPreview
                 renderer.Document = myDocument
                 renderer.RenderDocument()
                 renderer.PdfDocument.Save(NomePdf)
+                salvato = True
 
                 Dim argomenti As String = ""
                 Dim proc As New Process
@@ -489,7 +491,7 @@ Public Class DocumentPreview
                     .Start()
                 End With
             Catch ex As Exception
-
+                If Not salvato Then MessageBox.Show(ex.Message)
             End Try
         End If
 
