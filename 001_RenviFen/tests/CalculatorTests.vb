@@ -56,6 +56,7 @@ Public Class CalculatorTests
         Assert.InRange(Valore(f, "TextBox15"), 23.0, 23.4)  ' dew point, °C
         Assert.InRange(Valore(f, "TextBox16"), 28.2, 28.6)  ' vapour pressure, mbar
         Assert.InRange(Valore(f, "TextBox14"), 40.2, 40.6)  ' enthalpy, the program's IP formula: Btu/lb
+        Assert.InRange(Valore(f, "TextBox3"), 17.5, 17.9)   ' specific humidity, g/kg: w / (1 + w)
         Scrivi(f, "TextBox9", 1500)
         Assert.Equal(1200, Valore(f, "TextBox9"))
     End Sub
@@ -74,6 +75,40 @@ Public Class CalculatorTests
     End Sub
 
     <Fact>
+    Public Sub Moderate_file_keeps_its_F_units_and_a_short_file_is_refused()
+        Dim file = Path.GetTempFileName()
+        Dim righe As New List(Of String) From {"Calc_PMV", "22", StringaTesto(370), "22", StringaTesto(370), "0.1", StringaTesto(342), "60", "22", StringaTesto(370), "0.5", StringaTesto(361), "1.2", StringaTesto(438)}
+        righe.AddRange(Enumerable.Repeat("0", 12))
+        IO.File.WriteAllLines(file, righe)
+        Variabili.GetField("AperturaAutomaticaFile").SetValue(Nothing, True)   ' as the main window opens a .pmv file
+        Variabili.GetField("FileDiLavoro").SetValue(Nothing, file)
+        Dim f = Apri("FormCalcolatriceModerati")
+        Assert.Equal(1, C(Of ComboBox)(f, "ComboBox1").SelectedIndex)
+        Assert.Equal(71.6, Valore(f, "TextBox1"))                ' 22 °C in °F
+        Assert.Equal(-0.75, Valore(f, "Label40"), 1)             ' table D.1, as typed in °C
+        f.Close()
+        aperti.Remove(f)
+        ' A file cut short: reported as not recognised, and the unit combos still convert.
+        IO.File.WriteAllLines(file, righe.Take(5))
+        Variabili.GetField("AperturaAutomaticaFile").SetValue(Nothing, True)
+        Dim messaggio = ""
+        Dim rispondi As New Timer With {.Interval = 100}
+        AddHandler rispondi.Tick, Sub()
+                                      For Each d In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                          messaggio = d.Controls.Cast(Of Control).Aggregate("", Function(s, c) s & c.Text) & d.Text
+                                          d.Close()
+                                      Next
+                                  End Sub
+        rispondi.Start()
+        f = Apri("FormCalcolatriceModerati")
+        rispondi.Dispose()
+        IO.File.Delete(file)
+        Assert.NotEqual("", messaggio)
+        C(Of ComboBox)(f, "ComboBox1").SelectedIndex = 0
+        Assert.Equal(22, Valore(f, "TextBox1"))
+    End Sub
+
+    <Fact>
     Public Sub Discomfort_gives_the_ISO_7730_draught_and_vertical_difference()
         Dim f = Apri("FormCalcolatriceDiscomfort")
         Scrivi(f, "TextBox_tab", 20)
@@ -83,6 +118,8 @@ Public Class CalculatorTests
         Scrivi(f, "TextBox_tak", 21)
         Assert.Equal(18.0, Valore(f, "Label14"))   ' DR = (34-20)(0.15-0.05)^0.62 (0.37·0.15·40+3.14)
         Assert.Equal(3.9, Valore(f, "Label31"))    ' PD = 100/(1+exp(5.76-0.856·3))
+        C(Of ComboBox)(f, "ComboBox_tpr").SelectedIndex = 1     ' °F: the asymmetry is a difference, 19 K × 1.8
+        Assert.Equal(34.2, Valore(f, "TextBox_tpr"), 1)
     End Sub
 
     <Fact>
@@ -148,6 +185,11 @@ Public Class CalculatorTests
         Assert.Equal(30, Valore(f, "Label_WBGTlimite"))          ' 1.8 m², 1.5 met: 169 W, acclimatised
         C(Of RadioButton)(f, "RadioButton2").Checked = True
         Assert.Equal(29, Valore(f, "Label_WBGTlimite"))          ' not acclimatised
+        Scrivi(f, "TextBox_CAV_VAL", 2)
+        C(Of ComboBox)(f, "ComboBox7").SelectedIndex = 1         ' °F: the correction is a difference, × 1.8 and no 32
+        Assert.Equal(Valore(f, "Label_WBGT") + 3.6, Valore(f, "Label_WBGTeff"), 1)
+        C(Of ComboBox)(f, "ComboBox7").SelectedIndex = 0
+        Assert.Equal(2, Valore(f, "TextBox_CAV_VAL"))
     End Sub
 
     <Fact>
@@ -214,7 +256,14 @@ Public Class CalculatorTests
 
     <Fact>
     Public Sub Activity_and_clothing_tables_add_and_remove_entries()
+        ' Opened with the subject's clothing list, as a .clt file opened from the main window does.
+        Variabili.GetField("fg_AutoLoad_Met_Clo").SetValue(Nothing, True)
+        Variabili.GetField("LoadVest").SetValue(Nothing, 0.5.ToString(CultureInfo.CurrentCulture) & " = Shirt" & vbCrLf & 0.3.ToString(CultureInfo.CurrentCulture) & " = Trousers")
         Dim f = Apri("FormActivity_Clothing")
+        Variabili.GetField("fg_AutoLoad_Met_Clo").SetValue(Nothing, False)
+        Assert.Equal(2, C(Of ListBox)(f, "ListBox1").Items.Count)
+        Assert.Equal(0.8, Valore(f, "LabelTextBox1"), 6)
+        C(Of Button)(f, "Button3").PerformClick()
         Dim capi = C(Of TreeView)(f, "TreeView1")
         Dim aggiungi = C(Of Button)(f, "Button1")
         capi.SelectedNode = capi.Nodes(0).Nodes(3)      ' Underwear: T-shirt 0.09 clo
