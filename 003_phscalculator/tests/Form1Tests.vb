@@ -139,15 +139,22 @@ Public Class Form1Tests
         Dim pdf = Path.Combine(Tmp, "report.pdf"), logo = Path.Combine(Tmp, "logo_t.png")
         File.Delete(pdf)
         Using b As New Drawing.Bitmap(60, 24) : b.Save(logo) : End Using
+        Dim errore = False
         Answer("DocumentPreview", Sub(d)
                                       Dim p = CType(d, DocumentPreview)
                                       p.TextBox1B_1.Text = "Plant A" : p.TextBox1B_2.Text = "Line 2" : p.TextBox1B_3.Text = "Shift 3"
                                       Pick(logo) : p.Button1B_1.PerformClick()
                                       Pick(pdf) : p.Button_Apply.PerformClick()
+                                      ' A folder that does not exist: the save fails and says so.
+                                      Answer("MessageBoxForm", Sub(m)
+                                                                   errore = True : m.Close()
+                                                               End Sub)
+                                      Pick(Path.Combine(Tmp, "missing", "report.pdf")) : p.Button_Apply.PerformClick()
                                       p.Button_Exit.PerformClick()
                                   End Sub)
         F.ToolStripButton7.PerformClick()
         Assert.StartsWith("%PDF", File.ReadAllText(pdf))
+        Assert.True(errore)
         Assert.Equal({"Plant A", "Line 2", "Shift 3"}, File.ReadAllLines(Path.Combine(Variabili.directoryuser, "inireport.txt")))
         Assert.Equal("logo_t.png", File.ReadAllLines(Path.Combine(Variabili.directoryuser, "Logo.txt"))(0))
     End Sub
