@@ -120,6 +120,18 @@ Public Class CalculatorTests
         Assert.Equal(3.9, Valore(f, "Label31"))    ' PD = 100/(1+exp(5.76-0.856·3))
         C(Of ComboBox)(f, "ComboBox_tpr").SelectedIndex = 1     ' °F: the asymmetry is a difference, 19 K × 1.8
         Assert.Equal(34.2, Valore(f, "TextBox_tpr"), 1)
+        ' A file with the head temperature in °F, opened from the main window, keeps that unit.
+        Dim file = Path.GetTempFileName()
+        IO.File.WriteAllLines(file, {"Calc_Discomfort", "20", StringaTesto(340), "0.15", StringaTesto(342), "40", "19", StringaTesto(340), "24", StringaTesto(370), "21", StringaTesto(340), "25", StringaTesto(340)})
+        f.Close()
+        aperti.Remove(f)
+        Variabili.GetField("AperturaAutomaticaFile").SetValue(Nothing, True)
+        Variabili.GetField("FileDiLavoro").SetValue(Nothing, file)
+        f = Apri("FormCalcolatriceDiscomfort")
+        IO.File.Delete(file)
+        Assert.Equal(1, C(Of ComboBox)(f, "ComboBox_tah").SelectedIndex)
+        Assert.Equal(75.2, Valore(f, "TextBox_tah"))
+        Assert.Equal(3.9, Valore(f, "Label31"))
     End Sub
 
     <Fact>
