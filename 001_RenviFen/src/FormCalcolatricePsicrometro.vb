@@ -193,7 +193,8 @@ Public Class FormCalcolatricePsicrometro
     ''' </summary>
     Private Function Umid_Spec() As Double
         Dim temp As Double
-        temp = Mixing_ratio() / (1 + Mixing_ratio() / 1000)
+        temp = Mixing_ratio()
+        temp /= 1 + temp / 1000
         Umid_Spec = temp
     End Function
     ''' <summary>
