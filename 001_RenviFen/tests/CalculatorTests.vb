@@ -42,6 +42,22 @@ Public Class CalculatorTests
         Evento(tb, "OnKeyDown", New KeyEventArgs(Keys.Enter))
     End Sub
 
+    ' Runs azione, answering each message box that opens meanwhile with risposta; True if one opened.
+    Private Shared Function Rispondendo(ByVal risposta As DialogResult, ByVal azione As Action) As Boolean
+        Dim chiesto As Boolean = False
+        Using rispondi As New Timer With {.Interval = 100}
+            AddHandler rispondi.Tick, Sub()
+                                          For Each d In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                              chiesto = True
+                                              d.DialogResult = risposta
+                                          Next
+                                      End Sub
+            rispondi.Start()
+            azione()
+        End Using
+        Return chiesto
+    End Function
+
     Private Shared Function Valore(ByVal f As Form, ByVal nome As String) As Double
         Return Double.Parse(f.Controls.Find(nome, True)(0).Text, CultureInfo.CurrentCulture)
     End Function
@@ -91,19 +107,8 @@ Public Class CalculatorTests
         ' A file cut short: reported as not recognised, and the unit combos still convert.
         IO.File.WriteAllLines(file, righe.Take(5))
         Variabili.GetField("AperturaAutomaticaFile").SetValue(Nothing, True)
-        Dim messaggio = ""
-        Dim rispondi As New Timer With {.Interval = 100}
-        AddHandler rispondi.Tick, Sub()
-                                      For Each d In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
-                                          messaggio = d.Controls.Cast(Of Control).Aggregate("", Function(s, c) s & c.Text) & d.Text
-                                          d.Close()
-                                      Next
-                                  End Sub
-        rispondi.Start()
-        f = Apri("FormCalcolatriceModerati")
-        rispondi.Dispose()
+        Assert.True(Rispondendo(DialogResult.OK, Sub() f = Apri("FormCalcolatriceModerati")))
         IO.File.Delete(file)
-        Assert.NotEqual("", messaggio)
         C(Of ComboBox)(f, "ComboBox1").SelectedIndex = 0
         Assert.Equal(22, Valore(f, "TextBox1"))
     End Sub
@@ -294,19 +299,8 @@ Public Class CalculatorTests
         Assert.Equal(165, Valore(f, "LabelTextBox4"))
         Assert.Equal(2.84, Valore(f, "LabelTextBox5"))
         ' Closing with only the activity chosen, not applied, asks whether to save it: answered No.
-        Dim chiesto As Boolean = False
-        Dim rispondi As New Timer With {.Interval = 100}
-        AddHandler rispondi.Tick, Sub()
-                                      For Each d In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
-                                          chiesto = True
-                                          d.DialogResult = DialogResult.No
-                                      Next
-                                  End Sub
-        rispondi.Start()
-        f.Close()
-        rispondi.Dispose()
+        Assert.True(Rispondendo(DialogResult.No, Sub() f.Close()))
         aperti.Remove(f)
-        Assert.True(chiesto)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
