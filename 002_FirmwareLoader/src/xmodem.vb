@@ -340,6 +340,7 @@ uscita:
                 a = SerialPort1.ReadLine()
                 a = a.Replace(vbCr, vbNewLine)
             Catch TimeOutExcept As TimeoutException
+                Return "" ' nessuna risposta
             End Try
         Next
         While (1 = 1)
@@ -358,7 +359,8 @@ uscita:
 
     ''' <summary>
     ''' Fields are taken by position (1, 3, 4, 5, 6) with their first character dropped. A shorter
-    ''' reply, or an empty field at one of those positions, throws.
+    ''' reply, as when the instrument does not answer, leaves them unchanged; an empty field at one
+    ''' of those positions throws.
     ''' </summary>
     Public Sub CaratteristicheStrumento() ' legge determinato parametro dallo strumento
         Dim strOutput() As String
@@ -366,6 +368,7 @@ uscita:
         If SerialPort1.IsOpen = True Then
             CaratteristicheCpu = ReadInstr("CA")
             strOutput = CaratteristicheCpu.Split(vbNewLine)
+            If strOutput.Length < 7 Then Exit Sub
             model_name_high = strOutput(1).Substring(1)
             model_name_low = strOutput(3).Substring(1)
             firmware_ver = strOutput(4).Substring(1)
