@@ -516,8 +516,9 @@ Public Class FormScaricoDati_HD37
     bidi = MessageBox.Show(StringaTesto(670), StringaTesto(572), MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2)
     If bidi = MsgBoxResult.Ok Then
       SerialPort1.DiscardInBuffer()
-      ' With an infinite timeout, ReadByte waits for the instrument's reply to the erase command.
-      SerialPort1.ReadTimeout = Threading.Timeout.Infinite
+      ' ReadByte waits up to 14 s, as the dump's reads do, for the reply to the erase command;
+      ' without one, nothing is cleared.
+      SerialPort1.ReadTimeout = 14000
       SerialPort1.WriteTimeout = 3000
       SerialPort1.Write("LE" & Environment.NewLine)
       Try

@@ -12,6 +12,7 @@ Public Class InstrumentTests
     Private Const Porta As String = "/dev/ttyS96"
     Private socat, strumento As Process
     Private ReadOnly chiudi As New Timer With {.Interval = 100}
+    Private confermo As Boolean     ' message boxes answered OK instead of closed
     Private ReadOnly lavoro As String = Path.Combine(Path.GetTempPath(), "rf_instrument_" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
@@ -19,7 +20,7 @@ Public Class InstrumentTests
         ' Message boxes are answered with OK; the instrument's description closes once it allows it (2 s).
         AddHandler chiudi.Tick, Sub()
                                     For Each d In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "MessageBoxForm" OrElse TypeOf x Is FormDescrizioneStrumentoConnesso).ToList()
-                                        d.Close()
+                                        If confermo AndAlso d.Modal Then d.DialogResult = DialogResult.OK Else d.Close()
                                     Next
                                 End Sub
         chiudi.Start()
@@ -151,6 +152,15 @@ Public Class InstrumentTests
         Assert.Equal({"Dump Log n.= 003A", "Model HD37AB1347"}, righe.Take(2).ToArray)
         Assert.Equal(95, righe.Count(Function(r) r.StartsWith("Date=")))
         Assert.StartsWith("Sample interval= 60sec;CO2;ppm;", righe.First(Function(r) r.StartsWith("Sample")))
+        ' Erasing the memory: an instrument that does not reply leaves the list; one that replies clears it.
+        confermo = True
+        strumento.Kill()
+        strumento.WaitForExit()
+        d.ToolStripButton1.PerformClick()
+        Assert.Equal(3, d.dataGridView1.Rows.Count)
+        Strumento_Avvia("IAQ")
+        d.ToolStripButton1.PerformClick()
+        Assert.Equal(0, d.dataGridView1.Rows.Count)
     End Sub
 
     <Fact>
