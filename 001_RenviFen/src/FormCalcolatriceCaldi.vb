@@ -443,6 +443,12 @@ Public Class FormCalcolatriceCaldi
         Calcola_WBGT()
         ricalcola()
 
+        ' Setting Checked to the value it already has raises no CheckedChanged. These lines
+        ' come before the file, whose buttons they would otherwise undo.
+        RadioButton1.Checked = True
+        RadioButton4.Checked = True
+        RadioButton6.Checked = True
+
         'Apre automaticamente file relativo al valore
         If AperturaAutomaticaFile = True Then
             ' Cleared before opening so the automatic open happens only once.
@@ -452,12 +458,6 @@ Public Class FormCalcolatriceCaldi
 
 
         fg_load = False
-
-        ' Setting Checked to the value it already has raises no CheckedChanged. These lines
-        ' recalculate only if a button was left unchecked.
-        RadioButton1.Checked = True
-        RadioButton4.Checked = True
-        RadioButton6.Checked = True
 
 
     End Sub
@@ -525,6 +525,10 @@ Public Class FormCalcolatriceCaldi
                 Aria_stan = righe(9)
                 PersonaCalc = righe(10)
                 Esterno = righe(11)
+                ' The buttons show the file's flags; checking one unchecks its pair.
+                If PersonaCalc Then RadioButton1.Checked = True Else RadioButton2.Checked = True
+                If Aria_stan Then RadioButton4.Checked = True Else RadioButton3.Checked = True
+                If Esterno Then RadioButton6.Checked = True Else RadioButton5.Checked = True
 
                 ' Writes the loaded ValDisplay values into the text boxes, and TextChanged then
                 ' derives ValMeas again.
