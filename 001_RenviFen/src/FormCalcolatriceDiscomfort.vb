@@ -257,6 +257,7 @@ Public Class FormCalcolatriceDiscomfort
                 va.ValDisplay /= 10000000
 
                 tu.ValMeas = temparray(5)
+                tu.ValDisplay = tu.ValMeas
 
                 tpr.ValMeas = temparray(6)
                 ComboBox_tpr.Text = temparray(7)
