@@ -31,8 +31,8 @@ Public Class FormCalcolatricePsicrometro
     Dim ta As tipomisura 'temperatura bulbo secco misurata
     Dim tw As tipomisura 'temperatura bulbo umido misurata
     Dim ur As tipomisura ' umidita relativa misurata
-    Dim ah As tipomisura ' umidita assoluta 	uam/uax	kg/m3
-    Dim sh As tipomisura ' umidita specifica   usm/usx	kg/kg
+    Dim ah As tipomisura ' umidita assoluta 	uam/uax	g/kg
+    Dim sh As tipomisura ' umidita specifica   usm/usx	g/kg
     Dim En As tipomisura ' entalpia	            h	kJ/kg
     Dim dw As tipomisura ' temperatura di rugiada	ts	°C
 
@@ -152,9 +152,13 @@ Public Class FormCalcolatricePsicrometro
         TextBox17.Text = pa_sdb.ValDisplay
         TextBox18.Text = pa_swb.ValDisplay
 
-        TextBox16.Text = Arrotonda(Press_vapore(), 1)
+        ' Kept in pa, ah and sh as well, which the data report prints.
+        pa.ValDisplay = Arrotonda(Press_vapore(), 1)
+        TextBox16.Text = pa.ValDisplay
 
-        TextBox3.Text = Arrotonda(Umid_Spec(), 1)
+        ah.ValDisplay = Arrotonda(Mixing_ratio(), 1)
+        sh.ValDisplay = Arrotonda(Umid_Spec(), 1)
+        TextBox3.Text = sh.ValDisplay
 
 
     End Sub
