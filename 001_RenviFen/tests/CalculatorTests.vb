@@ -42,12 +42,12 @@ Public Class CalculatorTests
         Evento(tb, "OnKeyDown", New KeyEventArgs(Keys.Enter))
     End Sub
 
-    ' Runs azione, answering each message box that opens meanwhile with risposta; True if one opened.
+    ' Runs azione, answering each message box or dialog that opens meanwhile with risposta; True if one opened.
     Private Shared Function Rispondendo(ByVal risposta As DialogResult, ByVal azione As Action) As Boolean
         Dim chiesto As Boolean = False
         Using rispondi As New Timer With {.Interval = 100}
             AddHandler rispondi.Tick, Sub()
-                                          For Each d In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+                                          For Each d In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
                                               chiesto = True
                                               d.DialogResult = risposta
                                           Next
@@ -73,6 +73,13 @@ Public Class CalculatorTests
         Assert.InRange(Valore(f, "TextBox16"), 28.2, 28.6)  ' vapour pressure, mbar
         Assert.InRange(Valore(f, "TextBox14"), 40.2, 40.6)  ' enthalpy, the program's IP formula: Btu/lb
         Assert.InRange(Valore(f, "TextBox3"), 17.5, 17.9)   ' specific humidity, g/kg: w / (1 + w)
+        ' The data report, its print dialog cancelled: the values shown, mixing ratio in g/kg.
+        Dim cartella = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "rf_calc_print")).FullName
+        Variabili.GetField("DirectFiles").SetValue(Nothing, cartella)
+        Rispondendo(DialogResult.Cancel, Sub() C(Of ToolStrip)(f, "ToolStrip1").Items("ToolStripDropDownButton1").PerformClick())
+        Dim riga = Function(t As Integer) IO.File.ReadAllLines(Path.Combine(cartella, "Calc_PSICROMETRO.txt")).First(Function(r) r.StartsWith(StringaTesto(t))).Substring(61).Split(" "c)(0)
+        Assert.Equal({f.Controls.Find("TextBox3", True)(0).Text, f.Controls.Find("TextBox16", True)(0).Text}, {riga(553), riga(549)})
+        Assert.InRange(Double.Parse(riga(552), CultureInfo.CurrentCulture), 17.7, 18.1)
         Scrivi(f, "TextBox9", 1500)
         Assert.Equal(1200, Valore(f, "TextBox9"))
     End Sub
@@ -137,6 +144,8 @@ Public Class CalculatorTests
         Assert.Equal(1, C(Of ComboBox)(f, "ComboBox_tah").SelectedIndex)
         Assert.Equal(75.2, Valore(f, "TextBox_tah"))
         Assert.Equal(3.9, Valore(f, "Label31"))
+        Assert.Equal(40, Valore(f, "TextBox_tu"))                ' the file's turbulence, and the draught from it
+        Assert.Equal(18.0, Valore(f, "Label14"))
     End Sub
 
     <Fact>
@@ -207,6 +216,18 @@ Public Class CalculatorTests
         Assert.Equal(Valore(f, "Label_WBGT") + 3.6, Valore(f, "Label_WBGTeff"), 1)
         C(Of ComboBox)(f, "ComboBox7").SelectedIndex = 0
         Assert.Equal(2, Valore(f, "TextBox_CAV_VAL"))
+        ' A file saved indoor and not acclimatised, opened from the main window: the buttons show it.
+        Dim file = Path.GetTempFileName()
+        IO.File.WriteAllLines(file, {"Calc_WBGT", "25", StringaTesto(340), "40", StringaTesto(340), "30", StringaTesto(340), "1.5", StringaTesto(438), "True", "False", "False"})
+        f.Close()
+        aperti.Remove(f)
+        Variabili.GetField("AperturaAutomaticaFile").SetValue(Nothing, True)
+        Variabili.GetField("FileDiLavoro").SetValue(Nothing, file)
+        f = Apri("FormCalcolatriceCaldi")
+        IO.File.Delete(file)
+        Assert.Equal({True, True}, {C(Of RadioButton)(f, "RadioButton2").Checked, C(Of RadioButton)(f, "RadioButton5").Checked})
+        Assert.Equal(29.5, Valore(f, "Label_WBGT"))
+        Assert.Equal(29, Valore(f, "Label_WBGTlimite"))
     End Sub
 
     <Fact>
@@ -242,15 +263,7 @@ Public Class CalculatorTests
             C(Of ComboBox)(d, "ComboBox1").SelectedIndex = 1
             C(Of Button)(d, "Button1").PerformClick()
         Next
-        Dim chiudi As New Timer With {.Interval = 200}      ' the print dialog: cancelled
-        AddHandler chiudi.Tick, Sub()
-                                    For Each d In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-                                        d.Close()
-                                    Next
-                                End Sub
-        chiudi.Start()
-        C(Of ToolStrip)(f, "ToolStrip1").Items("ToolStripDropDownButton1").PerformClick()
-        chiudi.Dispose()
+        Rispondendo(DialogResult.Cancel, Sub() C(Of ToolStrip)(f, "ToolStrip1").Items("ToolStripDropDownButton1").PerformClick())   ' the print dialog
         Dim testo = File.ReadAllText(Path.Combine(cartella, "Calc_SEVERICALDI.txt"))
         Assert.Contains(0.19.ToString(CultureInfo.CurrentCulture), testo)
     End Sub
