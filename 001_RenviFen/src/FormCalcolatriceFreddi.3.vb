@@ -52,6 +52,7 @@ Partial Public Class FormCalcolatriceFreddi
                         tr_IREQ.Unit = 1
                 End Select
                 rh_IREQ.ValMeas = values(5)
+                rh_IREQ.ValDisplay = rh_IREQ.ValMeas
                 va_IREQ.ValMeas = values(6)
                 CbUm_Va_IREQ.Text = values(7)
                 ' ValMeas stays in the stored unit and only ValDisplay is scaled. For example, 2
@@ -145,6 +146,7 @@ Partial Public Class FormCalcolatriceFreddi
                         tr_RT.Unit = 1
                 End Select
                 rh_RT.ValMeas = values(16)
+                rh_RT.ValDisplay = rh_RT.ValMeas
                 va_RT.ValMeas = values(17)
                 CbUm_Va_RT.Text = values(18)
                 Select Case CbUm_Va_RT.Text

@@ -244,6 +244,7 @@ Partial Public Class FormCalcolatriceSeveriCaldi
                 End Select
 
                 Pa.ValMeas = righe(5)
+                Pa.ValDisplay = Pa.ValMeas
                 va.ValMeas = righe(6)
 
                 ComboBox8.Text = righe(7)

@@ -194,6 +194,7 @@ Public Class CalculatorTests
         Dim f = Apri("FormCalcolatriceFreddi")
         IO.File.Delete(file)
         Assert.Equal(14, Valore(f, "Tb_Ta_IREQ"))               ' -10 °C in °F
+        Assert.Equal(85, Valore(f, "Cb_Rh_IREQ"))               ' the file's humidity, not the default 50
         Assert.Equal(9, C(Of ComboBox)(f, "CbUm_Va_IREQ").SelectedIndex)
         Assert.Equal(7200, Valore(f, "Tb_Va_IREQ"))             ' 2 m/s × 3600
     End Sub
@@ -249,6 +250,16 @@ Public Class CalculatorTests
             C(Of Button)(d, "Button1").PerformClick()
         Next
         Assert.Equal({"37.5", "6168", "480", "439", "298"}, {"Label10", "Label12", "Label14", "Label16", "Label24"}.Select(Function(n) C(Of Label)(f, n).Text))
+        ' The case saved and opened from the main window: its vapour pressure stays.
+        Dim file = Path.GetTempFileName()
+        IO.File.WriteAllLines(file, {"Calc_SEVERICALDI", "40", StringaTesto(340), "40", StringaTesto(340), "2.5", "0.3", StringaTesto(342), "0.5", StringaTesto(361), "2.58", StringaTesto(438), "75", "1.8", "480", "0", "0.38", "1", "0", "100", "2", "0", "True", "True", "True"})
+        f.Close()
+        aperti.Remove(f)
+        Variabili.GetField("AperturaAutomaticaFile").SetValue(Nothing, True)
+        Variabili.GetField("FileDiLavoro").SetValue(Nothing, file)
+        f = Apri("FormCalcolatriceSeveriCaldi")
+        IO.File.Delete(file)
+        Assert.Equal(2.5, Valore(f, "TextBox2"))
     End Sub
 
     <Fact>
