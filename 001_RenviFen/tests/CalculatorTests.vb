@@ -27,6 +27,19 @@ Public Class CalculatorTests
         Return f
     End Function
 
+    ' Shown with a saved calculation, as the main window opens its file; the file is removed after.
+    Private Function ApriConFile(ByVal nome As String, ByVal righe As IEnumerable(Of String)) As Form
+        Dim file = Path.GetTempFileName()
+        IO.File.WriteAllLines(file, righe)
+        Variabili.GetField("AperturaAutomaticaFile").SetValue(Nothing, True)
+        Variabili.GetField("FileDiLavoro").SetValue(Nothing, file)
+        Try
+            Return Apri(nome)
+        Finally
+            IO.File.Delete(file)
+        End Try
+    End Function
+
     Private Shared Function C(Of T As Control)(ByVal f As Form, ByVal nome As String) As T
         Return CType(f.Controls.Find(nome, True)(0), T)
     End Function
@@ -99,23 +112,16 @@ Public Class CalculatorTests
 
     <Fact>
     Public Sub Moderate_file_keeps_its_F_units_and_a_short_file_is_refused()
-        Dim file = Path.GetTempFileName()
         Dim righe As New List(Of String) From {"Calc_PMV", "22", StringaTesto(370), "22", StringaTesto(370), "0.1", StringaTesto(342), "60", "22", StringaTesto(370), "0.5", StringaTesto(361), "1.2", StringaTesto(438)}
         righe.AddRange(Enumerable.Repeat("0", 12))
-        IO.File.WriteAllLines(file, righe)
-        Variabili.GetField("AperturaAutomaticaFile").SetValue(Nothing, True)   ' as the main window opens a .pmv file
-        Variabili.GetField("FileDiLavoro").SetValue(Nothing, file)
-        Dim f = Apri("FormCalcolatriceModerati")
+        Dim f = ApriConFile("FormCalcolatriceModerati", righe)     ' a .pmv file
         Assert.Equal(1, C(Of ComboBox)(f, "ComboBox1").SelectedIndex)
         Assert.Equal(71.6, Valore(f, "TextBox1"))                ' 22 °C in °F
         Assert.Equal(-0.75, Valore(f, "Label40"), 1)             ' table D.1, as typed in °C
         f.Close()
         aperti.Remove(f)
         ' A file cut short: reported as not recognised, and the unit combos still convert.
-        IO.File.WriteAllLines(file, righe.Take(5))
-        Variabili.GetField("AperturaAutomaticaFile").SetValue(Nothing, True)
-        Assert.True(Rispondendo(DialogResult.OK, Sub() f = Apri("FormCalcolatriceModerati")))
-        IO.File.Delete(file)
+        Assert.True(Rispondendo(DialogResult.OK, Sub() f = ApriConFile("FormCalcolatriceModerati", righe.Take(5))))
         C(Of ComboBox)(f, "ComboBox1").SelectedIndex = 0
         Assert.Equal(22, Valore(f, "TextBox1"))
     End Sub
@@ -133,14 +139,9 @@ Public Class CalculatorTests
         C(Of ComboBox)(f, "ComboBox_tpr").SelectedIndex = 1     ' °F: the asymmetry is a difference, 19 K × 1.8
         Assert.Equal(34.2, Valore(f, "TextBox_tpr"), 1)
         ' A file with the head temperature in °F, opened from the main window, keeps that unit.
-        Dim file = Path.GetTempFileName()
-        IO.File.WriteAllLines(file, {"Calc_Discomfort", "20", StringaTesto(340), "0.15", StringaTesto(342), "40", "19", StringaTesto(340), "24", StringaTesto(370), "21", StringaTesto(340), "25", StringaTesto(340)})
         f.Close()
         aperti.Remove(f)
-        Variabili.GetField("AperturaAutomaticaFile").SetValue(Nothing, True)
-        Variabili.GetField("FileDiLavoro").SetValue(Nothing, file)
-        f = Apri("FormCalcolatriceDiscomfort")
-        IO.File.Delete(file)
+        f = ApriConFile("FormCalcolatriceDiscomfort", {"Calc_Discomfort", "20", StringaTesto(340), "0.15", StringaTesto(342), "40", "19", StringaTesto(340), "24", StringaTesto(370), "21", StringaTesto(340), "25", StringaTesto(340)})
         Assert.Equal(1, C(Of ComboBox)(f, "ComboBox_tah").SelectedIndex)
         Assert.Equal(75.2, Valore(f, "TextBox_tah"))
         Assert.Equal(3.9, Valore(f, "Label31"))
@@ -183,16 +184,11 @@ Public Class CalculatorTests
 
     <Fact>
     Public Sub Cold_file_keeps_C_values_shown_in_F_and_the_ninth_speed_unit()
-        Dim file = Path.GetTempFileName()
         Dim righe As New List(Of String) From {"Calc_FREDDI", "-10", StringaTesto(370), "-10", StringaTesto(340), "85", "2", StringaTesto(379), "1", StringaTesto(361), "1.5", StringaTesto(438)}
         For i = 1 To 2
             righe.AddRange({"20", StringaTesto(340), "20", StringaTesto(340), "50", "2", StringaTesto(342), "1", StringaTesto(361), "2", StringaTesto(438)})
         Next
-        IO.File.WriteAllLines(file, righe.Take(27))
-        Variabili.GetField("AperturaAutomaticaFile").SetValue(Nothing, True)   ' as the main window opens a .cld file
-        Variabili.GetField("FileDiLavoro").SetValue(Nothing, file)
-        Dim f = Apri("FormCalcolatriceFreddi")
-        IO.File.Delete(file)
+        Dim f = ApriConFile("FormCalcolatriceFreddi", righe.Take(27))   ' a .cld file
         Assert.Equal(14, Valore(f, "Tb_Ta_IREQ"))               ' -10 °C in °F
         Assert.Equal(85, Valore(f, "Cb_Rh_IREQ"))               ' the file's humidity, not the default 50
         Assert.Equal(9, C(Of ComboBox)(f, "CbUm_Va_IREQ").SelectedIndex)
@@ -218,14 +214,9 @@ Public Class CalculatorTests
         C(Of ComboBox)(f, "ComboBox7").SelectedIndex = 0
         Assert.Equal(2, Valore(f, "TextBox_CAV_VAL"))
         ' A file saved indoor and not acclimatised, opened from the main window: the buttons show it.
-        Dim file = Path.GetTempFileName()
-        IO.File.WriteAllLines(file, {"Calc_WBGT", "25", StringaTesto(340), "40", StringaTesto(340), "30", StringaTesto(340), "1.5", StringaTesto(438), "True", "False", "False"})
         f.Close()
         aperti.Remove(f)
-        Variabili.GetField("AperturaAutomaticaFile").SetValue(Nothing, True)
-        Variabili.GetField("FileDiLavoro").SetValue(Nothing, file)
-        f = Apri("FormCalcolatriceCaldi")
-        IO.File.Delete(file)
+        f = ApriConFile("FormCalcolatriceCaldi", {"Calc_WBGT", "25", StringaTesto(340), "40", StringaTesto(340), "30", StringaTesto(340), "1.5", StringaTesto(438), "True", "False", "False"})
         Assert.Equal({True, True}, {C(Of RadioButton)(f, "RadioButton2").Checked, C(Of RadioButton)(f, "RadioButton5").Checked})
         Assert.Equal(29.5, Valore(f, "Label_WBGT"))
         Assert.Equal(29, Valore(f, "Label_WBGTlimite"))
@@ -251,14 +242,9 @@ Public Class CalculatorTests
         Next
         Assert.Equal({"37.5", "6168", "480", "439", "298"}, {"Label10", "Label12", "Label14", "Label16", "Label24"}.Select(Function(n) C(Of Label)(f, n).Text))
         ' The case saved and opened from the main window: its vapour pressure stays.
-        Dim file = Path.GetTempFileName()
-        IO.File.WriteAllLines(file, {"Calc_SEVERICALDI", "40", StringaTesto(340), "40", StringaTesto(340), "2.5", "0.3", StringaTesto(342), "0.5", StringaTesto(361), "2.58", StringaTesto(438), "75", "1.8", "480", "0", "0.38", "1", "0", "100", "2", "0", "True", "True", "True"})
         f.Close()
         aperti.Remove(f)
-        Variabili.GetField("AperturaAutomaticaFile").SetValue(Nothing, True)
-        Variabili.GetField("FileDiLavoro").SetValue(Nothing, file)
-        f = Apri("FormCalcolatriceSeveriCaldi")
-        IO.File.Delete(file)
+        f = ApriConFile("FormCalcolatriceSeveriCaldi", {"Calc_SEVERICALDI", "40", StringaTesto(340), "40", StringaTesto(340), "2.5", "0.3", StringaTesto(342), "0.5", StringaTesto(361), "2.58", StringaTesto(438), "75", "1.8", "480", "0", "0.38", "1", "0", "100", "2", "0", "True", "True", "True"})
         Assert.Equal(2.5, Valore(f, "TextBox2"))
     End Sub
 
